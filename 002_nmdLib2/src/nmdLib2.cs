@@ -447,9 +447,9 @@ internal class Module
 		return result;
 	}
 }
-namespace nmdLib2
+namespace MDaccess
 {
-	public partial class nmdLibCK
+	public partial class TMD
 	{
 		public static volatile int lastPosition;
 		public static volatile uint lastAccessTime;
@@ -615,3 +615,14 @@ namespace nmdLib2
 		}
 	}
 }
+// Native types that the methods above only point to.
+internal struct _bstr_t { internal struct Data_t { } }
+internal struct _iobuf { }
+internal struct _GUID { }
+internal struct tagVARIANT { }
+internal struct _variant_t { }
+internal struct _com_error { }
+internal struct _OSVERSIONINFOW { }
+internal struct HWND__ { }
+internal struct HINSTANCE__ { }
+internal struct IUnknown { }

@@ -177,10 +177,10 @@ Public Class FormProgress
         End If
     End Sub
 
-    Public Sub setT1(ByVal sender As Object, ByVal e As ClassLibraryMDevents.myTools.MDevent) Implements ClassLibraryMDevents.myTools.MainFormMessageInterface.setT1Title
+    Public Sub setT1(ByVal sender As Object, ByVal e As ClassLibraryMDevents.myTools.MDevent) Implements ClassLibraryMDevents.myTools.MainFormMessageInterface.setT1
     End Sub
 
-    Public Sub recDone() Implements ClassLibraryMDevents.myTools.MainFormMessageInterface.setrecDone
+    Public Sub recDone() Implements ClassLibraryMDevents.myTools.MainFormMessageInterface.recDone
         If Me.InvokeRequired Then
             Dim d As New ClassLibraryMDevents.myTools.setRecDoneHandler(AddressOf recDone)
             Me.BeginInvoke(d)

@@ -482,7 +482,7 @@ Partial Public Class FormMain
         End Try
     End Sub
 
-    Public Sub setT1(ByVal sender As Object, ByVal e As MDevent)
+    Public Sub setT1(ByVal sender As Object, ByVal e As MDevent) Implements MainFormMessageInterface.setT1
         ' Invoke is synchronous. The argument array order must match the handler signature.
         If Me.InvokeRequired = False Then
             TextBoxDiscName.Text = e.s1

@@ -188,7 +188,7 @@ Partial Public Class FormMain
     ''' Posts itself to the UI thread without waiting, so a worker thread can call it at the end of
     ''' a job.
     ''' </summary>
-    Sub recDone() 'Enable alle Controls nach getaner Arbeit
+    Sub recDone() Implements myTools.MainFormMessageInterface.recDone 'Enable alle Controls nach getaner Arbeit
         If Me.InvokeRequired Then
             Dim d As myTools.setRecDoneHandler
             d = AddressOf recDone

@@ -239,7 +239,7 @@ Partial Public Class FormMain
                 Try
                     burner = New XPBurn.XPBurnCD()
                 Catch ex As Exception
-                    MsgBox(myResource.GetString("errorCD").Replace("/s1", ex.Message), MsgBoxStyle.Critical + MsgBoxStyle.OK, myResource.GetString("errorCDtitle"))
+                    MsgBox(myResource.GetString("errorCD").Replace("/s1", ex.Message), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myResource.GetString("errorCDtitle"))
                 End Try
                 Try
                     ' Index 1 erases a rewritable disc fully, index 2 quickly, 0 leaves it as is.
@@ -254,13 +254,13 @@ Partial Public Class FormMain
                         burner.Erase(XPBurn.EraseKind.cdErase_Quick, False)
                     End If
                 Catch ex As Exception
-                    MsgBox(myResource.GetString("errorCDerase").Replace("/s1", ex.Message), MsgBoxStyle.Critical + MsgBoxStyle.OK, myResource.GetString("errorCDeraseTitle"))
+                    MsgBox(myResource.GetString("errorCDerase").Replace("/s1", ex.Message), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myResource.GetString("errorCDeraseTitle"))
                 End Try
                 Try
                     burner.ActiveFormat = XPBurn.RecordType.toHeightBits
                     burner.initWAVrec()
                 Catch ec As Exception
-                    MsgBox(myResource.GetString("errorCD").Replace("/s1", ec.Message), MsgBoxStyle.Critical + MsgBoxStyle.OK, myResource.GetString("errorCDtitle"))
+                    MsgBox(myResource.GetString("errorCD").Replace("/s1", ec.Message), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myResource.GetString("errorCDtitle"))
                 End Try
 
                 ' Steps through the pairs; the extra increment skips the offset array, after which
