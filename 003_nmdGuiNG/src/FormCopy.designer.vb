@@ -22,4 +22,50 @@ Partial Class FormCopy
     Friend WithEvents CheckBoxCreateAudioCD As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxDontReRecord As System.Windows.Forms.CheckBox
     Friend WithEvents ComboBoxEraseRW As System.Windows.Forms.ComboBox
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxDontUseMixer As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxEmphasis As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxNoBitResorvoir As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxOneFile As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxOriginal As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxVBR As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBoxMP3bitRate As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxMP3maxBitRate As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxQualitySetting As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxStereoMode As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents LabelLevel As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButtonDirectX As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonMCI As System.Windows.Forms.RadioButton
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusBar
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBoxFolder As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxFormat As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxMCIsettings As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPsyModel As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxVBRqual As System.Windows.Forms.TextBox
+    Friend WithEvents TimerStatusCheck As System.Windows.Forms.Timer
+    Friend WithEvents checkBoxDoNotDeleteWAV As System.Windows.Forms.CheckBox
 End Class
