@@ -237,6 +237,17 @@ Public Class DirectXSoundRecorder
 
 #Region "Capture"
 
+    ''' <summary>
+    ''' Plays what is recorded: each captured chunk is queued for the player, which takes one per
+    ''' buffer of NotifySize bytes through Filler.
+    ''' </summary>
+    Public Sub startRecPlayBack()
+        stopRecPlayBack()
+        m_Format = New WaveLib.WaveFormat(InputFormat.SamplesPerSecond, InputFormat.BitsPerSample, InputFormat.Channels)
+        m_Player = New WaveLib.WaveOutPlayer(-1, m_Format, NotifySize, 3, New WaveLib.BufferFillEventHandler(AddressOf Filler))
+        playRec = True
+    End Sub
+
     Public Sub stopRecPlayBack()
         ' Queueing stops before the clear so no new chunk is added after it.
         playRec = False
