@@ -98,7 +98,7 @@ Partial Public Class FormMain
                     progress.trackLabel = myResource.GetString("track") & " " & CStr(startTrack) & " : " & CStr(start) & "/" & toCopy.Count
                 End If
 
-                ' filename carries no extension; ".WAV", ".mp3" and ".cue" are appended to it.
+                ' filename carries no extension; ".wav", ".mp3" and ".cue" are appended to it.
                 Dim filename As String = getFileName(format, startTrack, endTrack)
                 Dim trackname As String = getTrackName(startTrack)
                 Dim trackartist As String = getTrackArtist(startTrack)
@@ -114,10 +114,10 @@ Partial Public Class FormMain
                     ' The cue points at the WAV when WAVs are kept or the first output tab is
                     ' selected, otherwise at the MP3 the encoder will produce.
                     If myMainForm.copyDialog.checkBoxDoNotDeleteWAV.Checked Or myMainForm.copyDialog.TabControlOutputFormat.SelectedIndex = 0 Then
-                        extension = ".WAV"
+                        extension = ".wav"
                         cueShit.WriteLine("FILE """ & stripPathName(filename & extension) & """ WAVE")
                     Else
-                        extension = ".MP3"
+                        extension = ".mp3"
                         cueShit.WriteLine("FILE """ & stripPathName(filename & extension) & """ MP3")
                     End If
                     ' startPoint sums the lengths of the earlier tracks in the group, so for
@@ -147,12 +147,12 @@ Partial Public Class FormMain
                 Dim x As Integer
                 If Not (mp3) Then
                     ' Records unless the WAV already exists and re-recording is switched off.
-                    If Not (File.Exists(filename & ".WAV")) Or (File.Exists(filename & ".WAV") And Not (myMainForm.copyDialog.CheckBoxDontReRecord.Checked)) Then
+                    If Not (File.Exists(filename & ".wav")) Or (File.Exists(filename & ".wav") And Not (myMainForm.copyDialog.CheckBoxDontReRecord.Checked)) Then
                         x = md.recordTracksAsWavOrMP3(Application.StartupPath & "\lame_enc.dll", filename, myCopyDialog.TextBoxMCIsettings.Text, mp3, Convert.ToUInt32(startTrack), Convert.ToUInt32(endTrack), myCopyDialog.CheckBoxVBR.Checked, Integer.Parse(myCopyDialog.ComboBoxMP3bitRate.Text), Integer.Parse(myCopyDialog.ComboBoxMP3maxBitRate.Text), myCopyDialog.ComboBoxStereoMode.SelectedIndex, Integer.Parse(myCopyDialog.ComboBoxRecSampleRate.Text.Replace(" Hz", "")), Integer.Parse(myCopyDialog.ComboBoxReSampleRate.Text.Replace(" Hz", "")), Integer.Parse(myCopyDialog.TextBoxPsyModel.Text), myCopyDialog.CheckBoxEmphasis.Checked, myCopyDialog.CheckBoxOriginal.Checked, Integer.Parse(myCopyDialog.TextBoxVBRqual.Text), myCopyDialog.CheckBoxNoBitResorvoir.Checked, Integer.Parse(CStr(myCopyDialog.ComboBoxQualitySetting.SelectedIndex)), myCopyDialog.RadioButtonDirectX.Checked, myCopyDialog.getSoundcard())
                     End If
                     If (x <> 0) Then MsgBox("Error " & x & ". " & myResource.GetString("error1"), MsgBoxStyle.Information, myResource.GetString("error1title"))
                 Else
-                    If Not (File.Exists(filename & ".WAV")) Or (File.Exists(filename & ".WAV") And Not (myMainForm.copyDialog.CheckBoxDontReRecord.Checked)) Then
+                    If Not (File.Exists(filename & ".wav")) Or (File.Exists(filename & ".wav") And Not (myMainForm.copyDialog.CheckBoxDontReRecord.Checked)) Then
                         ' In MP3 mode the recorder always writes a WAV (mp3 passed as False);
                         ' encoding is left to the background thread.
                         md.recordTracksAsWavOrMP3(Application.StartupPath & "\lame_enc.dll", filename, myCopyDialog.TextBoxMCIsettings.Text, False, Convert.ToUInt32(startTrack), Convert.ToUInt32(endTrack), myCopyDialog.CheckBoxVBR.Checked, Integer.Parse(myCopyDialog.ComboBoxMP3bitRate.Text), Integer.Parse(myCopyDialog.ComboBoxMP3maxBitRate.Text), myCopyDialog.ComboBoxStereoMode.SelectedIndex, Integer.Parse(myCopyDialog.ComboBoxRecSampleRate.Text.Replace(" Hz", "")), Integer.Parse(myCopyDialog.ComboBoxReSampleRate.Text.Replace(" Hz", "")), Integer.Parse(myCopyDialog.TextBoxPsyModel.Text), myCopyDialog.CheckBoxEmphasis.Checked, myCopyDialog.CheckBoxOriginal.Checked, Integer.Parse(myCopyDialog.TextBoxVBRqual.Text), myCopyDialog.CheckBoxNoBitResorvoir.Checked, Integer.Parse(CStr(myCopyDialog.ComboBoxQualitySetting.SelectedIndex)), myCopyDialog.RadioButtonDirectX.Checked, myCopyDialog.getSoundcard())
@@ -211,7 +211,7 @@ Partial Public Class FormMain
                         ' forBurn holds pairs, WAV path then offset array, read two at a time by
                         ' the burn loop. In MP3 mode the encoder keeps the WAV when a CD is to be
                         ' burned.
-                        forBurn.Add(filename & ".WAV")
+                        forBurn.Add(filename & ".wav")
                         forBurn.Add(toCopyIdx)
                     End If
                 End If

@@ -20,7 +20,8 @@ Partial Public Class FormMain
                 total += md.getTrackLength(Integer.Parse(lvi.Text))
             End If
         Next
-        Dim folder As String = copyDialog.TextBoxFolder.Text
+        ' The name pattern's clean-up turns "/" into "_", so a folder given with "/" goes in with "\".
+        Dim folder As String = copyDialog.TextBoxFolder.Text.Replace("/", "\")
         If Not folder.EndsWith("\") Then folder &= "\"
         myc = New ThreadMyCopy(md, toCopy, copyDialog.TabControlOutputFormat.SelectedIndex = 1, folder & copyDialog.TextBoxFormat.Text)
         myc.myMainForm = Me
