@@ -11,10 +11,18 @@ Public Class RecordTests
 
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "rectest" & Guid.NewGuid().ToString("N"))
     Private ReadOnly fm As winNMD.FormMain
+    Private ReadOnly progress As FormProgress
 
     Public Sub New()
         Directory.CreateDirectory(folder)
+        Dim disc As String = Path.Combine(folder, "disc.txt")
+        File.Copy(Path.Combine(Path.GetDirectoryName(GetType(RecordTests).Assembly.Location), "example-disc.txt"), disc)
+        Environment.SetEnvironmentVariable("NETMD_DISC", disc)
+        ' The windows find their language strings in the entry assembly, which a test run lacks.
+        winNMD.FormMain.myResource = New Resources.ResourceManager("nmdGuiNG.ResourceLanguages", GetType(winNMD.FormMain).Assembly)
         fm = New winNMD.FormMain()
+        progress = CType(GetType(winNMD.FormMain).GetField("progress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(fm), FormProgress)
+        progress.myResource = winNMD.FormMain.myResource
         ' Keeps the main window's timer from reloading the list under the test.
         fm.readingInThread = True
         Dim handle As IntPtr = fm.Handle
@@ -42,10 +50,12 @@ Public Class RecordTests
 
     ''' <summary>
     ''' Selects the tracks, starts the record handler, presses the settings dialog's start button
-    ''' and returns the progress window while the recording runs.
+    ''' and leaves the recording running.
     ''' </summary>
-    Private Function StartRecording(tracks As Integer(), oneFile As Boolean, Optional dontReRecord As Boolean = False) As FormProgress
+    Private Sub StartRecording(tracks As Integer(), oneFile As Boolean, Optional dontReRecord As Boolean = False)
         Dim list As ListView = Find(Of ListView)(fm, "ListViewSongs")
+        ' A list shows a selection only once it has a window.
+        Dim handle As IntPtr = list.Handle
         For Each t As Integer In tracks
             list.Items(t - 1).Selected = True
         Next
@@ -59,14 +69,18 @@ Public Class RecordTests
         Find(Of CheckBox)(dlg, "CheckBoxDontReRecord").Checked = dontReRecord
         Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = False
         Dim start As Button = Find(Of Button)(dlg, "ButtonRecStart")
-        Dim press As EventHandler = Sub(s, e) If dlg.Visible Then dlg.BeginInvoke(New MethodInvoker(AddressOf start.PerformClick))
+        Dim press As EventHandler = Sub(s, e)
+                                        If Not dlg.Visible Then Exit Sub
+                                        Find(Of TabControl)(dlg, "TabControl2").SelectedTab = CType(start.Parent, TabPage)
+                                        dlg.BeginInvoke(New MethodInvoker(AddressOf start.PerformClick))
+                                    End Sub
         AddHandler dlg.VisibleChanged, press
         fm.MenuItemRecSelection_Click(Nothing, EventArgs.Empty)
         RemoveHandler dlg.VisibleChanged, press
-        Return Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
-    End Function
+        Assert.True(progress.Visible)
+    End Sub
 
-    Private Sub WaitUntilDone(progress As FormProgress, timeoutMs As Integer)
+    Private Sub WaitUntilDone(timeoutMs As Integer)
         Dim cancel As Button = Find(Of Button)(progress, "ButtonCancel")
         Pump(Function() cancel.Enabled AndAlso cancel.Text = winNMD.FormMain.myResource.GetString("close"), timeoutMs)
         cancel.PerformClick()
@@ -105,46 +119,46 @@ Public Class RecordTests
 
     <Fact>
     Public Sub RecordsEachSelectedTrackToAWavCutToItsLength()
-        Dim progress As FormProgress = StartRecording({1, 2}, False)
-        WaitUntilDone(progress, Length(1, 2) + 20000)
-        AssertWav(Path.Combine(folder, "01.wav"), Length(1))
+        StartRecording({2, 4}, False)
+        WaitUntilDone(Length(2, 4) + 20000)
         AssertWav(Path.Combine(folder, "02.wav"), Length(2))
+        AssertWav(Path.Combine(folder, "04.wav"), Length(4))
         Assert.Empty(Directory.GetFiles(folder, "*.cue"))
     End Sub
 
     <Fact>
     Public Sub OneFileJoinsEachRunOfConsecutiveTracksWithACueSheet()
-        Dim progress As FormProgress = StartRecording({1, 2, 4}, True)
-        WaitUntilDone(progress, Length(1, 2, 4) + 20000)
-        AssertWav(Path.Combine(folder, "01.wav"), Length(1, 2))
-        AssertWav(Path.Combine(folder, "04.wav"), Length(4))
-        Assert.False(File.Exists(Path.Combine(folder, "02.wav")))
-        Dim cue As String() = File.ReadAllLines(Path.Combine(folder, "01.cue"))
-        Assert.Contains("FILE ""01.wav"" WAVE", cue)
+        StartRecording({2, 4, 5}, True)
+        WaitUntilDone(Length(2, 4, 5) + 20000)
+        AssertWav(Path.Combine(folder, "02.wav"), Length(2))
+        AssertWav(Path.Combine(folder, "04.wav"), Length(4, 5))
+        Assert.False(File.Exists(Path.Combine(folder, "05.wav")))
+        Assert.False(File.Exists(Path.Combine(folder, "02.cue")))
+        Dim cue As String() = File.ReadAllLines(Path.Combine(folder, "04.cue"))
+        Assert.Contains("FILE ""04.wav"" WAVE", cue)
         Assert.Equal({"  TRACK 1 AUDIO", "  TRACK 2 AUDIO"}, cue.Where(Function(l) l.StartsWith("  TRACK")).ToArray())
-        Dim l1 As Integer = Length(1)
-        Dim second As String = String.Format("{0:00}:{1:00}:{2:00}", l1 \ 60000, l1 \ 1000 Mod 60, Math.Floor(l1 Mod 1000 * 0.073))
+        Dim l4 As Integer = Length(4)
+        Dim second As String = String.Format("{0:00}:{1:00}:{2:00}", l4 \ 60000, l4 \ 1000 Mod 60, Math.Floor((l4 Mod 1000) * 0.073))
         Assert.Equal({"    INDEX 01 00:00:00", "    INDEX 01 " & second}, cue.Where(Function(l) l.StartsWith("    INDEX 01")).ToArray())
-        Assert.False(File.Exists(Path.Combine(folder, "04.cue")))
     End Sub
 
     <Fact>
     Public Sub DontReRecordKeepsAnExistingWav()
-        File.WriteAllText(Path.Combine(folder, "01.wav"), "kept")
-        Dim progress As FormProgress = StartRecording({1, 2}, False, True)
-        WaitUntilDone(progress, Length(2) + 20000)
-        Assert.Equal("kept", File.ReadAllText(Path.Combine(folder, "01.wav")))
-        AssertWav(Path.Combine(folder, "02.wav"), Length(2))
+        File.WriteAllText(Path.Combine(folder, "02.wav"), "kept")
+        StartRecording({2, 4}, False, True)
+        WaitUntilDone(Length(4) + 20000)
+        Assert.Equal("kept", File.ReadAllText(Path.Combine(folder, "02.wav")))
+        AssertWav(Path.Combine(folder, "04.wav"), Length(4))
     End Sub
 
     <Fact>
     Public Sub CancelStopsTheRecordingAndRecordsNoFurtherTrack()
-        Dim progress As FormProgress = StartRecording({1, 2}, False)
+        StartRecording({4, 5}, False)
         Dim bar As ProgressBar = Find(Of ProgressBar)(progress, "ProgressBarMDstatus")
         Pump(Function() bar.Value > 0, 20000)
         Find(Of Button)(progress, "ButtonCancel").PerformClick()
-        WaitUntilDone(progress, 20000)
-        Assert.InRange(AssertWav(Path.Combine(folder, "01.wav"), -1), 1, Length(1) - 200)
-        Assert.False(File.Exists(Path.Combine(folder, "02.wav")))
+        WaitUntilDone(20000)
+        Assert.InRange(AssertWav(Path.Combine(folder, "04.wav"), -1), 1.0, Length(4) - 2000.0)
+        Assert.False(File.Exists(Path.Combine(folder, "05.wav")))
     End Sub
 End Class

@@ -209,7 +209,7 @@ Partial Public Class FormMain
         Public Function stripPathName(ByVal filename As String) As String
 
             ' A backslash only at position 0 leaves the name unchanged.
-            If filename.IndexOf("\") > 0 Then
+            If filename.LastIndexOf("\") > 0 Then
                 stripPathName = filename.Substring(filename.LastIndexOf("\") + 1)
             Else
                 stripPathName = filename
