@@ -32,6 +32,7 @@ Partial Public Class FormMain
         myc.asOneSong = copyDialog.CheckBoxOneFile.Checked
         ' The trackbar is in percent, the mixer level in 0..65532 as FormProgress's level box maps it.
         progress.setRecInput(copyDialog.getSoundcard(), copyDialog.ComboBoxSoundInput.SelectedIndex, copyDialog.ComboBoxSoundInput.Text, CInt(copyDialog.TrackBarSoundLevel.Value / 100 * 65532))
+        progress.NumericUpDownRecLevel.Value = copyDialog.TrackBarSoundLevel.Value
         progress.checkVolBars(copyDialog.RadioButtonDirectX.Checked)
         ' The recorder reports progress in ms, so the bar spans the selected tracks' total length.
         progress.ProgressBarMDstatus.Value = 0
