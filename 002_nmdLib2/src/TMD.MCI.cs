@@ -1,9 +1,73 @@
 using System;
+using System.Threading;
 
 namespace MDaccess
 {
 	public partial class TMD
 	{
-		int recordMCI(string lamePath, string fileName, string regRecString, bool saveAsMP3, uint starttrack, uint endtrack, bool vbr, int bitrate, int maxbit, int stereomode, int regSampleRate, int regReSampleRate, int regPsyModel, bool regEmphasis, bool regOriginal, int regVBRquality, bool regNoResorvoir, int regQual, bool useDirectXrecording, int dx9soundcard) { throw new NotImplementedException(); }
+		private unsafe static uint mciSend(string command)
+		{
+			fixed (char* text = command)
+			{
+				return Module.mciSendStringW((ushort*)text, null, 0u, null);
+			}
+		}
+
+		/// <summary>
+		/// Records tracks starttrack..endtrack into fileName + ".wav" through a new MCI wave
+		/// device set up with the settings text, for as long as the tracks last. A cancel stops
+		/// the deck and the device without saving.
+		/// </summary>
+		unsafe int recordMCI(string lamePath, string fileName, string regRecString, bool saveAsMP3, uint starttrack, uint endtrack, bool vbr, int bitrate, int maxbit, int stereomode, int regSampleRate, int regReSampleRate, int regPsyModel, bool regEmphasis, bool regOriginal, int regVBRquality, bool regNoResorvoir, int regQual, bool useDirectXrecording, int dx9soundcard)
+		{
+			int length = 0;
+			for (uint track = starttrack; track <= endtrack; track++)
+			{
+				length += getTrackLength((int)track);
+			}
+			bool cancel = false;
+			uint err = mciSend("open new type waveaudio alias nmdrec");
+			if (err == 0)
+			{
+				err = mciSend("set nmdrec " + regRecString);
+			}
+			if (err == 0)
+			{
+				go((int)starttrack);
+				err = mciSend("record nmdrec");
+			}
+			if (err == 0)
+			{
+				play();
+				int start = (int)Module.GetTickCount();
+				int done = 0;
+				cancel = showStatus("recordwavprogress1", (int)starttrack, (int)endtrack, 0.0, 0.0, fileName, null) != 0;
+				while (!cancel && done < length)
+				{
+					Thread.Sleep(Math.Min(500, length - done));
+					int now = Math.Min((int)Module.GetTickCount() - start, length);
+					cancel = showStatus("recordwavprogress2", (int)starttrack, (int)endtrack, now * 100.0 / length, now - done, fileName, null) != 0;
+					done = now;
+				}
+				stop();
+				err = mciSend("stop nmdrec");
+				if (err == 0 && !cancel)
+				{
+					err = mciSend("save nmdrec \"" + fileName + ".wav\"");
+				}
+			}
+			if (err != 0)
+			{
+				ushort* text = stackalloc ushort[256];
+				Module.mciGetErrorStringW(err, text, 256u);
+				showStatus(new string((char*)text), (int)err, 0, 0.0, 0.0, fileName, null);
+			}
+			mciSend("close nmdrec");
+			if (err == 0 && !cancel && saveAsMP3)
+			{
+				return createmp3(lamePath, fileName, vbr, bitrate, maxbit, stereomode, regSampleRate, regReSampleRate, regPsyModel, regEmphasis, regOriginal, regVBRquality, regNoResorvoir, regQual);
+			}
+			return (int)err;
+		}
 	}
 }
