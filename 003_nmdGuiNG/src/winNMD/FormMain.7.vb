@@ -392,7 +392,7 @@ ende1:
         Private Sub addTag(ByVal fileName As String, ByVal trackName As String, ByVal trackArtist As String, ByVal album As String, ByVal trackN As Integer)
             Dim comment As String
             ' Append mode puts the tag at the end of the MP3, where ID3v1 readers look for it.
-            Dim writer As New StreamWriter(fileName & ".mp3", True)
+            Dim writer As New StreamWriter(fileName & ".mp3", True, Encoding.GetEncoding(1252))
             Dim ch As Char
             Dim tagText As String = "TAG     "
             writer.Write(tagText.ToCharArray(0, 3))
