@@ -20,10 +20,14 @@ namespace MDaccess
 		/// </summary>
 		unsafe int recordMCI(string lamePath, string fileName, string regRecString, bool saveAsMP3, uint starttrack, uint endtrack, bool vbr, int bitrate, int maxbit, int stereomode, int regSampleRate, int regReSampleRate, int regPsyModel, bool regEmphasis, bool regOriginal, int regVBRquality, bool regNoResorvoir, int regQual, bool useDirectXrecording, int dx9soundcard)
 		{
-			int length = 0;
+			int songLength = 0;
 			for (uint track = starttrack; track <= endtrack; track++)
 			{
-				length += getTrackLength((int)track);
+				songLength += getTrackLength((int)track);
+			}
+			if (showStatus("recordwavstart", (int)starttrack, (int)endtrack, 0.0, songLength, fileName, null) != 0)
+			{
+				return 0;
 			}
 			bool cancel = false;
 			uint err = mciSend("open new type waveaudio alias nmdrec");
@@ -33,24 +37,25 @@ namespace MDaccess
 			}
 			if (err == 0)
 			{
+				stop();
 				go((int)starttrack);
 				err = mciSend("record nmdrec");
 			}
 			if (err == 0)
 			{
 				play();
-				int start = (int)Module.GetTickCount();
-				int done = 0;
-				cancel = showStatus("recordwavprogress1", (int)starttrack, (int)endtrack, 0.0, 0.0, fileName, null) != 0;
-				while (!cancel && done < length)
+				int started = getCurrentTimeTick();
+				int reported = 0;
+				while (!cancel && reported < songLength)
 				{
-					Thread.Sleep(Math.Min(500, length - done));
-					int now = Math.Min((int)Module.GetTickCount() - start, length);
-					cancel = showStatus("recordwavprogress2", (int)starttrack, (int)endtrack, now * 100.0 / length, now - done, fileName, null) != 0;
-					done = now;
+					Thread.Sleep(Math.Min(250, songLength - reported));
+					int done = Math.Min(songLength, getCurrentTimeTick() - started);
+					cancel = showStatus("recordwavprogress1", getCurrentTrack(), (int)endtrack, 100.0 * done / songLength, done - reported, fileName, null) != 0;
+					reported = done;
 				}
 				stop();
 				err = mciSend("stop nmdrec");
+				showStatus("recordwavprogress2", (int)starttrack, (int)endtrack, 100.0 * reported / songLength, 0.0, fileName, null);
 				if (err == 0 && !cancel)
 				{
 					err = mciSend("save nmdrec \"" + fileName + ".wav\"");
