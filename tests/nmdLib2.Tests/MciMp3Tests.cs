@@ -2,26 +2,35 @@ using System;
 using System.Collections.Generic;
 using System.Diagnostics;
 using System.IO;
+using System.Linq;
 using ClassLibraryMDevents.myTools;
 using MDaccess;
 using Xunit;
 
-[Collection("TMD events")]
+[Collection("NetMD deck")]
 public class MciMp3Tests : IDisposable, MainFormMessageInterface
 {
 	const string Format16Stereo = "bitspersample 16 channels 2 samplespersec 44100 bytespersec 176400 alignment 4";
 	readonly string dir = Path.Combine(Path.GetTempPath(), "mcimp3-" + Guid.NewGuid().ToString("N"));
 	readonly List<MDevent> events = new List<MDevent>();
-	readonly TMD md = new TMD();
+	readonly TMD md = TMD.Instance;
 
 	public MciMp3Tests()
 	{
 		Directory.CreateDirectory(dir);
+		string disc = Path.Combine(dir, "disc.txt");
+		File.WriteAllText(disc, "disc\t175200000\t-\tShort\t\ntrack\tSP\t1500\t-\tOne\t\ntrack\tSP\t1000\t-\tTwo\t\n");
+		Environment.SetEnvironmentVariable("NETMD_DISC", disc);
+		md.initNetMD();
 		singleton.messageListener1 = this;
 		singleton.messageListener2 = this;
 	}
 
-	public void Dispose() => Directory.Delete(dir, true);
+	public void Dispose()
+	{
+		md.closeNetMD();
+		Directory.Delete(dir, true);
+	}
 
 	public void ShowMDprogress(object sender, MDevent e) { lock (events) events.Add(e); }
 	public void setT1(object sender, MDevent e) { }
@@ -54,7 +63,7 @@ public class MciMp3Tests : IDisposable, MainFormMessageInterface
 		Assert.Equal(16, BitConverter.ToInt16(wav, 34));
 		int ms = (int)(BitConverter.ToInt32(wav, 40) / 176.4);
 		Assert.InRange(ms, length, length + 400);
-		Assert.Contains(events, e => e.mdStatus == "recordwavprogress2" && e.d2 > 0);
+		Assert.Equal(length, events.Distinct().Where(e => e.mdStatus == "recordwavprogress1").Sum(e => e.d2));
 	}
 
 	[Fact]
