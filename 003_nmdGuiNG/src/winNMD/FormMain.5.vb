@@ -42,7 +42,7 @@ Namespace winNMD
                     Dim i As Integer = 1
                     For Each fn In OpenFileDialogOMG.FileNames
                         StatusBar1.Text = myResource.GetString("checkout2") + " " + CStr(i) + "/" + CStr(OpenFileDialogOMG.FileNames.Length)
-                        md.transferOMG(fn, mode)
+                        md.transferOMGs(New String() {fn}, mode)
                         i += 1
                     Next fn
                 Finally
