@@ -498,7 +498,7 @@ namespace MDaccess
 		}
 		public string transferOMGs(string[] filename, int codec13SP_16LP)
 		{
-			return null;
+			return checkOut(filename, codec13SP_16LP);
 		}
 		/// <summary>
 		/// The running total starts at 2 seconds rather than 0, and the digit sum starts empty, so
