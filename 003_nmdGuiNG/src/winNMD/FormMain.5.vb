@@ -600,7 +600,7 @@ Namespace winNMD
                         r = 0
                         For i = 0 To ListViewSongs.Items.Count - 1
                             If ListViewSongs.Items(i).Selected Then
-                                myStr = MyArray(i Mod (1 + UBound(MyArray))).Trim
+                                myStr = MyArray(r Mod (1 + UBound(MyArray))).Trim
                                 If ComboBoxMultiByte.SelectedIndex = 1 Then md.setTrackNameDB(i + 1, getJis(myStr)) Else md.setTrackName(i + 1, getJisSingleByte(myStr))
                                 r += 1
                                 StatusBar1.Text = myResource.GetString("rename") + " " + CStr(i + 1) + "..."
