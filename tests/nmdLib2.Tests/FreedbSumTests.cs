@@ -1,6 +1,7 @@
 using MDaccess;
 using Xunit;
 
+[Collection("NetMD deck")]
 public class FreedbSumTests
 {
 	[Fact]
