@@ -1,13 +1,12 @@
 // Stand-in for the XPBurn CD writer: the disc in the drive is a folder that XPBURN_DISC_DIR names
 // (default: XPBurnDisc in the user's temp folder). Each added WAV is checked and copied at once to
 // a staging folder; RecordAudioDisc writes the staged tracks in the order they were added as
-// Track01.wav, Track02.wav, ... onto a blank disc, in the background while IsBurning is true;
+// Track01.wav, Track02.wav, ... onto a blank disc, and IsBurning is true while it writes;
 // Erase empties the disc.
 using System;
 using System.Collections.Generic;
 using System.IO;
 using System.Text;
-using System.Threading;
 
 namespace XPBurn
 {
@@ -45,7 +44,6 @@ namespace XPBurn
 		// The flags of Erase and RecordAudioDisc are drive options that a folder has no use for.
 		public void Erase(EraseKind kind, bool flag)
 		{
-			if (burning) throw new InvalidOperationException("The drive is writing a disc.");
 			var disc = new DirectoryInfo(DiscDir);
 			if (!disc.Exists) return;
 			foreach (var f in disc.GetFiles()) f.Delete();
@@ -74,28 +72,20 @@ namespace XPBurn
 
 		public void RecordAudioDisc(bool flag1, bool flag2, bool flag3)
 		{
-			if (burning) throw new InvalidOperationException("The drive is writing a disc.");
 			if (staged.Count == 0) throw new InvalidOperationException("No tracks have been added.");
 			string disc = DiscDir;
 			if (Directory.Exists(disc) && Directory.GetFileSystemEntries(disc).Length > 0)
 				throw new IOException("The disc in the drive is not blank.");
 			Directory.CreateDirectory(disc);
-			var tracks = staged.ToArray();
 			cancel = false;
 			burning = true;
-			new Thread(() =>
+			try
 			{
-				try
-				{
-					for (int i = 0; i < tracks.Length && !cancel; i++)
-						File.Copy(tracks[i], Path.Combine(disc, "Track" + (i + 1).ToString("D2") + ".wav"));
-				}
-				finally
-				{
-					Discard();
-					burning = false;
-				}
-			}) { IsBackground = true }.Start();
+				for (int i = 0; i < staged.Count && !cancel; i++)
+					File.Copy(staged[i], Path.Combine(disc, "Track" + (i + 1).ToString("D2") + ".wav"));
+			}
+			finally { burning = false; }
+			Discard();
 		}
 
 		void Discard()
