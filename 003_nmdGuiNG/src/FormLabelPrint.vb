@@ -98,7 +98,7 @@ Public Class FormLabelPrint
             mdsongs = ""
         End If
 
-        ' The text boxes receive a copy of the text. Drawing reads mdtitle and mdsongs.
+        ' The text boxes receive a copy of the text, which the user may edit. Drawing reads the boxes.
         TextBox1.Text = mdtitle
         TextBox2.Text = mdsongs
 
@@ -204,10 +204,10 @@ Public Class FormLabelPrint
     End Sub
 
     Private Sub drawTitle(ByVal r As RectangleF, ByVal g As Graphics)
-        ' Only measures, and never draws: it shrinks the font in 0.1 pt steps until the text fits,
-        ' or the size reaches 2, then stores the measured height in titleHeight. And binds tighter
-        ' than Or, so the 2 pt floor ends the loop even when the text still overflows.
-        Dim title As String = mdtitle
+        ' Shrinks the font in 0.1 pt steps until the text fits, or the size reaches 2, then draws
+        ' it and stores the measured height in titleHeight. And binds tighter than Or, so the 2 pt
+        ' floor ends the loop even when the text still overflows.
+        Dim title As String = TextBox1.Text
         If title Is Nothing Then
             Exit Sub
         End If
@@ -218,6 +218,7 @@ Public Class FormLabelPrint
             Dim lines1 As Integer
             Dim sizef As SizeF = g.MeasureString(title, fontToUse, New SizeF(r.Width, r.Height), stringFormatTitle, chars1, lines1)
             If sizef.Width < r.Width And sizef.Height < r.Height And chars1 >= title.Length Or fontToUse.Size <= 2 Then
+                g.DrawString(title, fontToUse, titleBrush, r, stringFormatTitle)
                 titleHeight = sizef.Height
                 Exit Sub
             End If
@@ -227,7 +228,7 @@ Public Class FormLabelPrint
 
     ' Draw string to fit with given rectangle
     Private Sub drawSongList(ByVal r As RectangleF, ByVal g As Graphics)
-        Dim songs As String = mdsongs
+        Dim songs As String = TextBox2.Text
         If songs Is Nothing Then
             Exit Sub
         End If
@@ -321,7 +322,7 @@ Public Class FormLabelPrint
     End Sub
 
     ''' <summary>
-    ''' Handler for the placement guide page. It prints only the title measurement and the song list
+    ''' Handler for the placement guide page. It prints the title and the song list
     ''' text, with no disc picture.
     ''' </summary>
     Private Sub printMDlabel1(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
@@ -347,7 +348,7 @@ Public Class FormLabelPrint
 
         r2 = New RectangleF(r.Left, r.Top + heightTitle - rTitle.Height + titleHeight, r.Width, r.Height - heightTitle + rTitle.Height - titleHeight)
 
-        Dim songs As String = mdsongs
+        Dim songs As String = TextBox2.Text
         If songs Is Nothing Then
             Exit Sub
         End If
