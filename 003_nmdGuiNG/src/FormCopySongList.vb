@@ -28,12 +28,12 @@ Partial Public Class FormCopySongList
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' CheckBox6title is not set here, so the name column keeps its current state.
         Me.CheckBox0ColumnTitles.Checked = True
         Me.CheckBox1discTitle.Checked = True
         Me.CheckBox3nr.Checked = True
         Me.CheckBox4size.Checked = True
         Me.CheckBox5time.Checked = True
+        Me.CheckBox6title.Checked = True
         Me.CheckBox7mode.Checked = True
         Me.CheckBox8tp.Checked = True
     End Sub
