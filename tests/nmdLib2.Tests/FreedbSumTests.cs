@@ -1,6 +1,9 @@
 using MDaccess;
 using Xunit;
 
+// The tests share one deck (TMD.Instance) and its disc file: they run one at a time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 public class FreedbSumTests
 {
 	[Fact]
