@@ -48,12 +48,12 @@ namespace NetMD
 
 		public Deck(string discFile) { DiscFile = discFile; }
 
-		/// <summary>Switches the deck on; a disc file written since the deck last saw it is (re)inserted.</summary>
+		/// <summary>Switches the deck on; a disc file written since the deck last saw it is (re)inserted, a missing one is no disc.</summary>
 		public void Connect()
 		{
 			On = true;
-			if (File.Exists(DiscFile) && File.GetLastWriteTimeUtc(DiscFile) != seen)
-				Load();
+			if (!File.Exists(DiscFile)) HasDisc = false;
+			else if (File.GetLastWriteTimeUtc(DiscFile) != seen) Load();
 			Check();
 		}
 

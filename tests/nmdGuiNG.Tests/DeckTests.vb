@@ -7,7 +7,6 @@ Imports System.Threading
 ''' The deck jobs through the main window's own handlers, behind the licence check: the window is
 ''' built but not shown, and its own timer tick connects to a temp copy of the example disc.
 ''' </summary>
-<Collection("NetMD deck")>
 Public Class DeckTests
     Implements IDisposable
 
@@ -28,7 +27,7 @@ Public Class DeckTests
         Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software").Close()
         fm = New winNMD.FormMain()
         Dim h As IntPtr = fm.Handle
-        list = Find(Of ListView)("ListViewSongs")
+        list = fm.ListViewSongs
         h = list.Handle
         ' Another test run on this machine would count as a second instance of the program.
         GetType(winNMD.FormMain).GetField("errorCounter", Any).SetValue(fm, 0)
@@ -38,16 +37,6 @@ Public Class DeckTests
         fm.Dispose()
         Directory.Delete(folder, True)
     End Sub
-
-    Private Function Find(Of T As Control)(name As String) As T
-        Return CType(fm.Controls.Find(name, True)(0), T)
-    End Function
-
-    Private Function Member(Of T)(name As String) As T
-        Dim p As PropertyInfo = GetType(winNMD.FormMain).GetProperty(name, Any)
-        If p IsNot Nothing Then Return CType(p.GetValue(fm), T)
-        Return CType(GetType(winNMD.FormMain).GetField(name, Any).GetValue(fm), T)
-    End Function
 
     Private Sub Run(handler As String, Optional sender As Object = Nothing, Optional e As EventArgs = Nothing)
         GetType(winNMD.FormMain).GetMethod(handler, Any).Invoke(fm, {sender, If(e, EventArgs.Empty)})
@@ -59,7 +48,7 @@ Public Class DeckTests
 
     Private Sub Connect()
         Tick()
-        Assert.True(Find(Of Button)("ButtonPlay").Enabled)
+        Assert.True(fm.ButtonPlay.Enabled)
     End Sub
 
     Private Shared Function Res(key As String) As String
@@ -126,17 +115,17 @@ Public Class DeckTests
         Assert.Equal({"1", "*", "428", "0:12", "Morning Walk", "SP, 292", ""}, list.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray())
         Assert.Equal({"Evening Rain", "LP2, 132"}, {list.Items(2).SubItems(4).Text, list.Items(2).SubItems(5).Text})
         Assert.Equal({"LP4, 66", "MONO, 146", "§"}, {list.Items(3).SubItems(5).Text, list.Items(4).SubItems(5).Text, list.Items(5).SubItems(6).Text})
-        Assert.Equal("Stand-in Demo", Find(Of TextBox)("TextBoxDiscName").Text)
-        Assert.StartsWith("6 " & Res("tracks") & ", 165 " & Res("mbfree") & ", 167 " & Res("status") & " ", Find(Of StatusBar)("StatusBar1").Text)
-        Assert.Equal("", Find(Of Label)("LabelProtected").Text)
+        Assert.Equal("Stand-in Demo", fm.TextBoxDiscName.Text)
+        Assert.StartsWith("6 " & Res("tracks") & ", 165 " & Res("mbfree") & ", 167 " & Res("status") & " ", fm.StatusBar1.Text)
+        Assert.Equal("", fm.LabelProtected.Text)
     End Sub
 
     <Fact>
     Public Sub WriteProtectedDiscIsMarkedAndKeepsItsTracks()
         File.WriteAllText(disc, File.ReadAllText(disc).Replace("disc" & vbTab & "175200000" & vbTab & "-", "disc" & vbTab & "175200000" & vbTab & "W"))
         Connect()
-        Assert.Equal(Res("writeprotect"), Find(Of Label)("LabelProtected").Text)
-        Assert.EndsWith("(" & Res("writeprotect") & ")", Find(Of StatusBar)("StatusBar1").Text)
+        Assert.Equal(Res("writeprotect"), fm.LabelProtected.Text)
+        Assert.EndsWith("(" & Res("writeprotect") & ")", fm.StatusBar1.Text)
         Selected(0)
         RunAnswering("MenuItem12_Click", Press("OK"))
         Assert.Equal(6, fm.md.getTrackCount())
@@ -161,11 +150,11 @@ Public Class DeckTests
         Run("Button3_Click")
         Assert.Equal({0, 0}, {fm.md.getState(), fm.md.getCurrentTrackPosition()})
 
-        Run("MyMenuItem_Click", Member(Of MenuItem)("MenuItemGo").MenuItems(2))
+        Run("MyMenuItem_Click", fm.MenuItemGo.MenuItems(2))
         Assert.Equal({3, 1}, {fm.md.getCurrentTrack(), fm.md.getState()})
         Tick()
         Assert.Equal("*", list.Items(2).SubItems(1).Text)
-        Assert.True(Member(Of MenuItem)("MenuItemGo").MenuItems(2).Checked)
+        Assert.True(fm.MenuItemGo.MenuItems(2).Checked)
     End Sub
 
     <Fact>
@@ -173,17 +162,17 @@ Public Class DeckTests
         Connect()
         Run("MenuItem20_Click")
         Tick()
-        Assert.Equal(Res("disceject"), Find(Of StatusBar)("StatusBar1").Text)
-        Assert.False(Find(Of Button)("ButtonPlay").Enabled)
+        Assert.Equal(Res("disceject"), fm.StatusBar1.Text)
+        Assert.False(fm.ButtonPlay.Enabled)
         Tick()
-        Assert.Equal(Res("nodisc"), Find(Of StatusBar)("StatusBar1").Text)
+        Assert.Equal(Res("nodisc"), fm.StatusBar1.Text)
         File.SetLastWriteTimeUtc(disc, DateTime.UtcNow.AddSeconds(5))
         Connect()
         Assert.Equal(6, list.Items.Count)
 
         Run("MenuItemPoweroff_Click")
         Tick()
-        Assert.False(Find(Of Button)("ButtonPlay").Enabled)
+        Assert.False(fm.ButtonPlay.Enabled)
         Assert.Empty(list.Items)
         Connect()
     End Sub
@@ -193,7 +182,7 @@ Public Class DeckTests
         Run("ListViewSongs_DoubleClick")
         ' The editor box acts only while it is visible, and the main window stays hidden behind the
         ' licence check: the box is shown in a window of the test's own.
-        Dim box As TextBox = Member(Of TextBox)("trackEdit")
+        Dim box As TextBox = fm.trackEdit
         Using host As New Form
             host.Controls.Add(box)
             host.Show()
@@ -206,14 +195,14 @@ Public Class DeckTests
     <Fact>
     Public Sub RenamesDiscAndTracksInBothModes()
         Connect()
-        Dim title As TextBox = Find(Of TextBox)("TextBoxDiscName")
+        Dim title As TextBox = fm.TextBoxDiscName
         title.Text = "My Disc"
         Run("TextBoxDiscName_KeyDown", title, New KeyEventArgs(Keys.Enter))
         Assert.Equal("My Disc", title.Text)
         RenameInPlace(0, "Walk")
         Assert.Equal("Walk", DeckNames()(0))
 
-        Find(Of ComboBox)("ComboBoxMultiByte").SelectedIndex = 1
+        fm.ComboBoxMultiByte.SelectedIndex = 1
         Assert.Equal({"", "タナカ　タロウ"}, Names().Take(2).ToArray())
         title.Text = "ﾃﾞｨｽｸ 1"
         Run("TextBoxDiscName_KeyDown", title, New KeyEventArgs(Keys.Enter))
@@ -288,7 +277,7 @@ Public Class DeckTests
         Assert.True(File.Exists(omg))
 
         RunAnswering("MenuItem11_Click", Open(omg), Sub(f)
-                                                         CType(f.Controls.Find("RadioButtonSP", True)(0), RadioButton).Checked = True
+                                                         CType(f, FormCheckoutMode).RadioButtonSP.Checked = True
                                                          Press("OK")(f)
                                                      End Sub)
         Assert.Equal(7, list.Items.Count)

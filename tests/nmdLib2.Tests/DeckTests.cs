@@ -5,7 +5,6 @@ using System.Threading;
 using MDaccess;
 using Xunit;
 
-[Collection("NetMD deck")]
 public class DeckTests : IDisposable
 {
 	static readonly Encoding ansi = Encoding.GetEncoding(1252), sjis = Encoding.GetEncoding(932);
