@@ -86,7 +86,8 @@ Public Class FormReg
         Me.Close()
     End Sub
     Protected Overrides Sub OnClosing(ByVal e As System.ComponentModel.CancelEventArgs)
-        If Me.ButtonTest.Enabled = False Then
+        If Me.ButtonTest.Enabled = False And Not running Then
+            running = True
             Application.Exit()
         End If
     End Sub
@@ -145,7 +146,7 @@ Public Class FormReg
         Dim RootPath As String = Mid(Application.ExecutablePath, 1, InStr(Application.ExecutablePath, "\"))
 
         ' Create a string to hold the volume name.
-        Dim VolumeName As String
+        Dim VolumeName As String = ""
         Dim VolumeNameSize As Integer
         Dim SerialNum As Long
 
@@ -154,7 +155,7 @@ Public Class FormReg
         Dim FileSystemFlags As Integer
 
         ' Create a string to hold the name of the file system.
-        Dim FileSystemName As String
+        Dim FileSystemName As String = ""
         Dim FileSystemNameSize As Integer
 
         ' Call the function.

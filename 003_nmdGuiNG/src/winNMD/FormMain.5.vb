@@ -480,12 +480,12 @@ Namespace winNMD
         End Sub
 
         Public Function MenuItem16__Click() As String
-            Dim Name As String
+            Dim Name As String = ""
             Dim NameSize As Long
             Dim Serial As Long
             Dim MaxLen As Long
             Dim Flags As Long
-            Dim FileSys As String
+            Dim FileSys As String = ""
             Dim FileSysSize As Long
             Dim RootPath As String
 
@@ -529,6 +529,7 @@ Namespace winNMD
                     form.myWeb.Width = form.TextBoxURL.Width
                     form.Timer1.Enabled = True
                     form.ShowDialog()
+                    If Not form.ButtonTest.Enabled Then Application.Exit()
                 Else
                     stage = 1
                 End If
