@@ -58,7 +58,7 @@ Public Class FormLabelPrint
     Private Function getTime(ByVal p As Integer) As String
         ' p is in milliseconds. For 65000 this gives 65 s, shown as "1:05".
         Dim sec As Double = p / 1000
-        Return Math.Floor(sec / 60).ToString() & ":" & get00(Math.Round(sec Mod 60, 0))
+        Return Math.Floor(sec / 60).ToString() & ":" & get00(Math.Floor(sec Mod 60))
     End Function
 
     Public Function getSongLength(ByVal i As Integer) As String

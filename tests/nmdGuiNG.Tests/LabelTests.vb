@@ -17,7 +17,7 @@ Public Class LabelTests
     Public Sub New()
         File.WriteAllText(disc, "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Summer Mix" & vbTab & vbLf &
             "track" & vbTab & "SP" & vbTab & "65000" & vbTab & "-" & vbTab & "Morning Walk" & vbTab & vbLf &
-            "track" & vbTab & "LP2" & vbTab & "130000" & vbTab & "-" & vbTab & "Evening Rain" & vbTab & vbLf &
+            "track" & vbTab & "LP2" & vbTab & "119600" & vbTab & "-" & vbTab & "Evening Rain" & vbTab & vbLf &
             "track" & vbTab & "SP" & vbTab & "8000" & vbTab & "P" & vbTab & "Coda" & vbTab & vbLf)
         Environment.SetEnvironmentVariable("NETMD_DISC", disc)
         MDaccess.TMD.Instance.initNetMD()
@@ -36,11 +36,11 @@ Public Class LabelTests
             Sub(f)
                 Press(f, f.ToolBarButtonReload)
                 Assert.Equal("Summer Mix", f.TextBox1.Text)
-                Assert.Equal("1. Morning Walk (1:05), 2. Evening Rain (2:10), 3. Coda (0:08)", f.TextBox2.Text)
+                Assert.Equal("1. Morning Walk (1:05), 2. Evening Rain (1:59), 3. Coda (0:08)", f.TextBox2.Text)
 
                 f.CheckBoxFlow.Checked = False
                 Press(f, f.ToolBarButtonReload)
-                Assert.Equal("1. Morning Walk (1:05)" & vbCrLf & "2. Evening Rain (2:10)" & vbCrLf & "3. Coda (0:08)", f.TextBox2.Text)
+                Assert.Equal("1. Morning Walk (1:05)" & vbCrLf & "2. Evening Rain (1:59)" & vbCrLf & "3. Coda (0:08)", f.TextBox2.Text)
 
                 f.CheckBoxInclNumber.Checked = False
                 f.CheckBoxInclTime.Checked = False
@@ -93,11 +93,11 @@ Public Class LabelTests
 
                 Dim borders As String = Printed(Sub() f.ButtonPrintBorders.PerformClick())
                 Assert.Contains("1. Morning Walk (1:05)", borders)
-                Assert.Contains("2. Evening Rain (2:10)", borders)
+                Assert.Contains("2. Evening Rain (1:59)", borders)
                 Assert.Contains("3. Coda (live) (0:08)", borders)
 
                 Dim label As String = Squeezed(Printed(Sub() f.ButtonPrintLabel.PerformClick()))
-                Assert.Contains(Squeezed("1. Morning Walk (1:05) 2. Evening Rain (2:10) 3. Coda (live) (0:08)"), label)
+                Assert.Contains(Squeezed("1. Morning Walk (1:05) 2. Evening Rain (1:59) 3. Coda (live) (0:08)"), label)
             End Sub)
     End Sub
 
@@ -108,7 +108,7 @@ Public Class LabelTests
         Dim f As FormCopySongList = Application.OpenForms.OfType(Of FormCopySongList)().Single()
         Assert.True(f.Visible)
         Assert.Equal("1" & vbTab & "1:05" & vbTab & "Morning Walk" & vbCrLf &
-                     "2" & vbTab & "2:10" & vbTab & "Evening Rain" & vbCrLf &
+                     "2" & vbTab & "1:59" & vbTab & "Evening Rain" & vbCrLf &
                      "3" & vbTab & "0:08" & vbTab & "Coda" & vbCrLf, f.TextBoxCopy.Text)
 
         f.CheckBox6title.Checked = False
@@ -116,7 +116,7 @@ Public Class LabelTests
         Dim all As String() = {
             "Disc" & vbTab & "Number" & vbTab & "Filesize" & vbTab & "Time" & vbTab & "Name" & vbTab & "Mode" & vbTab & "TrackProtection",
             "Summer Mix" & vbTab & "1" & vbTab & "2317" & vbTab & "1:05" & vbTab & "Morning Walk" & vbTab & "SP, 292" & vbTab,
-            "Summer Mix" & vbTab & "2" & vbTab & "2095" & vbTab & "2:10" & vbTab & "Evening Rain" & vbTab & "LP2, 132" & vbTab,
+            "Summer Mix" & vbTab & "2" & vbTab & "1927" & vbTab & "1:59" & vbTab & "Evening Rain" & vbTab & "LP2, 132" & vbTab,
             "Summer Mix" & vbTab & "3" & vbTab & "285" & vbTab & "0:08" & vbTab & "Coda" & vbTab & "SP, 292" & vbTab & "§", ""}
         Assert.Equal(String.Join(vbCrLf, all), f.TextBoxCopy.Text)
 
@@ -134,7 +134,7 @@ Public Class LabelTests
         f.Button2.PerformClick()
         Dim preset As String = "Number" & vbTab & "Time" & vbTab & "Name" & vbCrLf &
             "1" & vbTab & "1:05" & vbTab & "Morning Walk" & vbCrLf &
-            "2" & vbTab & "2:10" & vbTab & "Evening Rain" & vbCrLf &
+            "2" & vbTab & "1:59" & vbTab & "Evening Rain" & vbCrLf &
             "3" & vbTab & "0:08" & vbTab & "Coda" & vbCrLf
         Assert.Equal(preset, f.TextBoxCopy.Text)
 
