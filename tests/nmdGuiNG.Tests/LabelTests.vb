@@ -12,6 +12,7 @@ Public Class LabelTests
     Implements IDisposable
 
     Private ReadOnly disc As String = Path.GetTempFileName()
+    Private ReadOnly deckBefore As String = Environment.GetEnvironmentVariable("NETMD_DISC")
     Private ReadOnly main As FormMain
 
     Public Sub New()
@@ -21,6 +22,7 @@ Public Class LabelTests
             "track" & vbTab & "SP" & vbTab & "8000" & vbTab & "P" & vbTab & "Coda" & vbTab & vbLf)
         Environment.SetEnvironmentVariable("NETMD_DISC", disc)
         MDaccess.TMD.Instance.initNetMD()
+        ' The program's entry assembly holds its texts; under the test runner that is not this one.
         FormMain.myResource = New Resources.ResourceManager("nmdGuiNG.ResourceLanguages", GetType(FormMain).Assembly)
         main = New FormMain()
     End Sub
@@ -28,6 +30,7 @@ Public Class LabelTests
     Public Sub Dispose() Implements IDisposable.Dispose
         main.Dispose()
         File.Delete(disc)
+        Environment.SetEnvironmentVariable("NETMD_DISC", deckBefore)
     End Sub
 
     <Fact>
