@@ -21,7 +21,7 @@ Public Class DeckTests
 
     Public Sub New()
         Directory.CreateDirectory(folder)
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "example-disc.txt"), disc)
+        File.Copy(Path.Combine(Path.GetDirectoryName(GetType(DeckTests).Assembly.Location), "example-disc.txt"), disc)
         Environment.SetEnvironmentVariable("NETMD_DISC", disc)
         ' Windows always has this key; Mono's registry starts empty.
         Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software").Close()
