@@ -11,6 +11,13 @@ Public Class Mp3Tests
 
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "mp3test" & Guid.NewGuid().ToString("N"))
     Private ReadOnly fm As winNMD.FormMain
+    Private ReadOnly oldDisc As String = Environment.GetEnvironmentVariable("NETMD_DISC")
+
+    Shared Sub New()
+        ' The runner is the entry assembly here, so the program's resource managers (FormProgress's
+        ' too) look there first and find the strings in the program through this.
+        AddHandler AppDomain.CurrentDomain.ResourceResolve, Function(s, e) GetType(winNMD.FormMain).Assembly
+    End Sub
 
     Public Sub New()
         Directory.CreateDirectory(folder)
@@ -29,6 +36,7 @@ Public Class Mp3Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         fm.Dispose()
+        Environment.SetEnvironmentVariable("NETMD_DISC", oldDisc)
         Directory.Delete(folder, True)
     End Sub
 
