@@ -3,26 +3,33 @@ Imports System.Linq
 Imports System.Threading
 
 ''' <summary>
-''' Records tracks of the example disc through the main window's own record handler, behind the
-''' licence check: the window is built but not shown, and the disc is listed by its own code.
+''' Records tracks through the main window's own record handler with the DirectX button, behind
+''' the licence check (the window is built, not shown), from a short disc of its own.
 ''' </summary>
 Public Class RecordTests
     Implements IDisposable
 
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "rectest" & Guid.NewGuid().ToString("N"))
     Private ReadOnly fm As winNMD.FormMain
-    Private ReadOnly progress As FormProgress
+    Private ReadOnly oldDisc As String = Environment.GetEnvironmentVariable("NETMD_DISC")
+    Private progress As FormProgress
+
+    Shared Sub New()
+        ' The runner is the entry assembly here: the program's resource managers find its strings
+        ' through this.
+        AddHandler AppDomain.CurrentDomain.ResourceResolve, Function(s, e) GetType(winNMD.FormMain).Assembly
+    End Sub
 
     Public Sub New()
         Directory.CreateDirectory(folder)
         Dim disc As String = Path.Combine(folder, "disc.txt")
-        File.Copy(Path.Combine(Path.GetDirectoryName(GetType(RecordTests).Assembly.Location), "example-disc.txt"), disc)
+        Dim text As String = "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Short Disc" & vbTab & vbLf
+        For Each t As String In {"3000 One", "1500 Two", "1000 Three", "1200 Four", "1000 Five"}
+            text &= "track" & vbTab & "SP" & vbTab & t.Split(" "c)(0) & vbTab & "-" & vbTab & t.Split(" "c)(1) & vbTab & vbLf
+        Next
+        File.WriteAllText(disc, text)
         Environment.SetEnvironmentVariable("NETMD_DISC", disc)
-        ' The windows find their language strings in the entry assembly, which a test run lacks.
-        winNMD.FormMain.myResource = New Resources.ResourceManager("nmdGuiNG.ResourceLanguages", GetType(winNMD.FormMain).Assembly)
         fm = New winNMD.FormMain()
-        progress = CType(GetType(winNMD.FormMain).GetField("progress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(fm), FormProgress)
-        progress.myResource = winNMD.FormMain.myResource
         ' Keeps the main window's timer from reloading the list under the test.
         fm.readingInThread = True
         Dim handle As IntPtr = fm.Handle
@@ -32,6 +39,7 @@ Public Class RecordTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         fm.Dispose()
+        Environment.SetEnvironmentVariable("NETMD_DISC", oldDisc)
         Directory.Delete(folder, True)
     End Sub
 
@@ -50,7 +58,7 @@ Public Class RecordTests
 
     ''' <summary>
     ''' Selects the tracks, starts the record handler, presses the settings dialog's start button
-    ''' and leaves the recording running.
+    ''' on its tab and leaves the recording running.
     ''' </summary>
     Private Sub StartRecording(tracks As Integer(), oneFile As Boolean, Optional dontReRecord As Boolean = False)
         Dim list As ListView = Find(Of ListView)(fm, "ListViewSongs")
@@ -69,15 +77,12 @@ Public Class RecordTests
         Find(Of CheckBox)(dlg, "CheckBoxDontReRecord").Checked = dontReRecord
         Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = False
         Dim start As Button = Find(Of Button)(dlg, "ButtonRecStart")
-        Dim press As EventHandler = Sub(s, e)
-                                        If Not dlg.Visible Then Exit Sub
-                                        Find(Of TabControl)(dlg, "TabControl2").SelectedTab = CType(start.Parent, TabPage)
-                                        dlg.BeginInvoke(New MethodInvoker(AddressOf start.PerformClick))
-                                    End Sub
+        Find(Of TabControl)(dlg, "TabControl2").SelectedTab = CType(start.Parent, TabPage)
+        Dim press As EventHandler = Sub(s, e) If dlg.Visible Then dlg.BeginInvoke(New MethodInvoker(AddressOf start.PerformClick))
         AddHandler dlg.VisibleChanged, press
         fm.MenuItemRecSelection_Click(Nothing, EventArgs.Empty)
         RemoveHandler dlg.VisibleChanged, press
-        Assert.True(progress.Visible)
+        progress = Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
     End Sub
 
     Private Sub WaitUntilDone(timeoutMs As Integer)
@@ -137,28 +142,27 @@ Public Class RecordTests
         Dim cue As String() = File.ReadAllLines(Path.Combine(folder, "04.cue"))
         Assert.Contains("FILE ""04.wav"" WAVE", cue)
         Assert.Equal({"  TRACK 1 AUDIO", "  TRACK 2 AUDIO"}, cue.Where(Function(l) l.StartsWith("  TRACK")).ToArray())
-        Dim l4 As Integer = Length(4)
-        Dim second As String = String.Format("{0:00}:{1:00}:{2:00}", l4 \ 60000, l4 \ 1000 Mod 60, Math.Floor((l4 Mod 1000) * 0.073))
-        Assert.Equal({"    INDEX 01 00:00:00", "    INDEX 01 " & second}, cue.Where(Function(l) l.StartsWith("    INDEX 01")).ToArray())
+        ' Track 4 is 1.2 s: the second track starts at 00:01 and 200 ms, written as 200 * 0.073.
+        Assert.Equal({"    INDEX 01 00:00:00", "    INDEX 01 00:01:14"}, cue.Where(Function(l) l.StartsWith("    INDEX 01")).ToArray())
     End Sub
 
     <Fact>
     Public Sub DontReRecordKeepsAnExistingWav()
         File.WriteAllText(Path.Combine(folder, "02.wav"), "kept")
-        StartRecording({2, 4}, False, True)
-        WaitUntilDone(Length(4) + 20000)
+        StartRecording({2, 3}, False, True)
+        WaitUntilDone(Length(3) + 20000)
         Assert.Equal("kept", File.ReadAllText(Path.Combine(folder, "02.wav")))
-        AssertWav(Path.Combine(folder, "04.wav"), Length(4))
+        AssertWav(Path.Combine(folder, "03.wav"), Length(3))
     End Sub
 
     <Fact>
     Public Sub CancelStopsTheRecordingAndRecordsNoFurtherTrack()
-        StartRecording({4, 5}, False)
+        StartRecording({1, 2}, False)
         Dim bar As ProgressBar = Find(Of ProgressBar)(progress, "ProgressBarMDstatus")
         Pump(Function() bar.Value > 0, 20000)
         Find(Of Button)(progress, "ButtonCancel").PerformClick()
         WaitUntilDone(20000)
-        Assert.InRange(AssertWav(Path.Combine(folder, "04.wav"), -1), 1.0, Length(4) - 2000.0)
-        Assert.False(File.Exists(Path.Combine(folder, "05.wav")))
+        Assert.InRange(AssertWav(Path.Combine(folder, "01.wav"), -1), 1.0, Length(1) - 1000.0)
+        Assert.False(File.Exists(Path.Combine(folder, "02.wav")))
     End Sub
 End Class
