@@ -13,16 +13,18 @@ Partial Public Class FormMain
     ''' BeginInvoke, so the caller does not wait and e.cancel is not yet set when it returns.
     ''' </summary>
     Public Sub ShowMDprogress(ByVal sender As Object, ByVal e As myTools.MDevent) Implements myTools.MainFormMessageInterface.ShowMDprogress
-        If Me.InvokeRequired Then
+        ' Marshalled through the progress window, which is shown while a job reports: under Mono the
+        ' main window's own handle is not yet made while FormReg's test recording runs.
+        If progress.InvokeRequired Then
             Dim d As myTools.ShowMDprogressHandler
             Dim args(1) As Object
             d = AddressOf ShowMDprogress
             args(0) = sender
             args(1) = e
             If e.mdStatus = "ENCPROGRESS" Then
-                Me.BeginInvoke(d, args)
+                progress.BeginInvoke(d, args)
             Else
-                Me.Invoke(d, args)
+                progress.Invoke(d, args)
             End If
             Exit Sub
         End If

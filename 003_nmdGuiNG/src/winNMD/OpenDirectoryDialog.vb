@@ -1,11 +1,10 @@
 Namespace winNMD
 Public Class OpenDirectoryDialog
-    Inherits System.Windows.Forms.Design.FolderNameEditor
     ''' <summary>
-    ''' FolderBrowser is nested as protected inside FolderNameEditor, so this class inherits the
-    ''' editor only to reach it.
+    ''' Mono's FolderNameEditor.FolderBrowser cannot be shown, so the folder is chosen with the
+    ''' folder dialog of Windows Forms.
     ''' </summary>
-    Private folderDialog As System.Windows.Forms.Design.FolderNameEditor.FolderBrowser = New System.Windows.Forms.Design.FolderNameEditor.FolderBrowser
+    Private folderDialog As New System.Windows.Forms.FolderBrowserDialog
     ' Constructor
     Public Sub New()
         Initialize()
@@ -15,15 +14,12 @@ Public Class OpenDirectoryDialog
     ' @return DirectoryPath
     Public Function GetFolder() As String
         Dim result As System.Windows.Forms.DialogResult = folderDialog.ShowDialog()
-        Return folderDialog.DirectoryPath
+        Return folderDialog.SelectedPath
     End Function ' GetFolder
 
-    ' Protected function that performs dialog initialization. This should be called instead of calling InitializeDialog.
+    ' Protected function that performs dialog initialization: browsing begins at My Computer.
     Protected Sub Initialize()
-        ' The editor's own setup runs first; the start location is set afterwards, so browsing
-        ' begins at My Computer.
-        MyBase.InitializeDialog(folderDialog)
-        folderDialog.StartLocation = System.Windows.Forms.Design.FolderNameEditor.FolderBrowserFolder.MyComputer
+        folderDialog.RootFolder = Environment.SpecialFolder.MyComputer
     End Sub 'Initialize
 End Class ' OpenDirectoryDialog
 End Namespace
