@@ -85,12 +85,15 @@ Public Class RecordTests
         progress = Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
     End Sub
 
-    Private Sub WaitUntilDone(timeoutMs As Integer)
+    ''' <summary>Waits for the progress window's close button, closes it and returns its status lines.</summary>
+    Private Function WaitUntilDone(timeoutMs As Integer) As String()
         Dim cancel As Button = Find(Of Button)(progress, "ButtonCancel")
         Pump(Function() cancel.Enabled AndAlso cancel.Text = winNMD.FormMain.myResource.GetString("close"), timeoutMs)
+        Dim lines As String() = Find(Of ListBox)(progress, "ListBoxStatus1").Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray()
         cancel.PerformClick()
         Assert.False(progress.Visible)
-    End Sub
+        Return lines
+    End Function
 
     Private Function Length(ParamArray tracks As Integer()) As Integer
         Return tracks.Sum(Function(t) fm.md.getTrackLength(t))
@@ -125,10 +128,11 @@ Public Class RecordTests
     <Fact>
     Public Sub RecordsEachSelectedTrackToAWavCutToItsLength()
         StartRecording({2, 4}, False)
-        WaitUntilDone(Length(2, 4) + 20000)
+        Dim lines As String() = WaitUntilDone(Length(2, 4) + 20000)
         AssertWav(Path.Combine(folder, "02.wav"), Length(2))
         AssertWav(Path.Combine(folder, "04.wav"), Length(4))
         Assert.Empty(Directory.GetFiles(folder, "*.cue"))
+        Assert.Equal({"Track 2: 100%", "Recorded tracks 2 to 2 (100%)", "Track 4: 100%", "Recorded tracks 4 to 4 (100%)"}, lines.Where(Function(l) Not l.StartsWith("Recording") AndAlso l <> "---").ToArray())
     End Sub
 
     <Fact>
