@@ -3,6 +3,7 @@
 #include <stdio.h>
 #include <time.h>
 #include <unistd.h>
+#include <sys/statvfs.h>
 
 static struct timespec started;
 
@@ -25,9 +26,16 @@ int SetEndOfFile(int handle)
 
 int SetProcessWorkingSetSize(void *process, int min, int max) { return 1; }
 
-/* There is no volume serial here: the call fails as it does on Windows for a missing drive. */
+/* The serial of the file system that holds the root path ("/" when the path is empty, as a Linux
+   path has no drive letter), cut to Windows' 32 bits; fails like Windows for a missing path. */
 long long GetVolumeInformationA(const char *root, char *name, int nameSize, long long *serial,
-                          int maxComponent, int flags, char *fsName, int fsNameSize) { return 0; }
+                          int maxComponent, int flags, char *fsName, int fsNameSize)
+{
+    struct statvfs fs;
+    if (statvfs(root && *root ? root : "/", &fs) != 0) return 0;
+    if (serial) *serial = (unsigned int)fs.f_fsid;
+    return 1;
+}
 
 int ReleaseCapture(void) { return 1; }
 
