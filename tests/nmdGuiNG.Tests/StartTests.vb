@@ -17,6 +17,7 @@ Public Class StartTests
     Private ReadOnly catcher As New ExitCatcher()
     Private ReadOnly made As New List(Of Form)
     Private ReadOnly disc As String = Path.GetTempFileName()
+    Private ReadOnly deckBefore As String = Environment.GetEnvironmentVariable("NETMD_DISC")
 
     Private Class ExitCatcher
         Inherits Form
@@ -47,6 +48,7 @@ Public Class StartTests
         Next
         catcher.Dispose()
         SetKey(savedKey)
+        Environment.SetEnvironmentVariable("NETMD_DISC", deckBefore)
         File.Delete(disc)
     End Sub
 
