@@ -235,6 +235,7 @@ Public Class StartTests
         Dim fm As FormMain = NewMain()
         StartInTestMode(fm, AddressOf fm.Show)
         Dim height As Integer = fm.Height
+        Dim fore As Color = fm.ForeColor
         fm.ButtonMini.PerformClick()
         Assert.Equal(FormBorderStyle.None, fm.FormBorderStyle)
         Assert.Equal(fm.LabelInfo.Top + fm.LabelInfo.Height + 5, fm.Height)
@@ -245,6 +246,7 @@ Public Class StartTests
         fm.ButtonMini.PerformClick()
         Assert.Equal(FormBorderStyle.Sizable, fm.FormBorderStyle)
         Assert.Equal(height, fm.Height)
+        Assert.Equal(fore, fm.ForeColor)
         Assert.True(fm.StatusBar1.Visible And fm.TextBoxDiscName.Visible And fm.ShowInTaskbar)
         Assert.False(fm.LabelInfo.Visible Or fm.NotifyIcon1.Visible Or fm.MenuItemShowWindow.Visible)
         Assert.True(fm.Visible)

@@ -463,7 +463,7 @@ Partial Public Class FormMain
             MenuItemClose.Visible = False
             MenuItemTr3.Visible = False
             MenuItemShowWindow.Visible = False
-            Me.ForeColor = SystemColors.Control
+            Me.ForeColor = SystemColors.ControlText
             Me.FormBorderStyle = FormBorderStyle.Sizable
             StatusBar1.Visible = True
             ButtonFormat.Visible = True
