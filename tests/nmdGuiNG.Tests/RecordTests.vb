@@ -38,6 +38,8 @@ Public Class RecordTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' A hidden progress window would still answer a later Application.Exit with its message box.
+        If progress IsNot Nothing Then progress.Dispose()
         fm.Dispose()
         Environment.SetEnvironmentVariable("NETMD_DISC", oldDisc)
         Directory.Delete(folder, True)
