@@ -62,7 +62,7 @@ Public Class RecordTests
     ''' Selects the tracks, starts the record handler, presses the settings dialog's start button
     ''' on its tab and leaves the recording running.
     ''' </summary>
-    Private Sub StartRecording(tracks As Integer(), oneFile As Boolean, Optional dontReRecord As Boolean = False)
+    Private Sub StartRecording(tracks As Integer(), oneFile As Boolean, Optional dontReRecord As Boolean = False, Optional mci As Boolean = False)
         Dim list As ListView = Find(Of ListView)(fm, "ListViewSongs")
         ' A list shows a selection only once it has a window.
         Dim handle As IntPtr = list.Handle
@@ -70,7 +70,7 @@ Public Class RecordTests
             list.Items(t - 1).Selected = True
         Next
         Dim dlg As FormCopy = fm.copyDialog
-        Find(Of RadioButton)(dlg, "RadioButtonDirectX").Checked = True
+        Find(Of RadioButton)(dlg, If(mci, "RadioButtonMCI", "RadioButtonDirectX")).Checked = True
         Find(Of TabControl)(dlg, "TabControlOutputFormat").SelectedIndex = 0
         Find(Of TextBox)(dlg, "TextBoxFolder").Text = folder
         Find(Of TextBox)(dlg, "TextBoxFormat").Text = "%NN"
@@ -159,6 +159,18 @@ Public Class RecordTests
         WaitUntilDone(Length(3) + 20000)
         Assert.Equal("kept", File.ReadAllText(Path.Combine(folder, "02.wav")))
         AssertWav(Path.Combine(folder, "03.wav"), Length(3))
+    End Sub
+
+    <Fact>
+    Public Sub TheMciSettingsFollowTheChosenBitsAndRate()
+        Find(Of ComboBox)(fm.copyDialog, "ComboBoxRecBits").SelectedItem = "8 Bit Mono"
+        Find(Of ComboBox)(fm.copyDialog, "ComboBoxRecSampleRate").SelectedItem = "22050 Hz"
+        StartRecording({3}, False, mci:=True)
+        WaitUntilDone(Length(3) + 20000)
+        Dim file As String = Path.Combine(folder, "03.wav")
+        AssertWav(file, -1)
+        Dim b As Byte() = IO.File.ReadAllBytes(file)
+        Assert.Equal({1, 22050, 8}, {BitConverter.ToInt16(b, 22), BitConverter.ToInt32(b, 24), BitConverter.ToInt16(b, 34)})
     End Sub
 
     <Fact>
