@@ -1,8 +1,8 @@
 // Stand-in for the XPBurn CD writer: the disc in the drive is a folder that XPBURN_DISC_DIR names
 // (default: XPBurnDisc in the user's temp folder). Each added WAV is checked and copied at once to
-// a staging folder; RecordAudioDisc writes the staged tracks in the order they were added as
-// Track01.wav, Track02.wav, ... onto a blank disc, and IsBurning is true while it writes;
-// Erase empties the disc.
+// the drive's staging folder beside it (the disc's name + ".staging"); RecordAudioDisc writes the
+// staged tracks in the order they were added as Track01.wav, Track02.wav, ... onto a blank disc,
+// and IsBurning is true while it writes; Erase empties the disc.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -54,7 +54,8 @@ namespace XPBurn
 		{
 			Discard();
 			cancel = false;
-			stagingDir = Path.Combine(Path.GetTempPath(), "XPBurnStage-" + Guid.NewGuid().ToString("N"));
+			stagingDir = Path.GetFullPath(DiscDir).TrimEnd(Path.DirectorySeparatorChar) + ".staging";
+			if (Directory.Exists(stagingDir)) Directory.Delete(stagingDir, true);
 			Directory.CreateDirectory(stagingDir);
 		}
 
