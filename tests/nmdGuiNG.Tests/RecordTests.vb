@@ -3,17 +3,32 @@ Imports System.Linq
 Imports System.Threading
 
 ''' <summary>
-''' Records tracks of the example disc through the main window's own record handler, behind the
-''' licence check: the window is built but not shown, and the disc is listed by its own code.
+''' Records tracks through the main window's own record handler with the DirectX button, behind
+''' the licence check (the window is built, not shown), from a short disc of its own.
 ''' </summary>
 Public Class RecordTests
     Implements IDisposable
 
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "rectest" & Guid.NewGuid().ToString("N"))
     Private ReadOnly fm As winNMD.FormMain
+    Private ReadOnly oldDisc As String = Environment.GetEnvironmentVariable("NETMD_DISC")
+    Private progress As FormProgress
+
+    Shared Sub New()
+        ' The runner is the entry assembly here: the program's resource managers find its strings
+        ' through this.
+        AddHandler AppDomain.CurrentDomain.ResourceResolve, Function(s, e) GetType(winNMD.FormMain).Assembly
+    End Sub
 
     Public Sub New()
         Directory.CreateDirectory(folder)
+        Dim disc As String = Path.Combine(folder, "disc.txt")
+        Dim text As String = "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Short Disc" & vbTab & vbLf
+        For Each t As String In {"3000 One", "1500 Two", "1000 Three", "1200 Four", "1000 Five"}
+            text &= "track" & vbTab & "SP" & vbTab & t.Split(" "c)(0) & vbTab & "-" & vbTab & t.Split(" "c)(1) & vbTab & vbLf
+        Next
+        File.WriteAllText(disc, text)
+        Environment.SetEnvironmentVariable("NETMD_DISC", disc)
         fm = New winNMD.FormMain()
         ' Keeps the main window's timer from reloading the list under the test.
         fm.readingInThread = True
@@ -24,6 +39,7 @@ Public Class RecordTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         fm.Dispose()
+        Environment.SetEnvironmentVariable("NETMD_DISC", oldDisc)
         Directory.Delete(folder, True)
     End Sub
 
@@ -42,10 +58,12 @@ Public Class RecordTests
 
     ''' <summary>
     ''' Selects the tracks, starts the record handler, presses the settings dialog's start button
-    ''' and returns the progress window while the recording runs.
+    ''' on its tab and leaves the recording running.
     ''' </summary>
-    Private Function StartRecording(tracks As Integer(), oneFile As Boolean, Optional dontReRecord As Boolean = False) As FormProgress
+    Private Sub StartRecording(tracks As Integer(), oneFile As Boolean, Optional dontReRecord As Boolean = False)
         Dim list As ListView = Find(Of ListView)(fm, "ListViewSongs")
+        ' A list shows a selection only once it has a window.
+        Dim handle As IntPtr = list.Handle
         For Each t As Integer In tracks
             list.Items(t - 1).Selected = True
         Next
@@ -59,14 +77,15 @@ Public Class RecordTests
         Find(Of CheckBox)(dlg, "CheckBoxDontReRecord").Checked = dontReRecord
         Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = False
         Dim start As Button = Find(Of Button)(dlg, "ButtonRecStart")
+        Find(Of TabControl)(dlg, "TabControl2").SelectedTab = CType(start.Parent, TabPage)
         Dim press As EventHandler = Sub(s, e) If dlg.Visible Then dlg.BeginInvoke(New MethodInvoker(AddressOf start.PerformClick))
         AddHandler dlg.VisibleChanged, press
         fm.MenuItemRecSelection_Click(Nothing, EventArgs.Empty)
         RemoveHandler dlg.VisibleChanged, press
-        Return Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
-    End Function
+        progress = Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
+    End Sub
 
-    Private Sub WaitUntilDone(progress As FormProgress, timeoutMs As Integer)
+    Private Sub WaitUntilDone(timeoutMs As Integer)
         Dim cancel As Button = Find(Of Button)(progress, "ButtonCancel")
         Pump(Function() cancel.Enabled AndAlso cancel.Text = winNMD.FormMain.myResource.GetString("close"), timeoutMs)
         cancel.PerformClick()
@@ -105,46 +124,45 @@ Public Class RecordTests
 
     <Fact>
     Public Sub RecordsEachSelectedTrackToAWavCutToItsLength()
-        Dim progress As FormProgress = StartRecording({1, 2}, False)
-        WaitUntilDone(progress, Length(1, 2) + 20000)
-        AssertWav(Path.Combine(folder, "01.wav"), Length(1))
+        StartRecording({2, 4}, False)
+        WaitUntilDone(Length(2, 4) + 20000)
         AssertWav(Path.Combine(folder, "02.wav"), Length(2))
+        AssertWav(Path.Combine(folder, "04.wav"), Length(4))
         Assert.Empty(Directory.GetFiles(folder, "*.cue"))
     End Sub
 
     <Fact>
     Public Sub OneFileJoinsEachRunOfConsecutiveTracksWithACueSheet()
-        Dim progress As FormProgress = StartRecording({1, 2, 4}, True)
-        WaitUntilDone(progress, Length(1, 2, 4) + 20000)
-        AssertWav(Path.Combine(folder, "01.wav"), Length(1, 2))
-        AssertWav(Path.Combine(folder, "04.wav"), Length(4))
-        Assert.False(File.Exists(Path.Combine(folder, "02.wav")))
-        Dim cue As String() = File.ReadAllLines(Path.Combine(folder, "01.cue"))
-        Assert.Contains("FILE ""01.wav"" WAVE", cue)
+        StartRecording({2, 4, 5}, True)
+        WaitUntilDone(Length(2, 4, 5) + 20000)
+        AssertWav(Path.Combine(folder, "02.wav"), Length(2))
+        AssertWav(Path.Combine(folder, "04.wav"), Length(4, 5))
+        Assert.False(File.Exists(Path.Combine(folder, "05.wav")))
+        Assert.False(File.Exists(Path.Combine(folder, "02.cue")))
+        Dim cue As String() = File.ReadAllLines(Path.Combine(folder, "04.cue"))
+        Assert.Contains("FILE ""04.wav"" WAVE", cue)
         Assert.Equal({"  TRACK 1 AUDIO", "  TRACK 2 AUDIO"}, cue.Where(Function(l) l.StartsWith("  TRACK")).ToArray())
-        Dim l1 As Integer = Length(1)
-        Dim second As String = String.Format("{0:00}:{1:00}:{2:00}", l1 \ 60000, l1 \ 1000 Mod 60, Math.Floor(l1 Mod 1000 * 0.073))
-        Assert.Equal({"    INDEX 01 00:00:00", "    INDEX 01 " & second}, cue.Where(Function(l) l.StartsWith("    INDEX 01")).ToArray())
-        Assert.False(File.Exists(Path.Combine(folder, "04.cue")))
+        ' Track 4 is 1.2 s: the second track starts at 00:01 and 200 ms, written as 200 * 0.073.
+        Assert.Equal({"    INDEX 01 00:00:00", "    INDEX 01 00:01:14"}, cue.Where(Function(l) l.StartsWith("    INDEX 01")).ToArray())
     End Sub
 
     <Fact>
     Public Sub DontReRecordKeepsAnExistingWav()
-        File.WriteAllText(Path.Combine(folder, "01.wav"), "kept")
-        Dim progress As FormProgress = StartRecording({1, 2}, False, True)
-        WaitUntilDone(progress, Length(2) + 20000)
-        Assert.Equal("kept", File.ReadAllText(Path.Combine(folder, "01.wav")))
-        AssertWav(Path.Combine(folder, "02.wav"), Length(2))
+        File.WriteAllText(Path.Combine(folder, "02.wav"), "kept")
+        StartRecording({2, 3}, False, True)
+        WaitUntilDone(Length(3) + 20000)
+        Assert.Equal("kept", File.ReadAllText(Path.Combine(folder, "02.wav")))
+        AssertWav(Path.Combine(folder, "03.wav"), Length(3))
     End Sub
 
     <Fact>
     Public Sub CancelStopsTheRecordingAndRecordsNoFurtherTrack()
-        Dim progress As FormProgress = StartRecording({1, 2}, False)
+        StartRecording({1, 2}, False)
         Dim bar As ProgressBar = Find(Of ProgressBar)(progress, "ProgressBarMDstatus")
         Pump(Function() bar.Value > 0, 20000)
         Find(Of Button)(progress, "ButtonCancel").PerformClick()
-        WaitUntilDone(progress, 20000)
-        Assert.InRange(AssertWav(Path.Combine(folder, "01.wav"), -1), 1, Length(1) - 200)
+        WaitUntilDone(20000)
+        Assert.InRange(AssertWav(Path.Combine(folder, "01.wav"), -1), 1.0, Length(1) - 1000.0)
         Assert.False(File.Exists(Path.Combine(folder, "02.wav")))
     End Sub
 End Class
