@@ -107,6 +107,7 @@ Public Class FormFreedb
                     End If
                 End If
             Loop
+            response.Close()
             Clipboard.SetDataObject(pasteString, True)
         Catch ex As Exception
             MsgBox("Error: " & ex.Message, MsgBoxStyle.Exclamation, "Access to freedb failed")

@@ -1,7 +1,7 @@
 // Stands in for the freedb server (freedb.freedb.org, ~cddb/cddb.cgi over HTTP) that FormMain and
 // FormFreedb ask. Answers `cddb query` and `cddb read` in the cddb protocol's status lines, from a
 // folder of xmcd entries (<folder>/<category>/<disc id>) whose bytes it sends as they are stored.
-// Start: mono cddbd.exe [port [folder]] (defaults 8880 and the db folder beside the exe); the
+// Start: mono cddbd.exe [port [folder]] (defaults 8880 and the cddb folder beside the exe); the
 // program reaches it through http_proxy=http://127.0.0.1:<port>.
 using System;
 using System.Collections.Generic;
@@ -31,7 +31,7 @@ public class Cddbd
 
 	static void Main(string[] args)
 	{
-		var server = new Cddbd(args.Length > 0 ? int.Parse(args[0]) : 8880, args.Length > 1 ? args[1] : Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "db"));
+		var server = new Cddbd(args.Length > 0 ? int.Parse(args[0]) : 8880, args.Length > 1 ? args[1] : Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cddb"));
 		Console.WriteLine("cddb stand-in on 127.0.0.1:" + server.Port + ", entries in " + server.Folder);
 		Thread.Sleep(Timeout.Infinite);
 	}

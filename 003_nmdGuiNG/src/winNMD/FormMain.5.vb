@@ -420,6 +420,7 @@ Namespace winNMD
                         freedbDialog.ComboBoxDiscs.Items.Add(a)
                     End If
                 End While
+                uhOh.Close()
                 ' With no matches the combo text is left unchanged.
                 If freedbDialog.ComboBoxDiscs.Items.Count > 0 Then freedbDialog.ComboBoxDiscs.Text = CType(freedbDialog.ComboBoxDiscs.Items(0), String)
                 If freedbDialog.ShowDialog() = DialogResult.OK Then
