@@ -14,6 +14,7 @@ Public Class FreedbTests
     Private Shared ReadOnly here As String = Path.GetDirectoryName(GetType(FreedbTests).Assembly.Location)
     Private Shared ReadOnly server As New Cddbd(0, Path.Combine(here, "cddb"))
     Private ReadOnly disc As String = Path.GetTempFileName()
+    Private ReadOnly oldDisc As String = Environment.GetEnvironmentVariable("NETMD_DISC")
     Private ReadOnly main As FormMain
     Private ReadOnly steps As New Queue(Of Action(Of Form))
     Private WithEvents stepper As New Timer With {.Interval = 50}
@@ -38,6 +39,7 @@ Public Class FreedbTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         main.Dispose()
+        Environment.SetEnvironmentVariable("NETMD_DISC", oldDisc)
         File.Delete(disc)
     End Sub
 
