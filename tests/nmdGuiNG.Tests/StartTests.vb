@@ -40,6 +40,13 @@ Public Class StartTests
         SetKey(Nothing)
         catcher.Show()
         Application.DoEvents()
+        ' Application.Exit asks the open windows in the order of Application.OpenForms, where
+        ' windows of earlier tests may still be: the catcher goes first.
+        Dim open As ArrayList = CType(GetType(ReadOnlyCollectionBase).GetProperty("InnerList", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Application.OpenForms), ArrayList)
+        SyncLock Application.OpenForms
+            open.Remove(catcher)
+            open.Insert(0, catcher)
+        End SyncLock
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
