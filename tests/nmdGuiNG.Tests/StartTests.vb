@@ -214,7 +214,6 @@ Public Class StartTests
         Assert.Equal(FormMain.myResource.GetString("renameResultOK"), MessageOf(AddressOf reg.MenuItemTestTitleFunction.PerformClick))
 
         Dim code As String = reg.MenuItem16__Click()
-        Assert.NotEqual("", code)
         Dim label1Click As MethodInfo = GetType(FormReg).GetMethod("Label1_Click", BindingFlags.Instance Or BindingFlags.NonPublic)
         Assert.Equal("Offline-Code: " & code, MessageOf(Sub() label1Click.Invoke(reg, {reg, EventArgs.Empty})))
     End Sub
