@@ -3,7 +3,6 @@
 #include <stdio.h>
 #include <time.h>
 #include <unistd.h>
-#include <sys/statvfs.h>
 
 static struct timespec started;
 
@@ -26,16 +25,9 @@ int SetEndOfFile(int handle)
 
 int SetProcessWorkingSetSize(void *process, int min, int max) { return 1; }
 
-/* The serial of the file system that holds the root path ("/" when the path is empty, as a Linux
-   path has no drive letter), cut to Windows' 32 bits; fails like Windows for a missing path. */
+/* There is no volume serial here: the call fails as it does on Windows for a missing drive. */
 long long GetVolumeInformationA(const char *root, char *name, int nameSize, long long *serial,
-                          int maxComponent, int flags, char *fsName, int fsNameSize)
-{
-    struct statvfs fs;
-    if (statvfs(root && *root ? root : "/", &fs) != 0) return 0;
-    if (serial) *serial = (unsigned int)fs.f_fsid;
-    return 1;
-}
+                                int maxComponent, int flags, char *fsName, int fsNameSize) { return 0; }
 
 int ReleaseCapture(void) { return 1; }
 
