@@ -61,7 +61,7 @@ public class MciMp3Tests : IDisposable, MainFormMessageInterface
 		Assert.Equal(2, BitConverter.ToInt16(wav, 22));
 		Assert.Equal(44100, BitConverter.ToInt32(wav, 24));
 		Assert.Equal(16, BitConverter.ToInt16(wav, 34));
-		int ms = (int)(BitConverter.ToInt32(wav, 40) / 176.4);
+		int ms = (int)Math.Round(BitConverter.ToInt32(wav, 40) / 176.4);
 		Assert.InRange(ms, length, length + 400);
 		Assert.Equal(length, events.Distinct().Where(e => e.mdStatus == "recordwavprogress1").Sum(e => e.d2));
 	}
