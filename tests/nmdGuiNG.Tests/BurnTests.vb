@@ -21,6 +21,7 @@ Public Class BurnTests
     Private ReadOnly oldDeck As String = Environment.GetEnvironmentVariable("NETMD_DISC")
 
     Public Sub New()
+        ProgramStrings.Hook()
         Directory.CreateDirectory(folder)
         Dim md As String = Path.Combine(tmp, "disc.txt")
         File.WriteAllText(md, "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Burn" & vbTab & vbLf &
@@ -28,10 +29,7 @@ Public Class BurnTests
             "track" & vbTab & "SP" & vbTab & "1000" & vbTab & "-" & vbTab & "Short" & vbTab & vbLf)
         Environment.SetEnvironmentVariable("NETMD_DISC", md)
         Environment.SetEnvironmentVariable("XPBURN_DISC_DIR", disc)
-        ' The language strings are in the program's assembly, which is not the entry one here.
-        FormMain.myResource = New Resources.ResourceManager("nmdGuiNG.ResourceLanguages", GetType(FormMain).Assembly)
         fm = New FormMain()
-        CType(GetType(FormMain).GetField("progress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(fm), FormProgress).myResource = FormMain.myResource
         fm.readingInThread = True
         Dim handle As IntPtr = fm.Handle
         fm.md.initNetMD()

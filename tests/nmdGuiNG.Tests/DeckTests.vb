@@ -19,12 +19,8 @@ Public Class DeckTests
     Private WithEvents answerer As New System.Windows.Forms.Timer With {.Interval = 50}
     Private answered As Form
 
-    Shared Sub New()
-        ' The runner is the entry assembly here: the program's resource managers find its strings through this.
-        AddHandler AppDomain.CurrentDomain.ResourceResolve, Function(s, e) GetType(winNMD.FormMain).Assembly
-    End Sub
-
     Public Sub New()
+        ProgramStrings.Hook()
         Directory.CreateDirectory(folder)
         File.Copy(Path.Combine(Path.GetDirectoryName(GetType(DeckTests).Assembly.Location), "example-disc.txt"), disc)
         Environment.SetEnvironmentVariable("NETMD_DISC", disc)

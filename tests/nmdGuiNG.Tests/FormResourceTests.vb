@@ -1,5 +1,9 @@
 Public Class FormResourceTests
 
+    Public Sub New()
+        ProgramStrings.Hook()
+    End Sub
+
     Private Shared Function Find(Of T As Control)(ByVal f As Control, ByVal name As String) As T
         Return CType(f.Controls.Find(name, True)(0), T)
     End Function

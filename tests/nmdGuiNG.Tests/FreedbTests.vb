@@ -23,11 +23,11 @@ Public Class FreedbTests
     Private Shared ReadOnly Japanese As String() = {"朝の散歩", "タナカ　タロウ", "夕方の雨", "短い曲", "ボイスメモ", "チェックアウト　ソング"}
 
     Public Sub New()
+        ProgramStrings.Hook()
         File.Copy(Path.Combine(here, "example-disc.txt"), disc, True)
         Environment.SetEnvironmentVariable("NETMD_DISC", disc)
         Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software").Close()
         WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", server.Port)
-        FormMain.myResource = New Resources.ResourceManager("nmdGuiNG.ResourceLanguages", GetType(FormMain).Assembly)
         main = New FormMain()
         ' Keeps the main window's timer and reloads off the list under the test.
         main.readingInThread = True

@@ -16,14 +16,13 @@ Public Class LabelTests
     Private ReadOnly main As FormMain
 
     Public Sub New()
+        ProgramStrings.Hook()
         File.WriteAllText(disc, "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Summer Mix" & vbTab & vbLf &
             "track" & vbTab & "SP" & vbTab & "65000" & vbTab & "-" & vbTab & "Morning Walk" & vbTab & vbLf &
             "track" & vbTab & "LP2" & vbTab & "119600" & vbTab & "-" & vbTab & "Evening Rain" & vbTab & vbLf &
             "track" & vbTab & "SP" & vbTab & "8000" & vbTab & "P" & vbTab & "Coda" & vbTab & vbLf)
         Environment.SetEnvironmentVariable("NETMD_DISC", disc)
         MDaccess.TMD.Instance.initNetMD()
-        ' The program's entry assembly holds its texts; under the test runner that is not this one.
-        FormMain.myResource = New Resources.ResourceManager("nmdGuiNG.ResourceLanguages", GetType(FormMain).Assembly)
         main = New FormMain()
     End Sub
 

@@ -13,13 +13,8 @@ Public Class Mp3Tests
     Private ReadOnly fm As winNMD.FormMain
     Private ReadOnly oldDisc As String = Environment.GetEnvironmentVariable("NETMD_DISC")
 
-    Shared Sub New()
-        ' The runner is the entry assembly here, so the program's resource managers (FormProgress's
-        ' too) look there first and find the strings in the program through this.
-        AddHandler AppDomain.CurrentDomain.ResourceResolve, Function(s, e) GetType(winNMD.FormMain).Assembly
-    End Sub
-
     Public Sub New()
+        ProgramStrings.Hook()
         Directory.CreateDirectory(folder)
         Dim disc As String = Path.Combine(folder, "disc.txt")
         File.WriteAllText(disc, "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Short Disc" & vbTab & vbLf &

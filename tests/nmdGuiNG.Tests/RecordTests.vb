@@ -14,13 +14,8 @@ Public Class RecordTests
     Private ReadOnly oldDisc As String = Environment.GetEnvironmentVariable("NETMD_DISC")
     Private progress As FormProgress
 
-    Shared Sub New()
-        ' The runner is the entry assembly here: the program's resource managers find its strings
-        ' through this.
-        AddHandler AppDomain.CurrentDomain.ResourceResolve, Function(s, e) GetType(winNMD.FormMain).Assembly
-    End Sub
-
     Public Sub New()
+        ProgramStrings.Hook()
         Directory.CreateDirectory(folder)
         Dim disc As String = Path.Combine(folder, "disc.txt")
         Dim text As String = "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Short Disc" & vbTab & vbLf

@@ -30,7 +30,7 @@ Public Class StartTests
     End Class
 
     Public Sub New()
-        FormMain.myResource = New Resources.ResourceManager("nmdGuiNG.ResourceLanguages", GetType(FormMain).Assembly)
+        ProgramStrings.Hook()
         File.WriteAllText(disc, "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Mix" & vbTab & vbLf &
             "track" & vbTab & "SP" & vbTab & "65000" & vbTab & "-" & vbTab & "One" & vbTab & vbLf)
         Environment.SetEnvironmentVariable("NETMD_DISC", disc)
