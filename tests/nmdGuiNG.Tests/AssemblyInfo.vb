@@ -15,3 +15,30 @@ Friend Module ProgramStrings
         AddHandler AppDomain.CurrentDomain.ResourceResolve, Function(s, e) GetType(nmdGuiNG.winNMD.FormMain).Assembly
     End Sub
 End Module
+
+Friend Module TestDeck
+    Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return CType(parent.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>
+    ''' Writes a disc file of SP tracks ("length-in-ms title" each), points the deck stand-in at it
+    ''' and returns a main window connected to it, built but not shown (behind the licence check),
+    ''' whose timer does not reload the list under the test.
+    ''' </summary>
+    Function MainOnDisc(ByVal disc As String, ByVal title As String, ByVal ParamArray tracks As String()) As nmdGuiNG.winNMD.FormMain
+        Dim text As String = "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & title & vbTab & vbLf
+        For Each t As String In tracks
+            Dim i As Integer = t.IndexOf(" "c)
+            text &= "track" & vbTab & "SP" & vbTab & t.Substring(0, i) & vbTab & "-" & vbTab & t.Substring(i + 1) & vbTab & vbLf
+        Next
+        IO.File.WriteAllText(disc, text)
+        Environment.SetEnvironmentVariable("NETMD_DISC", disc)
+        Dim fm As New nmdGuiNG.winNMD.FormMain()
+        fm.readingInThread = True
+        Dim handle As IntPtr = fm.Handle
+        fm.md.initNetMD()
+        fm.readMDtracks()
+        Return fm
+    End Function
+End Module

@@ -23,17 +23,8 @@ Public Class BurnTests
     Public Sub New()
         ProgramStrings.Hook()
         Directory.CreateDirectory(folder)
-        Dim md As String = Path.Combine(tmp, "disc.txt")
-        File.WriteAllText(md, "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Burn" & vbTab & vbLf &
-            "track" & vbTab & "SP" & vbTab & "3000" & vbTab & "-" & vbTab & "Long" & vbTab & vbLf &
-            "track" & vbTab & "SP" & vbTab & "1000" & vbTab & "-" & vbTab & "Short" & vbTab & vbLf)
-        Environment.SetEnvironmentVariable("NETMD_DISC", md)
         Environment.SetEnvironmentVariable("XPBURN_DISC_DIR", disc)
-        fm = New FormMain()
-        fm.readingInThread = True
-        Dim handle As IntPtr = fm.Handle
-        fm.md.initNetMD()
-        fm.readMDtracks()
+        fm = MainOnDisc(Path.Combine(tmp, "disc.txt"), "Burn", "3000 Long", "1000 Short")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -46,10 +37,6 @@ Public Class BurnTests
         Environment.SetEnvironmentVariable("NETMD_DISC", oldDeck)
         Directory.Delete(tmp, True)
     End Sub
-
-    Private Shared Function Find(Of T As Control)(parent As Control, name As String) As T
-        Return CType(parent.Controls.Find(name, True)(0), T)
-    End Function
 
     Private Shared Function Res(key As String) As String
         Return FormMain.myResource.GetString(key)

@@ -4,10 +4,6 @@ Public Class FormResourceTests
         ProgramStrings.Hook()
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal f As Control, ByVal name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Sub AssertLaidOut(ByVal parent As Control)
         For Each c As Control In parent.Controls
             Assert.True(c.Width > 0 AndAlso c.Height > 0, parent.Name & "/" & c.Name & " has no size")

@@ -16,16 +16,7 @@ Public Class Mp3Tests
     Public Sub New()
         ProgramStrings.Hook()
         Directory.CreateDirectory(folder)
-        Dim disc As String = Path.Combine(folder, "disc.txt")
-        File.WriteAllText(disc, "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Short Disc" & vbTab & vbLf &
-            "track" & vbTab & "SP" & vbTab & "1500" & vbTab & "-" & vbTab & "ﾀﾅｶ ﾀﾛｳ-Song" & vbTab & vbLf &
-            "track" & vbTab & "SP" & vbTab & "1000" & vbTab & "-" & vbTab & "Two" & vbTab & vbLf)
-        Environment.SetEnvironmentVariable("NETMD_DISC", disc)
-        fm = New winNMD.FormMain()
-        fm.readingInThread = True
-        Dim handle As IntPtr = fm.Handle
-        fm.md.initNetMD()
-        fm.readMDtracks()
+        fm = MainOnDisc(Path.Combine(folder, "disc.txt"), "Short Disc", "1500 ﾀﾅｶ ﾀﾛｳ-Song", "1000 Two")
         Find(Of TextBox)(fm, "TextBoxDiscName").Text = fm.md.getDiscNameAutoUni()
     End Sub
 
@@ -34,10 +25,6 @@ Public Class Mp3Tests
         Environment.SetEnvironmentVariable("NETMD_DISC", oldDisc)
         Directory.Delete(folder, True)
     End Sub
-
-    Private Shared Function Find(Of T As Control)(parent As Control, name As String) As T
-        Return CType(parent.Controls.Find(name, True)(0), T)
-    End Function
 
     ''' <summary>Records the tracks with the MCI button and the chosen output tab, closes the progress window once done and returns its encoding bar's value.</summary>
     Private Function Record(tracks As Integer(), mp3 As Boolean, keepWav As Boolean) As Integer

@@ -17,19 +17,7 @@ Public Class RecordTests
     Public Sub New()
         ProgramStrings.Hook()
         Directory.CreateDirectory(folder)
-        Dim disc As String = Path.Combine(folder, "disc.txt")
-        Dim text As String = "disc" & vbTab & "175200000" & vbTab & "-" & vbTab & "Short Disc" & vbTab & vbLf
-        For Each t As String In {"3000 One", "1500 Two", "1000 Three", "1200 Four", "1000 Five"}
-            text &= "track" & vbTab & "SP" & vbTab & t.Split(" "c)(0) & vbTab & "-" & vbTab & t.Split(" "c)(1) & vbTab & vbLf
-        Next
-        File.WriteAllText(disc, text)
-        Environment.SetEnvironmentVariable("NETMD_DISC", disc)
-        fm = New winNMD.FormMain()
-        ' Keeps the main window's timer from reloading the list under the test.
-        fm.readingInThread = True
-        Dim handle As IntPtr = fm.Handle
-        fm.md.initNetMD()
-        fm.readMDtracks()
+        fm = MainOnDisc(Path.Combine(folder, "disc.txt"), "Short Disc", "3000 One", "1500 Two", "1000 Three", "1200 Four", "1000 Five")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -39,10 +27,6 @@ Public Class RecordTests
         Environment.SetEnvironmentVariable("NETMD_DISC", oldDisc)
         Directory.Delete(folder, True)
     End Sub
-
-    Private Shared Function Find(Of T As Control)(parent As Control, name As String) As T
-        Return CType(parent.Controls.Find(name, True)(0), T)
-    End Function
 
     Private Shared Sub Pump(done As Func(Of Boolean), timeoutMs As Integer)
         Dim until As DateTime = DateTime.Now.AddMilliseconds(timeoutMs)
