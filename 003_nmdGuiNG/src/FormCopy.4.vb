@@ -8,6 +8,7 @@ Partial Public Class FormCopy
         InitializeComponent()
         ComboBoxSoundcard_Enter(Me, EventArgs.Empty)
         ComboBoxRecBits_SelectedIndexChanged(Me, EventArgs.Empty)
+        If TextBoxFolder.Text = "" Then ButtonStd_Click(Me, EventArgs.Empty)
     End Sub
 
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -35,7 +36,11 @@ Partial Public Class FormCopy
         Me.DialogResult = DialogResult.OK
     End Sub
 
+    ''' <summary>
+    ''' The standard settings: the user's music folder and one file a track named by number and title.
+    ''' </summary>
     Private Sub ButtonStd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStd.Click
+        TextBoxFolder.Text = GetSpecialFolders.GetFolderPath(GetSpecialFolders.SpecialFolders.MyMusic)
         TextBoxFormat.Text = "%NN %T"
     End Sub
 

@@ -12,6 +12,8 @@ Friend Module ProgramStrings
     Sub Hook()
         If hooked Then Return
         hooked = True
+        ' Windows always has the user's shell folders; Mono's registry starts without them.
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders").Close()
         AddHandler AppDomain.CurrentDomain.ResourceResolve, Function(s, e) GetType(nmdGuiNG.winNMD.FormMain).Assembly
     End Sub
 End Module
