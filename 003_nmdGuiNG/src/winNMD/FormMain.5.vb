@@ -504,6 +504,9 @@ Namespace winNMD
         ''' directly after a refused write.
         ''' </summary>
         Protected Overrides Sub OnCreateControl()
+            ' Mono marks a form loaded only in Form.OnCreateControl, and fires no timer while the
+            ' running main window is not loaded.
+            MyBase.OnCreateControl()
             If Not running Then
                 running = True
                 ' The expected key is built from the volume serial of the program's drive plus the
