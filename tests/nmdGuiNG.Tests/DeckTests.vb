@@ -122,6 +122,19 @@ Public Class DeckTests
     End Sub
 
     <Fact>
+    Public Sub TheSelectionOutlastsAModalDialog()
+        Connect()
+        Selected(3)
+        ' As Mono disables the main window while a modal dialog shows.
+        fm.Enabled = False
+        Tick()
+        fm.Enabled = True
+        Assert.True(list.Items(3).Selected)
+        Tick()
+        Assert.True(fm.ButtonRecord.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub WriteProtectedDiscIsMarkedAndKeepsItsTracks()
         File.WriteAllText(disc, File.ReadAllText(disc).Replace("disc" & vbTab & "175200000" & vbTab & "-", "disc" & vbTab & "175200000" & vbTab & "W"))
         Connect()

@@ -234,7 +234,9 @@ Partial Public Class FormMain
 
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        If readingInThread Then
+        ' Mono disables the other windows while a modal dialog shows, so ButtonPlay reads as
+        ' disabled and the tick would reconnect and reload the list, losing its selection.
+        If readingInThread Or (Not Me.Enabled And ListViewSongs.Items.Count > 0) Then
             Exit Sub
         End If
         If md.IsWindowsNT = False And md.IsWindowsNTversion Then
