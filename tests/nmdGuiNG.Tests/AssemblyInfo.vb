@@ -43,4 +43,18 @@ Friend Module TestDeck
         fm.readMDtracks()
         Return fm
     End Function
+
+    ''' <summary>
+    ''' Runs the main window's record handler and presses the settings dialog's start button once
+    ''' the dialog shows; the button is pressed on its own tab, as Mono only presses a shown one.
+    ''' </summary>
+    Sub RunRecordHandler(ByVal fm As nmdGuiNG.winNMD.FormMain)
+        Dim dlg As nmdGuiNG.FormCopy = fm.copyDialog
+        Dim start As Button = Find(Of Button)(dlg, "ButtonRecStart")
+        Find(Of TabControl)(dlg, "TabControl2").SelectedTab = CType(start.Parent, TabPage)
+        Dim press As EventHandler = Sub(s, e) If dlg.Visible Then dlg.BeginInvoke(New MethodInvoker(AddressOf start.PerformClick))
+        AddHandler dlg.VisibleChanged, press
+        fm.MenuItemRecSelection_Click(Nothing, EventArgs.Empty)
+        RemoveHandler dlg.VisibleChanged, press
+    End Sub
 End Module

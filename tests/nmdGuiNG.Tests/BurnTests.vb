@@ -62,13 +62,7 @@ Public Class BurnTests
         Find(Of CheckBox)(dlg, "checkBoxDoNotDeleteWAV").Checked = False
         Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = True
         Find(Of ComboBox)(dlg, "ComboBoxEraseRW").SelectedIndex = eraseChoice
-        Dim start As Button = Find(Of Button)(dlg, "ButtonRecStart")
-        ' The start button can only be pressed on its own tab.
-        Find(Of TabControl)(dlg, "TabControl2").SelectedTab = CType(start.Parent, TabPage)
-        Dim press As EventHandler = Sub(s, e) If dlg.Visible Then dlg.BeginInvoke(New MethodInvoker(AddressOf start.PerformClick))
-        AddHandler dlg.VisibleChanged, press
-        fm.MenuItemRecSelection_Click(Nothing, EventArgs.Empty)
-        RemoveHandler dlg.VisibleChanged, press
+        RunRecordHandler(fm)
         Dim progress As FormProgress = Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
         Dim line As StatusBar = Find(Of StatusBar)(progress, "LabelFortschritt")
         AddHandler line.TextChanged, Sub(s, e)

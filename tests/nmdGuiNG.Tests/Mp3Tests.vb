@@ -41,12 +41,7 @@ Public Class Mp3Tests
         Find(Of CheckBox)(dlg, "CheckBoxOneFile").Checked = False
         Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = False
         Find(Of CheckBox)(dlg, "checkBoxDoNotDeleteWAV").Checked = keepWav
-        Find(Of TabControl)(dlg, "TabControl2").SelectedTab = Find(Of TabPage)(dlg, "TabPage7")
-        Dim start As Button = Find(Of Button)(dlg, "ButtonRecStart")
-        Dim press As EventHandler = Sub(s, e) If dlg.Visible Then dlg.BeginInvoke(New MethodInvoker(AddressOf start.PerformClick))
-        AddHandler dlg.VisibleChanged, press
-        fm.MenuItemRecSelection_Click(Nothing, EventArgs.Empty)
-        RemoveHandler dlg.VisibleChanged, press
+        RunRecordHandler(fm)
         Dim progress As FormProgress = Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
         Dim cancel As Button = Find(Of Button)(progress, "ButtonCancel")
         Dim until As DateTime = DateTime.Now.AddSeconds(30)

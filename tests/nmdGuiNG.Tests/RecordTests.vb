@@ -57,12 +57,7 @@ Public Class RecordTests
         Find(Of CheckBox)(dlg, "CheckBoxCreateCUEsheets").Checked = True
         Find(Of CheckBox)(dlg, "CheckBoxDontReRecord").Checked = dontReRecord
         Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = False
-        Dim start As Button = Find(Of Button)(dlg, "ButtonRecStart")
-        Find(Of TabControl)(dlg, "TabControl2").SelectedTab = CType(start.Parent, TabPage)
-        Dim press As EventHandler = Sub(s, e) If dlg.Visible Then dlg.BeginInvoke(New MethodInvoker(AddressOf start.PerformClick))
-        AddHandler dlg.VisibleChanged, press
-        fm.MenuItemRecSelection_Click(Nothing, EventArgs.Empty)
-        RemoveHandler dlg.VisibleChanged, press
+        RunRecordHandler(fm)
         progress = Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
     End Sub
 
