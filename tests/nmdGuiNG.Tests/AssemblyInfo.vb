@@ -1,3 +1,5 @@
+Imports System.Linq
+
 ' The tests share one deck (TMD.Instance), its disc file and the windows: they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -16,6 +18,40 @@ Friend Module ProgramStrings
         Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders").Close()
         AddHandler AppDomain.CurrentDomain.ResourceResolve, Function(s, e) GetType(nmdGuiNG.winNMD.FormMain).Assembly
     End Sub
+
+    ''' <summary>
+    ''' Runs open, which shows a modal window; body runs on the first visible window that isIt picks,
+    ''' which is closed after if still up. Message boxes on the way that isIt does not pick are
+    ''' answered. Returns whether such a window came up.
+    ''' </summary>
+    Function OnModal(ByVal open As Action, ByVal isIt As Func(Of Form, Boolean), Optional ByVal body As Action(Of Form) = Nothing) As Boolean
+        Dim seen As Boolean = False
+        Dim failure As Exception = Nothing
+        Dim tick As New Timer With {.Interval = 50}
+        AddHandler tick.Tick,
+            Sub()
+                Dim up As Form() = Application.OpenForms.Cast(Of Form)().Where(Function(d) d.Visible).ToArray()
+                Dim f As Form = up.FirstOrDefault(isIt)
+                If f Is Nothing Then
+                    Dim box As Form = up.FirstOrDefault(Function(d) d.GetType().Name = "MessageBoxForm")
+                    If box IsNot Nothing Then box.Close()
+                    Return
+                End If
+                tick.Stop()
+                seen = True
+                Try
+                    If body IsNot Nothing Then body(f)
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                If f.Visible Then f.Close()
+            End Sub
+        tick.Start()
+        open()
+        tick.Dispose()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+        Return seen
+    End Function
 End Module
 
 Friend Module TestDeck

@@ -69,14 +69,14 @@ Public Class LabelTests
 
                 f.TextBox1.Focus()
                 Assert.True(f.ToolBarButton3right.Pushed)
-                OnDialog(Sub() Press(f, f.ToolBarButtonDiscTitle), AddressOf IsFontDialog,
+                OnModal(Sub() Press(f, f.ToolBarButtonDiscTitle), AddressOf IsFontDialog,
                     Sub(d)
                         Pick(d, 2, "DejaVu Sans Mono")
                         Pick(d, 0, "20")
                         ClickOn(d, "OK")
                     End Sub)
                 Dim shown As String = Nothing
-                OnDialog(Sub() Press(f, f.ToolBarButtonDiscTitle), AddressOf IsFontDialog,
+                OnModal(Sub() Press(f, f.ToolBarButtonDiscTitle), AddressOf IsFontDialog,
                     Sub(d)
                         shown = Lists(d)(2).Text & " " & Lists(d)(0).Text
                         ClickOn(d, "Cancel")
@@ -162,33 +162,7 @@ Public Class LabelTests
 
     ' ButtonPrint: its notice is answered, then body runs on the modal label form, which is closed after.
     Private Sub OnLabelForm(body As Action(Of FormLabelPrint))
-        OnDialog(Sub() Handler("ButtonPrint_Click"), Function(d) d Is main.print, Sub(d) body(DirectCast(d, FormLabelPrint)))
-    End Sub
-
-    ' Runs open, which shows a modal dialog; once the dialog that isIt picks is up, body runs on it
-    ' and closes it, or the dialog is closed after. Message boxes on the way are answered.
-    Private Shared Sub OnDialog(open As Action, isIt As Func(Of Form, Boolean), body As Action(Of Form))
-        Dim failure As Exception = Nothing
-        Dim tick As New Timer With {.Interval = 100}
-        AddHandler tick.Tick,
-            Sub()
-                Dim up As Form() = Application.OpenForms.Cast(Of Form)().Where(Function(d) d.Visible).ToArray()
-                Dim box As Form = up.FirstOrDefault(Function(d) d.GetType().Name = "MessageBoxForm")
-                If box IsNot Nothing Then box.Close() : Return
-                Dim dialog As Form = up.FirstOrDefault(isIt)
-                If dialog Is Nothing Then Return
-                tick.Stop()
-                Try
-                    body(dialog)
-                Catch ex As Exception
-                    failure = ex
-                End Try
-                If dialog.Visible Then dialog.Close()
-            End Sub
-        tick.Start()
-        open()
-        tick.Dispose()
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+        OnModal(Sub() Handler("ButtonPrint_Click"), Function(d) d Is main.print, Sub(d) body(DirectCast(d, FormLabelPrint)))
     End Sub
 
     Private Shared Sub Press(f As FormLabelPrint, button As ToolBarButton)

@@ -93,32 +93,6 @@ Public Class StartTests
         Assert.True(done(), "timed out")
     End Sub
 
-    ' Runs open, which shows a modal window; body runs on the first visible window that isIt picks,
-    ' which is closed after if still up. Returns whether such a window came up.
-    Private Shared Function OnModal(open As Action, isIt As Func(Of Form, Boolean), Optional body As Action(Of Form) = Nothing) As Boolean
-        Dim seen As Boolean = False
-        Dim failure As Exception = Nothing
-        Dim tick As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler tick.Tick,
-            Sub()
-                Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(d) d.Visible AndAlso isIt(d))
-                If f Is Nothing Then Return
-                tick.Stop()
-                seen = True
-                Try
-                    If body IsNot Nothing Then body(f)
-                Catch ex As Exception
-                    failure = ex
-                End Try
-                If f.Visible Then f.Close()
-            End Sub
-        tick.Start()
-        open()
-        tick.Dispose()
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
-        Return seen
-    End Function
-
     Private Shared Function IsReg(f As Form) As Boolean
         Return TypeOf f Is FormReg
     End Function
