@@ -214,9 +214,10 @@ Public Class FormProgress
     Private Sub FormProgress_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
     End Sub
 
-    Private Sub FormProgress_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub FormProgress_Closing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' The window is never really closed, only hidden by the close path, so the same instance
-        ' can be reused.
+        ' can be reused. Application.Exit raises no Closing on Windows; Mono asks every form.
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
         e.Cancel = True
         If Me.ButtonCancel.Text = myResource.GetString("close") Then
             ButtonCancel_Click(sender, e)

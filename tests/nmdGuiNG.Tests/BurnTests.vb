@@ -28,7 +28,6 @@ Public Class BurnTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' A hidden progress window would still answer a later Application.Exit with its message box.
         For Each progress As FormProgress In Application.OpenForms.OfType(Of FormProgress)().ToArray()
             progress.Dispose()
         Next

@@ -53,7 +53,6 @@ Public Class Mp3Tests
         Assert.True(cancel.Enabled, "timed out")
         Dim encoded As Integer = Find(Of ProgressBar)(progress, "ProgressBarEncoding").Value
         cancel.PerformClick()
-        ' A hidden progress window would still answer a later Application.Exit with its message box.
         progress.Dispose()
         Return encoded
     End Function

@@ -21,7 +21,6 @@ Public Class RecordTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' A hidden progress window would still answer a later Application.Exit with its message box.
         If progress IsNot Nothing Then progress.Dispose()
         fm.Dispose()
         Environment.SetEnvironmentVariable("NETMD_DISC", oldDisc)
@@ -145,6 +144,18 @@ Public Class RecordTests
         AssertWav(file, -1)
         Dim b As Byte() = IO.File.ReadAllBytes(file)
         Assert.Equal({1, 22050, 8}, {BitConverter.ToInt16(b, 22), BitConverter.ToInt32(b, 24), BitConverter.ToInt16(b, 34)})
+    End Sub
+
+    <Fact>
+    Public Sub OnceDoneTheProgressWindowLetsTheProgramEndAndHidesOnClose()
+        StartRecording({3}, False)
+        Dim cancel As Button = Find(Of Button)(progress, "ButtonCancel")
+        Pump(Function() cancel.Text = winNMD.FormMain.myResource.GetString("close"), Length(3) + 20000)
+        ' Asks the window as Mono's Close and Application.Exit do; True is a refusal.
+        Dim asks As Func(Of CloseReason, Boolean) = Function(r) CBool(GetType(Form).GetMethod("FireClosingEvents", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(progress, {r, False}))
+        Assert.False(asks(CloseReason.ApplicationExitCall))
+        Assert.True(asks(CloseReason.UserClosing))
+        Assert.False(progress.Visible)
     End Sub
 
     <Fact>
