@@ -259,6 +259,8 @@ Public Class DeckTests
         Assert.Equal(original, DeckNames())
         Assert.Equal(DeckNames(), Names())
         Assert.Equal({"1", "2", "3", "4", "5", "6"}, list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        ' The list draws a row's columns where their bounds lie: on the row, after a move too.
+        Assert.All(list.Items.Cast(Of ListViewItem)(), Sub(i) Assert.Equal(i.Bounds.Y, i.SubItems(4).Bounds.Y))
     End Sub
 
     <Fact>

@@ -216,6 +216,8 @@ Public Class StartTests
         StartInTestMode(fm, AddressOf fm.Show)
         Dim height As Integer = fm.Height
         Dim fore As Color = fm.ForeColor
+        Dim bounds As Func(Of Rectangle()) = Function() fm.Controls.Cast(Of Control)().OrderBy(Function(c) c.Name).Select(Function(c) c.Bounds).ToArray()
+        Dim layout As Rectangle() = bounds()
         fm.ButtonMini.PerformClick()
         Assert.Equal(FormBorderStyle.None, fm.FormBorderStyle)
         Assert.Equal(fm.LabelInfo.Top + fm.LabelInfo.Height + 5, fm.Height)
@@ -226,6 +228,7 @@ Public Class StartTests
         fm.ButtonMini.PerformClick()
         Assert.Equal(FormBorderStyle.Sizable, fm.FormBorderStyle)
         Assert.Equal(height, fm.Height)
+        Assert.Equal(layout, bounds())
         Assert.Equal(fore, fm.ForeColor)
         Assert.True(fm.StatusBar1.Visible And fm.TextBoxDiscName.Visible And fm.ShowInTaskbar)
         Assert.False(fm.LabelInfo.Visible Or fm.NotifyIcon1.Visible Or fm.MenuItemShowWindow.Visible)

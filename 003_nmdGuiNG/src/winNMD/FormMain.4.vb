@@ -435,6 +435,8 @@ Partial Public Class FormMain
             MenuItemTr3.Visible = True
             MenuItemShowWindow.Visible = True
             Me.Visible = False
+            Me.SuspendLayout()
+            ListViewSongs.BeginUpdate()
             ' The normal size is saved only when not maximized. The restore branch always sets
             ' oldheight and oldwidth back.
             If Not Me.WindowState = FormWindowState.Maximized Then
@@ -475,18 +477,20 @@ Partial Public Class FormMain
             ButtonRecord.Visible = True
             ButtonReorderUp.Visible = True
             ButtonReorderDown.Visible = True
-            ShowInTaskbar = True
             LabelInfo.Visible = False
             LabelInfoTime.Visible = False
+            ShowInTaskbar = True
             TextBoxDiscName.Visible = True
             LabelDiscName.Visible = True
             LabelDiscName.BringToFront()
             LabelDiscName.ForeColor = Color.Black
             Me.Height = oldheight
             Me.Width = oldwidth
+            Me.ResumeLayout()
             Me.Opacity = 1
             miniMode = False
             Me.Visible = True
+            ListViewSongs.EndUpdate()
         End If
         MenuItem3.ShowShortcut = Not miniMode
         MenuItem6.ShowShortcut = Not miniMode

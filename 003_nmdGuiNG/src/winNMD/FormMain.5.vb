@@ -138,7 +138,7 @@ Namespace winNMD
                         ' Device track numbers are one-based, so track i is the row directly above
                         ' the block.
                         md.moveTrackFromAtoB(i, lastAlreadyMovedDown + 1)
-                        Dim lvi As ListViewItem = ListViewSongs.Items(i - 1).Clone
+                        Dim lvi As New ListViewItem(ListViewSongs.Items(i - 1).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray)
                         ' Inserting before removing keeps the index lastAlreadyMovedDown valid.
                         ' When the block ends at the last row, this insert appends.
                         ListViewSongs.Items.Insert(lastAlreadyMovedDown, lvi)
@@ -202,7 +202,7 @@ Namespace winNMD
                             md.moveTrackFromAtoB(lastAlreadyMovedDown + 1, i + 1)
                         End If
                         'Collect data
-                        Dim lvi As ListViewItem = ListViewSongs.Items(lastAlreadyMovedDown).Clone
+                        Dim lvi As New ListViewItem(ListViewSongs.Items(lastAlreadyMovedDown).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray)
                         ListViewSongs.Items(lastAlreadyMovedDown).Remove()
                         ListViewSongs.Items.Insert(i, lvi)
                     End If
