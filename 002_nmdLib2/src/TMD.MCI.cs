@@ -50,7 +50,7 @@ namespace MDaccess
 				{
 					Thread.Sleep(Math.Min(250, songLength - reported));
 					int done = Math.Min(songLength, getCurrentTimeTick() - started);
-					cancel = showStatus("recordwavprogress1", getCurrentTrack(), (int)endtrack, 100.0 * done / songLength, done - reported, fileName, null) != 0;
+					cancel = showStatus("recordwavprogress1", Math.Min(getCurrentTrack(), (int)endtrack), (int)endtrack, 100.0 * done / songLength, done - reported, fileName, null) != 0;
 					reported = done;
 				}
 				stop();

@@ -19,7 +19,7 @@ public class MciMp3Tests : IDisposable, MainFormMessageInterface
 	{
 		Directory.CreateDirectory(dir);
 		string disc = Path.Combine(dir, "disc.txt");
-		File.WriteAllText(disc, "disc\t175200000\t-\tShort\t\ntrack\tSP\t1500\t-\tOne\t\ntrack\tSP\t1000\t-\tTwo\t\n");
+		File.WriteAllText(disc, "disc\t175200000\t-\tShort\t\ntrack\tSP\t1500\t-\tOne\t\ntrack\tSP\t1000\t-\tTwo\t\ntrack\tSP\t1000\t-\tThree\t\n");
 		Environment.SetEnvironmentVariable("NETMD_DISC", disc);
 		md.initNetMD();
 		singleton.messageListener1 = this;
@@ -64,6 +64,7 @@ public class MciMp3Tests : IDisposable, MainFormMessageInterface
 		int ms = (int)Math.Round(BitConverter.ToInt32(wav, 40) / 176.4);
 		Assert.InRange(ms, length, length + 400);
 		Assert.Equal(length, events.Distinct().Where(e => e.mdStatus == "recordwavprogress1").Sum(e => e.d2));
+		Assert.All(events.Where(e => e.mdStatus == "recordwavprogress1"), e => Assert.InRange(e.i1, 1, 2));
 	}
 
 	[Fact]
