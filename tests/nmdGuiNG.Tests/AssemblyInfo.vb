@@ -81,10 +81,30 @@ Friend Module TestDeck
     End Function
 
     ''' <summary>
+    ''' Selects the tracks and sets the settings dialog's method, output tab, folder and "%NN" file
+    ''' names; returns the dialog for the test's other settings.
+    ''' </summary>
+    Function RecordSettings(ByVal fm As nmdGuiNG.winNMD.FormMain, ByVal tracks As Integer(), ByVal folder As String, ByVal mci As Boolean, ByVal mp3 As Boolean) As nmdGuiNG.FormCopy
+        Dim list As ListView = Find(Of ListView)(fm, "ListViewSongs")
+        ' Under Mono a list view keeps its selection only once it has a handle.
+        Dim handle As IntPtr = list.Handle
+        For Each t As Integer In tracks
+            list.Items(t - 1).Selected = True
+        Next
+        Dim dlg As nmdGuiNG.FormCopy = fm.copyDialog
+        Find(Of RadioButton)(dlg, If(mci, "RadioButtonMCI", "RadioButtonDirectX")).Checked = True
+        Find(Of TabControl)(dlg, "TabControlOutputFormat").SelectedIndex = If(mp3, 1, 0)
+        Find(Of TextBox)(dlg, "TextBoxFolder").Text = folder
+        Find(Of TextBox)(dlg, "TextBoxFormat").Text = "%NN"
+        Return dlg
+    End Function
+
+    ''' <summary>
     ''' Runs the main window's record handler and presses the settings dialog's start button once
     ''' the dialog shows; the button is pressed on its own tab, as Mono only presses a shown one.
+    ''' Returns the progress window the recording shows.
     ''' </summary>
-    Sub RunRecordHandler(ByVal fm As nmdGuiNG.winNMD.FormMain)
+    Function RunRecordHandler(ByVal fm As nmdGuiNG.winNMD.FormMain) As nmdGuiNG.FormProgress
         Dim dlg As nmdGuiNG.FormCopy = fm.copyDialog
         Dim start As Button = Find(Of Button)(dlg, "ButtonRecStart")
         Find(Of TabControl)(dlg, "TabControl2").SelectedTab = CType(start.Parent, TabPage)
@@ -92,5 +112,6 @@ Friend Module TestDeck
         AddHandler dlg.VisibleChanged, press
         fm.MenuItemRecSelection_Click(Nothing, EventArgs.Empty)
         RemoveHandler dlg.VisibleChanged, press
-    End Sub
+        Return Application.OpenForms.OfType(Of nmdGuiNG.FormProgress)().Single(Function(f) f.Visible)
+    End Function
 End Module

@@ -46,23 +46,13 @@ Public Class BurnTests
     ''' returns the progress window while it runs; its status lines are collected.
     ''' </summary>
     Private Function Record(eraseChoice As Integer, Optional dontReRecord As Boolean = False) As FormProgress
-        Dim list As ListView = Find(Of ListView)(fm, "ListViewSongs")
-        ' Under Mono a list view keeps its selection only once it has a handle.
-        Dim lh As IntPtr = list.Handle
-        list.Items(0).Selected = True
-        list.Items(1).Selected = True
-        Dim dlg As FormCopy = fm.copyDialog
-        Find(Of RadioButton)(dlg, "RadioButtonDirectX").Checked = True
-        Find(Of TabControl)(dlg, "TabControlOutputFormat").SelectedIndex = 0
-        Find(Of TextBox)(dlg, "TextBoxFolder").Text = folder
-        Find(Of TextBox)(dlg, "TextBoxFormat").Text = "%NN"
+        Dim dlg As FormCopy = RecordSettings(fm, {1, 2}, folder, False, False)
         Find(Of CheckBox)(dlg, "CheckBoxOneFile").Checked = False
         Find(Of CheckBox)(dlg, "CheckBoxDontReRecord").Checked = dontReRecord
         Find(Of CheckBox)(dlg, "checkBoxDoNotDeleteWAV").Checked = False
         Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = True
         Find(Of ComboBox)(dlg, "ComboBoxEraseRW").SelectedIndex = eraseChoice
-        RunRecordHandler(fm)
-        Dim progress As FormProgress = Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
+        Dim progress As FormProgress = RunRecordHandler(fm)
         Dim line As StatusBar = Find(Of StatusBar)(progress, "LabelFortschritt")
         AddHandler line.TextChanged, Sub(s, e)
                                          SyncLock status

@@ -28,21 +28,11 @@ Public Class Mp3Tests
 
     ''' <summary>Records the tracks with the MCI button and the chosen output tab, closes the progress window once done and returns its encoding bar's value.</summary>
     Private Function Record(tracks As Integer(), mp3 As Boolean, keepWav As Boolean) As Integer
-        Dim list As ListView = Find(Of ListView)(fm, "ListViewSongs")
-        Dim listHandle As IntPtr = list.Handle
-        For Each t As Integer In tracks
-            list.Items(t - 1).Selected = True
-        Next
-        Dim dlg As FormCopy = fm.copyDialog
-        Find(Of RadioButton)(dlg, "RadioButtonMCI").Checked = True
-        Find(Of TabControl)(dlg, "TabControlOutputFormat").SelectedIndex = If(mp3, 1, 0)
-        Find(Of TextBox)(dlg, "TextBoxFolder").Text = folder
-        Find(Of TextBox)(dlg, "TextBoxFormat").Text = "%NN"
+        Dim dlg As FormCopy = RecordSettings(fm, tracks, folder, True, mp3)
         Find(Of CheckBox)(dlg, "CheckBoxOneFile").Checked = False
         Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = False
         Find(Of CheckBox)(dlg, "checkBoxDoNotDeleteWAV").Checked = keepWav
-        RunRecordHandler(fm)
-        Dim progress As FormProgress = Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
+        Dim progress As FormProgress = RunRecordHandler(fm)
         Dim cancel As Button = Find(Of Button)(progress, "ButtonCancel")
         Dim until As DateTime = DateTime.Now.AddSeconds(30)
         While Not (cancel.Enabled AndAlso cancel.Text = winNMD.FormMain.myResource.GetString("close")) AndAlso DateTime.Now < until

@@ -41,23 +41,12 @@ Public Class RecordTests
     ''' on its tab and leaves the recording running.
     ''' </summary>
     Private Sub StartRecording(tracks As Integer(), oneFile As Boolean, Optional dontReRecord As Boolean = False, Optional mci As Boolean = False)
-        Dim list As ListView = Find(Of ListView)(fm, "ListViewSongs")
-        ' A list shows a selection only once it has a window.
-        Dim handle As IntPtr = list.Handle
-        For Each t As Integer In tracks
-            list.Items(t - 1).Selected = True
-        Next
-        Dim dlg As FormCopy = fm.copyDialog
-        Find(Of RadioButton)(dlg, If(mci, "RadioButtonMCI", "RadioButtonDirectX")).Checked = True
-        Find(Of TabControl)(dlg, "TabControlOutputFormat").SelectedIndex = 0
-        Find(Of TextBox)(dlg, "TextBoxFolder").Text = folder
-        Find(Of TextBox)(dlg, "TextBoxFormat").Text = "%NN"
+        Dim dlg As FormCopy = RecordSettings(fm, tracks, folder, mci, False)
         Find(Of CheckBox)(dlg, "CheckBoxOneFile").Checked = oneFile
         Find(Of CheckBox)(dlg, "CheckBoxCreateCUEsheets").Checked = True
         Find(Of CheckBox)(dlg, "CheckBoxDontReRecord").Checked = dontReRecord
         Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = False
-        RunRecordHandler(fm)
-        progress = Application.OpenForms.OfType(Of FormProgress)().Single(Function(f) f.Visible)
+        progress = RunRecordHandler(fm)
     End Sub
 
     ''' <summary>Waits for the progress window's close button, closes it and returns its status lines.</summary>
