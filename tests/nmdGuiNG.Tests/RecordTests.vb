@@ -91,12 +91,12 @@ Public Class RecordTests
 
     <Fact>
     Public Sub RecordsEachSelectedTrackToAWavCutToItsLength()
-        StartRecording({2, 4}, False)
-        Dim lines As String() = WaitUntilDone(Length(2, 4) + 20000)
+        StartRecording({2, 5}, False)
+        Dim lines As String() = WaitUntilDone(Length(2, 5) + 20000)
         AssertWav(Path.Combine(folder, "02.wav"), Length(2))
-        AssertWav(Path.Combine(folder, "04.wav"), Length(4))
+        AssertWav(Path.Combine(folder, "05.wav"), Length(5))
         Assert.Empty(Directory.GetFiles(folder, "*.cue"))
-        Assert.Equal({"Track 2: 100%", "Recorded tracks 2 to 2 (100%)", "Track 4: 100%", "Recorded tracks 4 to 4 (100%)"}, lines.Where(Function(l) Not l.StartsWith("Recording") AndAlso l <> "---").ToArray())
+        Assert.Equal({"Track 2: 100%", "Recorded tracks 2 to 2 (100%)", "Track 5: 100%", "Recorded tracks 5 to 5 (100%)"}, lines.Where(Function(l) Not l.StartsWith("Recording") AndAlso l <> "---").ToArray())
     End Sub
 
     <Fact>

@@ -53,18 +53,19 @@ public class MciMp3Tests : IDisposable, MainFormMessageInterface
 	[Fact]
 	public void RecordingThroughMciWritesAWavOfTheTracksLength()
 	{
-		int length = md.getTrackLength(1) + md.getTrackLength(2);
-		Assert.Equal(0, Record("t1-2", Format16Stereo, 1, 2));
-		byte[] wav = File.ReadAllBytes(Path.Combine(dir, "t1-2.wav"));
+		int length = md.getTrackLength(2) + md.getTrackLength(3);
+		Assert.Equal(0, Record("t2-3", Format16Stereo, 2, 3));
+		byte[] wav = File.ReadAllBytes(Path.Combine(dir, "t2-3.wav"));
 		Assert.Equal("RIFF", System.Text.Encoding.ASCII.GetString(wav, 0, 4));
 		Assert.Equal(wav.Length - 8, BitConverter.ToInt32(wav, 4));
 		Assert.Equal(2, BitConverter.ToInt16(wav, 22));
 		Assert.Equal(44100, BitConverter.ToInt32(wav, 24));
 		Assert.Equal(16, BitConverter.ToInt16(wav, 34));
 		int ms = (int)Math.Round(BitConverter.ToInt32(wav, 40) / 176.4);
-		Assert.InRange(ms, length, length + 400);
+		// The recorder times the run in whole milliseconds (GetTickCount).
+		Assert.InRange(ms, length - 1, length + 400);
 		Assert.Equal(length, events.Distinct().Where(e => e.mdStatus == "recordwavprogress1").Sum(e => e.d2));
-		Assert.All(events.Where(e => e.mdStatus == "recordwavprogress1"), e => Assert.InRange(e.i1, 1, 2));
+		Assert.All(events.Where(e => e.mdStatus == "recordwavprogress1"), e => Assert.InRange(e.i1, 2, 3));
 	}
 
 	[Fact]
