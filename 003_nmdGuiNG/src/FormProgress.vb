@@ -217,7 +217,11 @@ Public Class FormProgress
     Private Sub FormProgress_Closing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' The window is never really closed, only hidden by the close path, so the same instance
         ' can be reused. Application.Exit raises no Closing on Windows; Mono asks every form.
-        If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
+        ' When the program ends, the recorder's notification thread ends with it, as on hiding.
+        If e.CloseReason = CloseReason.ApplicationExitCall Then
+            If Not myDX9 Is Nothing Then myDX9.DoneNotifications()
+            Exit Sub
+        End If
         e.Cancel = True
         If Me.ButtonCancel.Text = myResource.GetString("close") Then
             ButtonCancel_Click(sender, e)

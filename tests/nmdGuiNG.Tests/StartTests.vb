@@ -135,6 +135,38 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ClosingRegistrationWhileItsTestRecordingRunsStopsTheRecordingThreads()
+        Const hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "regrec" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim fm As FormMain = NewMain()
+        Dim progress As FormProgress = Nothing
+        Dim worker As Threading.Thread = Nothing
+        Try
+            ' Records as the dialog's test recording does, then the dialog is closed.
+            Assert.True(OnModal(AddressOf fm.Show, AddressOf IsReg,
+                Sub(f)
+                    fm.readMDtracks()
+                    RecordSettings(fm, {1}, folder, False, False)
+                    progress = RunRecordHandler(fm)
+                    Dim bar As ProgressBar = Find(Of ProgressBar)(progress, "ProgressBarMDstatus")
+                    Pump(Function() bar.Value > 0, 20000)
+                    worker = CType(GetType(FormMain).GetField("work", hidden).GetValue(fm), Threading.Thread)
+                End Sub))
+            ' Either foreground thread left running would keep the process alive.
+            Assert.True(worker.Join(5000))
+            Dim recorder As Object = GetType(FormProgress).GetField("myDX9", hidden).GetValue(progress)
+            Dim notifyThread As Threading.Thread = CType(GetType(DirectXSoundRecorder).GetField("NotifyThread", hidden).GetValue(recorder), Threading.Thread)
+            ' Application.Exit asks the still shown progress window, as the catcher lets no exit through.
+            Assert.False(CBool(GetType(Form).GetMethod("FireClosingEvents", hidden).Invoke(progress, {CloseReason.ApplicationExitCall, False})))
+            Assert.True(notifyThread.Join(5000))
+        Finally
+            If progress IsNot Nothing Then progress.Hide()
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OnlyThePurchaseAddressesStoreAKeyAndThatKeyPassesTheStart()
         Dim fm As FormMain = NewMain()
         Dim reg As FormReg = NewReg(fm)

@@ -533,7 +533,9 @@ Namespace winNMD
                     form.myWeb.Width = form.TextBoxURL.Width
                     form.Timer1.Enabled = True
                     form.ShowDialog()
-                    If Not form.ButtonTest.Enabled Then Application.Exit()
+                    ' Application.Exit raises no Closed, so the end goes through the window's own, which
+                    ' also stops a recording that the dialog's test recording started.
+                    If Not form.ButtonTest.Enabled Then FormMain_Closed(Me, EventArgs.Empty)
                 Else
                     stage = 1
                 End If
