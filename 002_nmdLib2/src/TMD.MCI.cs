@@ -50,9 +50,7 @@ namespace MDaccess
 				{
 					Thread.Sleep(Math.Min(250, songLength - reported));
 					int done = Math.Min(songLength, getCurrentTimeTick() - started);
-					// Once the run's last track ends the deck moves on, after the disc's last back to track 1.
-					int current = getCurrentTrack();
-					cancel = showStatus("recordwavprogress1", current >= starttrack && current <= endtrack ? current : (int)endtrack, (int)endtrack, 100.0 * done / songLength, done - reported, fileName, null) != 0;
+					cancel = showStatus("recordwavprogress1", recordingTrack(starttrack, endtrack), (int)endtrack, 100.0 * done / songLength, done - reported, fileName, null) != 0;
 					reported = done;
 				}
 				stop();

@@ -110,6 +110,15 @@ namespace MDaccess
 
 		public int getCurrentTrack() => D.CurrentTrack;
 		public int getCurrentTrackPosition() => D.Position;
+		/// <summary>
+		/// The track a recording of starttrack..endtrack is at: once the run's last track ends the
+		/// deck moves on, after the disc's last back to track 1.
+		/// </summary>
+		int recordingTrack(uint starttrack, uint endtrack)
+		{
+			int track = getCurrentTrack();
+			return track >= starttrack && track <= endtrack ? track : (int)endtrack;
+		}
 		public int getState() => (int)D.State;
 		public void play() => D.Play();
 		public void pause() => D.Pause();

@@ -216,8 +216,8 @@ Public Class FormProgress
 
     Private Sub FormProgress_Closing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' The window is never really closed, only hidden by the close path, so the same instance
-        ' can be reused. Application.Exit raises no Closing on Windows; Mono asks every form.
-        ' When the program ends, the recorder's notification thread ends with it, as on hiding.
+        ' can be reused. Application.Exit is let through (Mono asks hidden forms too), and the
+        ' recorder's notification thread ends as on hiding, so it does not keep the program running.
         If e.CloseReason = CloseReason.ApplicationExitCall Then
             If Not myDX9 Is Nothing Then myDX9.DoneNotifications()
             Exit Sub

@@ -59,6 +59,11 @@ Friend Module TestDeck
         Return CType(parent.Controls.Find(name, True)(0), T)
     End Function
 
+    ''' <summary>Asks the window whether it may close, as Mono's Close and Application.Exit do; True is a refusal.</summary>
+    Function AsksToClose(ByVal window As Form, ByVal reason As CloseReason) As Boolean
+        Return CBool(GetType(Form).GetMethod("FireClosingEvents", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(window, {reason, False}))
+    End Function
+
     ''' <summary>
     ''' Writes a disc file of SP tracks ("length-in-ms title" each), points the deck stand-in at it
     ''' and returns a main window connected to it, built but not shown (behind the licence check),

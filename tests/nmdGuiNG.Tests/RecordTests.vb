@@ -140,10 +140,8 @@ Public Class RecordTests
         StartRecording({3}, False)
         Dim cancel As Button = Find(Of Button)(progress, "ButtonCancel")
         Pump(Function() cancel.Text = winNMD.FormMain.myResource.GetString("close"), Length(3) + 20000)
-        ' Asks the window as Mono's Close and Application.Exit do; True is a refusal.
-        Dim asks As Func(Of CloseReason, Boolean) = Function(r) CBool(GetType(Form).GetMethod("FireClosingEvents", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(progress, {r, False}))
-        Assert.False(asks(CloseReason.ApplicationExitCall))
-        Assert.True(asks(CloseReason.UserClosing))
+        Assert.False(AsksToClose(progress, CloseReason.ApplicationExitCall))
+        Assert.True(AsksToClose(progress, CloseReason.UserClosing))
         Assert.False(progress.Visible)
     End Sub
 

@@ -158,7 +158,7 @@ Public Class StartTests
             Dim recorder As Object = GetType(FormProgress).GetField("myDX9", hidden).GetValue(progress)
             Dim notifyThread As Threading.Thread = CType(GetType(DirectXSoundRecorder).GetField("NotifyThread", hidden).GetValue(recorder), Threading.Thread)
             ' Application.Exit asks the still shown progress window, as the catcher lets no exit through.
-            Assert.False(CBool(GetType(Form).GetMethod("FireClosingEvents", hidden).Invoke(progress, {CloseReason.ApplicationExitCall, False})))
+            Assert.False(AsksToClose(progress, CloseReason.ApplicationExitCall))
             Assert.True(notifyThread.Join(5000))
         Finally
             If progress IsNot Nothing Then progress.Hide()
