@@ -68,6 +68,7 @@ Public Class DirectXSoundRecorder
 
     'are we capturing?
     Private Capturing As Boolean = False
+    Private ReadOnly captureLock As New Object
 
     'devices
     Public devices As New CaptureDevicesCollection
@@ -116,8 +117,10 @@ Public Class DirectXSoundRecorder
             NotificationEvent.WaitOne(Timeout.Infinite, True)
 
             ' RecordCapturedData is also called from StartOrStopRecord on stop, so both paths
-            ' advance NextCaptureOffset and write through Writer.
-            RecordCapturedData()
+            ' advance NextCaptureOffset and write through Writer, one at a time.
+            SyncLock captureLock
+                RecordCapturedData()
+            End SyncLock
         End While
 
     End Sub
@@ -201,6 +204,7 @@ Public Class DirectXSoundRecorder
 
         'Create the DirectSound device object 
         Try
+            If Not (applicationDevice Is Nothing) Then applicationDevice.Dispose()
             applicationDevice = New Capture(CaptureDeviceGuid)
 
 
@@ -213,23 +217,25 @@ Public Class DirectXSoundRecorder
     ''' <param name="size">max number of bytes to read</param>
     Private Sub Filler(ByVal data As System.IntPtr, ByVal size As Integer)
 
-        If playBackBuffer.Count > 0 Then
+        SyncLock playBackBuffer.SyncRoot
+            If playBackBuffer.Count > 0 Then
 
-            Dim buff1 As Byte() = CType(playBackBuffer.Item(0), Byte())
-            playBackBuffer.RemoveAt(0)
+                Dim buff1 As Byte() = CType(playBackBuffer.Item(0), Byte())
+                playBackBuffer.RemoveAt(0)
 
-            ' A queued chunk whose length differs from the requested size is dropped and zeros are
-            ' written instead; an empty queue also gives zeros.
-            If buff1.Length = size Then
-                System.Runtime.InteropServices.Marshal.Copy(buff1, 0, data, size)
+                ' A queued chunk whose length differs from the requested size is dropped and zeros are
+                ' written instead; an empty queue also gives zeros.
+                If buff1.Length = size Then
+                    System.Runtime.InteropServices.Marshal.Copy(buff1, 0, data, size)
+                Else
+                    Dim est(size) As Byte
+                    System.Runtime.InteropServices.Marshal.Copy(est, 0, data, size)
+                End If
             Else
                 Dim est(size) As Byte
                 System.Runtime.InteropServices.Marshal.Copy(est, 0, data, size)
             End If
-        Else
-            Dim est(size) As Byte
-            System.Runtime.InteropServices.Marshal.Copy(est, 0, data, size)
-        End If
+        End SyncLock
 
     End Sub
 
@@ -402,46 +408,48 @@ Public Class DirectXSoundRecorder
             debOut("Start recording at : " + recordStartTiming.ToString())
 
         Else
-            If Not (applicationBuffer Is Nothing) Then
+            SyncLock captureLock
+                If Not (applicationBuffer Is Nothing) Then
 
-                'when user asks to finish recording, set point in time which
-                'identified end of recording (minus lagtime of x ms)
-                'this is highly precise way to define exactly the proposed end of 
-                'the song which equals with the mix-timing of out-mixer
-                timeEndRecordingIssued = mymd.getCurrentTimeTick()
+                    'when user asks to finish recording, set point in time which
+                    'identified end of recording (minus lagtime of x ms)
+                    'this is highly precise way to define exactly the proposed end of 
+                    'the song which equals with the mix-timing of out-mixer
+                    timeEndRecordingIssued = mymd.getCurrentTimeTick()
 
-                applicationBuffer.Stop()
-                RecordCapturedData()
+                    applicationBuffer.Stop()
+                    RecordCapturedData()
 
-                'trim file and re-set header params
-                trimWAV()
+                    'trim file and re-set header params
+                    trimWAV()
 
-                ' The RIFF size is data bytes + 36, the header minus its first 8 bytes. For 176400
-                ' data bytes, offset 4 gets 176436 and offset 40 gets 176400.
-                Writer.Seek(4, SeekOrigin.Begin)
-                ' Parse throws OverflowException if SampleCount is negative or exceeds
-                ' UInt32.MaxValue.
-                Dim chunkSizeBytes As UInt32 = UInt32.Parse((SampleCount).ToString())
-                Dim headerSizeFourBytes As UInt32 = UInt32.Parse((SampleCount + 36).ToString())
-                Writer.Write(headerSizeFourBytes)
-                Writer.Seek((40), SeekOrigin.Begin)
-                Writer.Write(chunkSizeBytes)
+                    ' The RIFF size is data bytes + 36, the header minus its first 8 bytes. For 176400
+                    ' data bytes, offset 4 gets 176436 and offset 40 gets 176400.
+                    Writer.Seek(4, SeekOrigin.Begin)
+                    ' Parse throws OverflowException if SampleCount is negative or exceeds
+                    ' UInt32.MaxValue.
+                    Dim chunkSizeBytes As UInt32 = UInt32.Parse((SampleCount).ToString())
+                    Dim headerSizeFourBytes As UInt32 = UInt32.Parse((SampleCount + 36).ToString())
+                    Writer.Write(headerSizeFourBytes)
+                    Writer.Seek((40), SeekOrigin.Begin)
+                    Writer.Write(chunkSizeBytes)
 
-                ' Closing the writer also closes WaveFile.
-                Writer.Close()
+                    ' Closing the writer also closes WaveFile.
+                    Writer.Close()
 
-                Writer = Nothing
-                WaveFile = Nothing
+                    Writer = Nothing
+                    WaveFile = Nothing
 
-                debOut("Wave file size: " + SampleCount.ToString())
-                debOut("Wave file size (/4): " + (SampleCount / 4).ToString())
+                    debOut("Wave file size: " + SampleCount.ToString())
+                    debOut("Wave file size (/4): " + (SampleCount / 4).ToString())
 
-                SampleCount = 0
+                    SampleCount = 0
 
-                maxVolLeft = 0
-                maxVolRight = 0
+                    maxVolLeft = 0
+                    maxVolRight = 0
 
-            End If
+                End If
+            End SyncLock
         End If
     End Sub
 

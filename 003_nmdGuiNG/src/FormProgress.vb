@@ -77,7 +77,7 @@ Public Class FormProgress
     Private Function getTime(ByVal p As Integer) As String
         Dim tmp As Double = p / 1000
         ' Milliseconds to m:ss, e.g. 125400 gives "2:05".
-        getTime = Math.Floor(tmp / 60).ToString & ":" & get00(CStr(Math.Round((tmp Mod 60), 0)))
+        getTime = Math.Floor(tmp / 60).ToString & ":" & get00(CStr(Math.Floor(tmp Mod 60)))
     End Function
 
     Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click

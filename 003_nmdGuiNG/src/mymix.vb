@@ -79,7 +79,8 @@ Public Class mymix
         Return mMixers.Playback.Lines.Item(input).Name
     End Function
     ''' <summary>
-    ''' Returns the index of the first playback line whose name matches recName.
+    ''' Returns the index of the first playback line whose name matches recName, or -1 when none
+    ''' does.
     ''' </summary>
     Function getPlayNumFromRecNameAndSndCard(ByVal sndcard As Integer, ByVal recName As String) As Integer
         ' The match ignores case, so "Line In" equals "LINE IN".
@@ -88,6 +89,7 @@ Public Class mymix
 
 
         maxnum = getPlayInputCount(sndcard)
+        getPlayNumFromRecNameAndSndCard = -1
         If maxnum > 0 Then
             For i = 0 To maxnum - 1
                 ' A line whose name cannot be read is skipped, and the search goes on to the next
@@ -122,6 +124,7 @@ Public Class mymix
 
         Dim playInputName As String
         maxnum = getPlayInputCount(sndcard)
+        getPlayNumFromRecNum = -1
         If maxnum > 0 Then
             For i = 0 To maxnum - 1
                 Try

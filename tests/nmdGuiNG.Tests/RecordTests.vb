@@ -115,6 +115,17 @@ Public Class RecordTests
     End Sub
 
     <Fact>
+    Public Sub ATitleHoldingANameMarkerGoesIntoTheFileNameAsItIs()
+        fm.md.setTrackName(3, "50%Tea")
+        Dim dlg As FormCopy = RecordSettings(fm, {3}, folder, False, False)
+        Find(Of TextBox)(dlg, "TextBoxFormat").Text = "%NN %T"
+        Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = False
+        progress = RunRecordHandler(fm)
+        WaitUntilDone(Length(3) + 20000)
+        AssertWav(Path.Combine(folder, "03 50%Tea.wav"), Length(3))
+    End Sub
+
+    <Fact>
     Public Sub DontReRecordKeepsAnExistingWav()
         File.WriteAllText(Path.Combine(folder, "02.wav"), "kept")
         StartRecording({2, 3}, False, True)

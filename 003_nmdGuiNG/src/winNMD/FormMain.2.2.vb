@@ -26,7 +26,7 @@ Partial Public Class FormMain
         ''' 30, four spaces, comment 29, track 1, zero 1.
         ''' </summary>
         Private Sub addTag(ByVal fileName As String, ByVal trackName As String, ByVal trackArtist As String, ByVal album As String, ByVal trackN As Integer)
-            Dim sw As New System.IO.StreamWriter(fileName + ".mp3", True)
+            Dim sw As New System.IO.StreamWriter(fileName + ".mp3", True, System.Text.Encoding.GetEncoding(1252))
             Dim c As Char
             Dim tmp As String = "TAG     "
             sw.Write(tmp.ToCharArray(0, 3))
@@ -101,7 +101,7 @@ Partial Public Class FormMain
         Private Function getTime(ByVal p As Integer) As String
             Dim f As Double
             f = p / 1000
-            getTime = Math.Floor(f / 60).ToString & ":" & get00(CStr(Math.Round(f Mod 60, 0)))
+            getTime = Math.Floor(f / 60).ToString & ":" & get00(CStr(Math.Floor(f Mod 60)))
         End Function
 
         ''' <summary>
@@ -220,11 +220,11 @@ Partial Public Class FormMain
 
         Private Function getFileName(ByVal fileName As String, ByVal track As Integer, ByVal lasttrack As Integer) As String
 
-            ' Repeats while a marker or forbidden character remains after position 0, so markers
-            ' brought in by a track name or album are expanded on the next pass.
-            While fileName.IndexOf("%TT") > 0 Or fileName.IndexOf("%T") > 0 Or fileName.IndexOf("%LT") > 0 Or fileName.IndexOf("%N") > 0 Or fileName.IndexOf("%NN") > 0 Or fileName.IndexOf("%NNN") > 0 Or fileName.IndexOf("%BIT") > 0 Or fileName.IndexOf("%MODE") > 0 Or fileName.IndexOf("%D") > 0 _
+            ' One pass when a marker or forbidden character stands after position 0; markers
+            ' brought in by a track name or album stay as they are.
+            If fileName.IndexOf("%TT") > 0 Or fileName.IndexOf("%T") > 0 Or fileName.IndexOf("%LT") > 0 Or fileName.IndexOf("%N") > 0 Or fileName.IndexOf("%NN") > 0 Or fileName.IndexOf("%NNN") > 0 Or fileName.IndexOf("%BIT") > 0 Or fileName.IndexOf("%MODE") > 0 Or fileName.IndexOf("%D") > 0 _
                   Or fileName.IndexOf("/") > 0 Or fileName.IndexOf("*") > 0 Or fileName.IndexOf("?") > 0 _
-                  Or fileName.IndexOf("""") > 0 Or fileName.IndexOf("<") > 0 Or fileName.IndexOf(">") > 0
+                  Or fileName.IndexOf("""") > 0 Or fileName.IndexOf("<") > 0 Or fileName.IndexOf(">") > 0 Then
                 If fileName.IndexOf("TT") > 0 Then
                     Dim tmp2 As String = getTime(md.getTrackLength(track))
                     ' "3:05" becomes "3m05s".
@@ -264,7 +264,7 @@ Partial Public Class FormMain
                 fileName = fileName.Replace("?", "_")
                 fileName = fileName.Replace("""", "_")
                 fileName = fileName.Replace("|", "_")
-            End While
+            End If
 
             getFileName = fileName
 

@@ -144,7 +144,7 @@ Partial Public Class FormMain
                     Next
                     cueShit.Close()
                 End If
-                Dim x As Integer
+                Dim x As Integer = 0
                 If Not (mp3) Then
                     ' Records unless the WAV already exists and re-recording is switched off.
                     If Not (File.Exists(filename & ".wav")) Or (File.Exists(filename & ".wav") And Not (myMainForm.copyDialog.CheckBoxDontReRecord.Checked)) Then
@@ -165,7 +165,7 @@ Partial Public Class FormMain
                         While lameThread.IsAlive
                             Threading.Thread.Sleep(100)
                         End While
-                        progress.trackLabel = tempStr
+                        progress.LabelFortschritt.Text = tempStr
                     End If
                     lame = New ThreadMyMP3
                     lameThread = New Thread(New ThreadStart(AddressOf lame.MyThreadProc))
@@ -240,6 +240,7 @@ Partial Public Class FormMain
                     burner = New XPBurn.XPBurnCD()
                 Catch ex As Exception
                     MsgBox(myResource.GetString("errorCD").Replace("/s1", ex.Message), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myResource.GetString("errorCDtitle"))
+                    GoTo ende1
                 End Try
                 Try
                     ' Index 1 erases a rewritable disc fully, index 2 quickly, 0 leaves it as is.
@@ -317,7 +318,7 @@ Partial Public Class FormMain
 
                 End If
             End If
-' Reached normally and by the cancel jump; polls every 100 ms until both the last encoder and the
+' Reached normally, by the cancel jump and when no burner can be made; polls every 100 ms until both the last encoder and the
 ' burner are done.
 ende1:
             Dim mymp3burning As Boolean = False
