@@ -41,6 +41,7 @@ Public Class FormFreedb
             If response.ContentType.Substring(0, 4) <> "text" Then
                 MsgBox("Error. Result is not in text format.", MsgBoxStyle.Exclamation, "Access to freedb failed")
                 ButtonOK.Enabled = False
+                response.Close()
                 Exit Sub
             End If
 
@@ -88,13 +89,14 @@ Public Class FormFreedb
                     If antwort.IndexOf("TTITLE") >= 0 And antwort.IndexOf("=") > 0 Then
                         ButtonOK.Enabled = True
                         ' Consecutive lines with the same key continue one title and are appended
-                        ' to its list item.
+                        ' to its list item and the clipboard text. The title is all after the first "=".
                         If antwort.Split("="c)(0) = oldtitle And Not lvItem Is Nothing Then
-                            lvItem.Text = lvItem.Text & antwort.Split("="c)(1)
+                            lvItem.Text = lvItem.Text & antwort.Substring(antwort.IndexOf("=") + 1)
+                            pasteString = pasteString & antwort.Substring(antwort.IndexOf("=") + 1)
                         Else
                             tnr = tnr + 1
-                            title = CStr(tnr) & ": " & antwort.Split("="c)(1)
-                            pasteString = pasteString & vbNewLine & antwort.Split("="c)(1)
+                            title = CStr(tnr) & ": " & antwort.Substring(antwort.IndexOf("=") + 1)
+                            pasteString = pasteString & vbNewLine & antwort.Substring(antwort.IndexOf("=") + 1)
                             lvItem = ListViewSonglist.Items.Add(title)
                             ' The key stays unique because each title carries its running number.
                             titleList.Add(title, lvItem.ToString)
@@ -102,8 +104,8 @@ Public Class FormFreedb
                         oldtitle = antwort.Split("="c)(0)
                     End If
                     If antwort.IndexOf("DTITLE=") >= 0 Then
-                        pasteString = pasteString & vbNewLine & antwort.Split("="c)(1)
-                        TextBoxDiscTitle.Text = antwort.Split("="c)(1)
+                        pasteString = pasteString & vbNewLine & antwort.Substring(antwort.IndexOf("=") + 1)
+                        TextBoxDiscTitle.Text = TextBoxDiscTitle.Text & antwort.Substring(antwort.IndexOf("=") + 1)
                     End If
                 End If
             Loop

@@ -98,7 +98,7 @@ Public Class FormReg
     End Sub
 
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
-
+        MyBase.OnLoad(e)
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
@@ -242,6 +242,7 @@ Public Class FormReg
     Private Sub MenuItemTestTitleFunction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemTestTitleFunction.Click
         Try
             Dim oldName As String = mform.md.getTrackName(1)
+            Dim oldNameDB As String = mform.md.getTrackNameDB(1)
             Dim res1, res2, res3, res4, res5, res6 As Boolean
             res1 = checkNameSB("Test Title 123") 'single byte string Section
             res2 = checkNameSB("ﾀﾅｶ ﾀﾛｳ") 'single byte Japanese String
@@ -249,6 +250,8 @@ Public Class FormReg
             res4 = checkNameDB("Test Title 123", "Ｔｅｓｔ　Ｔｉｔｌｅ　１２３") 'multi Byte
             res5 = checkNameDB("ﾀﾅｶ ﾀﾛｳ　。　タナカ　タロウ", "タナカ　タロウ　。　タナカ　タロウ")
             res6 = checkNameDB("勾", "勾") 'Chinese 勾
+            mform.md.setTrackName(1, oldName)
+            mform.md.setTrackNameDB(1, oldNameDB)
 
             If res1 And res2 And res3 And res4 And res5 And res6 Then
                 MsgBox(winNMD.FormMain.myResource.GetString("renameResultOK"), MsgBoxStyle.Information, winNMD.FormMain.myResource.GetString("renameResultOKTitle"))

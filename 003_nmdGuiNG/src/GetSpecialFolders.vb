@@ -22,6 +22,7 @@ Public Module specialFolders
             For Each folder In key.GetValueNames
                 folders.Add(folder, key.GetValue(folder, ""))
             Next
+            key.Close()
         End Sub
 
 

@@ -215,6 +215,8 @@ Public Class DeckTests
         Assert.Equal("My Disc", title.Text)
         RenameInPlace(0, "Walk")
         Assert.Equal("Walk", DeckNames()(0))
+        RenameInPlace(2, "Sun-Up ラーメン")
+        Assert.Equal("Sun-Up ﾗｰﾒﾝ", DeckNames()(2))
 
         fm.ComboBoxMultiByte.SelectedIndex = 1
         Assert.Equal({"", "タナカ　タロウ"}, Names().Take(2).ToArray())
@@ -250,6 +252,10 @@ Public Class DeckTests
     Public Sub MovesTheSelectionDownAndUp()
         Connect()
         Dim original As String() = DeckNames()
+        Selected(4, 5)
+        Run("ButtonReorderDown_Click")
+        Assert.Equal(original, DeckNames())
+        Assert.Equal({4, 5}, list.SelectedIndices.Cast(Of Integer)().ToArray())
         Selected(1, 2)
         Run("ButtonReorderDown_Click")
         Assert.Equal({"Morning Walk", "Short Tune", "ﾀﾅｶ ﾀﾛｳ", "Evening Rain", "Voice Memo", "Checked Out Song"}, DeckNames())
@@ -291,6 +297,9 @@ Public Class DeckTests
         RunAnswering("MenuItemImport_Click", Open(wav))
         Dim omg As String = Path.Combine(folder, "Song.omg")
         Assert.True(File.Exists(omg))
+        RunAnswering("MenuItem11_Click", Open(omg), Press("Cancel"))
+        Assert.True(fm.Timer1.Enabled)
+        Assert.Equal(6, list.Items.Count)
 
         RunAnswering("MenuItem11_Click", Open(omg), Sub(f)
                                                          CType(f, FormCheckoutMode).RadioButtonSP.Checked = True

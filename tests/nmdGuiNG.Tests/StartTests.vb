@@ -218,6 +218,7 @@ Public Class StartTests
         fm.errN = 0
 
         Assert.Equal(FormMain.myResource.GetString("renameResultOK"), MessageOf(AddressOf reg.MenuItemTestTitleFunction.PerformClick))
+        Assert.Equal({"One", ""}, {fm.md.getTrackName(1), fm.md.getTrackNameDB(1)})
 
         Dim code As String = reg.MenuItem16__Click()
         Dim label1Click As MethodInfo = GetType(FormReg).GetMethod("Label1_Click", BindingFlags.Instance Or BindingFlags.NonPublic)

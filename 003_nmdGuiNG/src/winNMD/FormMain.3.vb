@@ -221,8 +221,8 @@ Partial Public Class FormMain
         Dim t As String
         t = torg
         Try
-            Dim FromChar As String = "ｦｧｨｩｪｫｬｭｮｯ-ｱｲｳｴｵｶｷｸｹｺｻｼｽｾｿﾀﾁﾂﾃﾄﾅﾆﾇﾈﾉﾊﾋﾌﾍﾎﾏﾐﾑﾒﾓﾔﾕﾖﾗﾘﾙﾚﾛﾜﾝ"
-            Dim ToChar As String = "ヲァィゥェォャュョッ－アイウエオカキクケコサシスセソタチツテトナニヌネノハヒフヘホマミムメモヤユヨラリルレロワン"
+            Dim FromChar As String = "ｦｧｨｩｪｫｬｭｮｯｰｱｲｳｴｵｶｷｸｹｺｻｼｽｾｿﾀﾁﾂﾃﾄﾅﾆﾇﾈﾉﾊﾋﾌﾍﾎﾏﾐﾑﾒﾓﾔﾕﾖﾗﾘﾙﾚﾛﾜﾝ"
+            Dim ToChar As String = "ヲァィゥェォャュョッーアイウエオカキクケコサシスセソタチツテトナニヌネノハヒフヘホマミムメモヤユヨラリルレロワン"
 
             Dim i As Integer
             For i = 0 To FromChar.Length - 1
@@ -240,8 +240,7 @@ Partial Public Class FormMain
                     Dim cw2 As String = FromChar.Substring(j, 1)
                     ' Each half-width character at index j becomes Chr(166 + j), built from the
                     ' ANSI code page. j = 0 (ｦ) gives Chr(166), and the last entry ﾝ (j = 55)
-                    ' gives Chr(221). The table also holds the ASCII hyphen, so hyphens are
-                    ' converted too.
+                    ' gives Chr(221).
                     If String.Compare(cw, cw2, True, System.Globalization.CultureInfo.CreateSpecificCulture("ja-JP")) = 0 Then
                         ' The replacement keeps the string length, so index i stays valid for the
                         ' rest of the loop.

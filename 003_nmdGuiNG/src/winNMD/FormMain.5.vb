@@ -27,12 +27,12 @@ Namespace winNMD
                 Exit Sub
             End If
             ' Timer1 is kept off while files transfer, and the Finally turns it back on even when
-            ' a transfer throws.
+            ' a transfer throws; a cancelled mode dialog turns it back on too.
             If OpenFileDialogOMG.ShowDialog = DialogResult.OK Then
                 StatusBar1.Text = myResource.GetString("checkout")
                 Timer1.Enabled = False
                 Dim mode As Integer
-                If checkoutModeForm.ShowDialog <> DialogResult.OK Then Exit Sub
+                If checkoutModeForm.ShowDialog <> DialogResult.OK Then Timer1.Enabled = True : Exit Sub
                 ' mode carries the SP choice of the dialog to transferOMG.
                 If checkoutModeForm.RadioButtonSP.Checked Then mode = 13 Else mode = 16
                 Try
@@ -178,7 +178,7 @@ Namespace winNMD
 
             Dim NumRows = ListViewSongs.Items.Count()
             ' Starting at -1 lets row 0 be moved. The loop stops at NumRows - 2, so a lone
-            ' selected last row is not moved down.
+            ' selected last row is not moved down, nor is a block that reaches the last row.
             Dim lastAlreadyMovedDown As Integer = -1
             Dim i As Integer, c As Integer
             For i = 0 To NumRows - 2
@@ -191,11 +191,9 @@ Namespace winNMD
                     End While
                     If i >= 0 Then
                         ' When the selection block runs to the last row there is no row below it,
-                        ' so the row count is used as the source and the index is stepped back
-                        ' into range.
+                        ' so the block stays where it is.
                         If lastAlreadyMovedDown = NumRows Then 'Checking for end of list
-                            md.moveTrackFromAtoB(lastAlreadyMovedDown, i + 1)
-                            lastAlreadyMovedDown -= 1
+                            Exit For
                         Else
                             ' Zero-based rows become one-based track numbers: the row below the
                             ' block moves to the block's first position.
@@ -398,6 +396,7 @@ Namespace winNMD
                 Dim uhOh As System.Net.WebResponse = www.GetResponse()
                 If uhOh.ContentType.Substring(0, 4) <> "text" Then
                     MsgBox("Error. Result is not in text format.", vbExclamation Or vbOKOnly, "Access to freedb failed")
+                    uhOh.Close()
                     Exit Sub
                 End If
                 freedbDialog.ComboBoxDiscs.Items.Clear()
@@ -445,10 +444,9 @@ Namespace winNMD
                         Dim y As Integer = 0
                         For i = 0 To ListViewSongs.Items.Count - 1
                             If ListViewSongs.Items(i).Selected Then
-                                ' Only the text between the first and second colon of the entry is
-                                ' used. An entry with no colon throws, and the Catch below reports
-                                ' it.
-                                Dim myStr As String = freedbDialog.ListViewSonglist.Items(y).Text.Split(New Char() {CType(":", Char)})(1)
+                                ' The text after the entry's first colon is used. An entry with no
+                                ' colon throws, and the Catch below reports it.
+                                Dim myStr As String = freedbDialog.ListViewSonglist.Items(y).Text.Split(New Char() {CType(":", Char)}, 2)(1)
                                 StatusBar1.Text = myResource.GetString("rename") + " " + CStr(i + 1) + "..."
                                 myStr = myStr.Trim 'Remove space
                                 If ComboBoxMultiByte.SelectedIndex = 1 Then md.setTrackNameDB(i + 1, getJis(myStr)) Else md.setTrackName(i + 1, getJisSingleByte(myStr))

@@ -144,7 +144,7 @@ Partial Public Class FormMain
         InitializeComponent()
         Trace.Listeners.Clear()
         Trace.Listeners.Add(New TextWriterTraceListener(Console.Out))
-        Trace.WriteLine("Win NMD started at: " & CStr(DateTime.Today))
+        Trace.WriteLine("Win NMD started at: " & CStr(DateTime.Now))
         ClassLibraryMDevents.myTools.singleton.messageListener1 = Me
     End Sub
 
