@@ -89,7 +89,8 @@ Public Class FormFreedb
                     If antwort.IndexOf("TTITLE") >= 0 And antwort.IndexOf("=") > 0 Then
                         ButtonOK.Enabled = True
                         ' Consecutive lines with the same key continue one title and are appended
-                        ' to its list item and the clipboard text. The title is all after the first "=".
+                        ' to its list item and the clipboard text. The title is all after the
+                        ' first "=".
                         If antwort.Split("="c)(0) = oldtitle And Not lvItem Is Nothing Then
                             lvItem.Text = lvItem.Text & antwort.Substring(antwort.IndexOf("=") + 1)
                             pasteString = pasteString & antwort.Substring(antwort.IndexOf("=") + 1)

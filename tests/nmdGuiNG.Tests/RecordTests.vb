@@ -40,8 +40,9 @@ Public Class RecordTests
     ''' Selects the tracks, starts the record handler, presses the settings dialog's start button
     ''' on its tab and leaves the recording running.
     ''' </summary>
-    Private Sub StartRecording(tracks As Integer(), oneFile As Boolean, Optional dontReRecord As Boolean = False, Optional mci As Boolean = False)
+    Private Sub StartRecording(tracks As Integer(), oneFile As Boolean, Optional dontReRecord As Boolean = False, Optional mci As Boolean = False, Optional format As String = "%NN")
         Dim dlg As FormCopy = RecordSettings(fm, tracks, folder, mci, False)
+        Find(Of TextBox)(dlg, "TextBoxFormat").Text = format
         Find(Of CheckBox)(dlg, "CheckBoxOneFile").Checked = oneFile
         Find(Of CheckBox)(dlg, "CheckBoxCreateCUEsheets").Checked = True
         Find(Of CheckBox)(dlg, "CheckBoxDontReRecord").Checked = dontReRecord
@@ -117,10 +118,7 @@ Public Class RecordTests
     <Fact>
     Public Sub ATitleHoldingANameMarkerGoesIntoTheFileNameAsItIs()
         fm.md.setTrackName(3, "50%Tea")
-        Dim dlg As FormCopy = RecordSettings(fm, {3}, folder, False, False)
-        Find(Of TextBox)(dlg, "TextBoxFormat").Text = "%NN %T"
-        Find(Of CheckBox)(dlg, "CheckBoxCreateAudioCD").Checked = False
-        progress = RunRecordHandler(fm)
+        StartRecording({3}, False, format:="%NN %T")
         WaitUntilDone(Length(3) + 20000)
         AssertWav(Path.Combine(folder, "03 50%Tea.wav"), Length(3))
     End Sub

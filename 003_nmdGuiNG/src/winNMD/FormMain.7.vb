@@ -318,8 +318,8 @@ Partial Public Class FormMain
 
                 End If
             End If
-' Reached normally, by the cancel jump and when no burner can be made; polls every 100 ms until both the last encoder and the
-' burner are done.
+' Reached normally, by the cancel jump and when no burner can be made; polls every 100 ms until
+' both the last encoder and the burner are done.
 ende1:
             Dim mymp3burning As Boolean = False
             If Not (burner Is Nothing) Then mymp3burning = burner.IsBurning
