@@ -1,365 +1,118 @@
-Imports System.Text
-
-Imports freeDbLib.Freedb
-Imports freeDbLib.Utils
-Imports freeDbLib.ID3
-Imports freeDbLib.Resources
-
 Partial Public Class FormCopy
     Inherits System.Windows.Forms.Form
 
-    <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart3()
-        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(FormCopy))
-        Me.Label17.Anchor = CType(resources.GetObject("Label17.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.Label17.AutoSize = CType(resources.GetObject("Label17.AutoSize"), Boolean)
-        Me.Label17.Dock = CType(resources.GetObject("Label17.Dock"), System.Windows.Forms.DockStyle)
-        Me.Label17.Enabled = CType(resources.GetObject("Label17.Enabled"), Boolean)
-        Me.Label17.Font = CType(resources.GetObject("Label17.Font"), System.Drawing.Font)
-        Me.Label17.Image = CType(resources.GetObject("Label17.Image"), System.Drawing.Image)
-        Me.Label17.ImageAlign = CType(resources.GetObject("Label17.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.Label17.ImageIndex = CType(resources.GetObject("Label17.ImageIndex"), Integer)
-        Me.Label17.ImeMode = CType(resources.GetObject("Label17.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.Label17.Location = CType(resources.GetObject("Label17.Location"), System.Drawing.Point)
-        Me.Label17.Name = "Label17"
-        Me.Label17.RightToLeft = CType(resources.GetObject("Label17.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.Label17.Size = CType(resources.GetObject("Label17.Size"), System.Drawing.Size)
-        Me.Label17.TabIndex = CType(resources.GetObject("Label17.TabIndex"), Integer)
-        Me.Label17.Text = resources.GetString("Label17.Text")
-        Me.Label17.TextAlign = CType(resources.GetObject("Label17.TextAlign"), System.Drawing.ContentAlignment)
-        Me.Label17.Visible = CType(resources.GetObject("Label17.Visible"), Boolean)
-        Me.Label16.AccessibleDescription = resources.GetString("Label16.AccessibleDescription")
-        Me.Label16.AccessibleName = resources.GetString("Label16.AccessibleName")
-        Me.Label16.Anchor = CType(resources.GetObject("Label16.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.Label16.AutoSize = CType(resources.GetObject("Label16.AutoSize"), Boolean)
-        Me.Label16.Dock = CType(resources.GetObject("Label16.Dock"), System.Windows.Forms.DockStyle)
-        Me.Label16.Enabled = CType(resources.GetObject("Label16.Enabled"), Boolean)
-        Me.Label16.Font = CType(resources.GetObject("Label16.Font"), System.Drawing.Font)
-        Me.Label16.Image = CType(resources.GetObject("Label16.Image"), System.Drawing.Image)
-        Me.Label16.ImageAlign = CType(resources.GetObject("Label16.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.Label16.ImageIndex = CType(resources.GetObject("Label16.ImageIndex"), Integer)
-        Me.Label16.ImeMode = CType(resources.GetObject("Label16.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.Label16.Location = CType(resources.GetObject("Label16.Location"), System.Drawing.Point)
-        Me.Label16.Name = "Label16"
-        Me.Label16.RightToLeft = CType(resources.GetObject("Label16.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.Label16.Size = CType(resources.GetObject("Label16.Size"), System.Drawing.Size)
-        Me.Label16.TabIndex = CType(resources.GetObject("Label16.TabIndex"), Integer)
-        Me.Label16.Text = resources.GetString("Label16.Text")
-        Me.Label16.TextAlign = CType(resources.GetObject("Label16.TextAlign"), System.Drawing.ContentAlignment)
-        Me.Label16.Visible = CType(resources.GetObject("Label16.Visible"), Boolean)
-        Me.TextBoxVBRqual.AccessibleDescription = resources.GetString("TextBoxVBRqual.AccessibleDescription")
-        Me.TextBoxVBRqual.AccessibleName = resources.GetString("TextBoxVBRqual.AccessibleName")
-        Me.TextBoxVBRqual.Anchor = CType(resources.GetObject("TextBoxVBRqual.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.TextBoxVBRqual.AutoSize = CType(resources.GetObject("TextBoxVBRqual.AutoSize"), Boolean)
-        Me.TextBoxVBRqual.BackgroundImage = CType(resources.GetObject("TextBoxVBRqual.BackgroundImage"), System.Drawing.Image)
-        Me.TextBoxVBRqual.Dock = CType(resources.GetObject("TextBoxVBRqual.Dock"), System.Windows.Forms.DockStyle)
-        Me.TextBoxVBRqual.Enabled = CType(resources.GetObject("TextBoxVBRqual.Enabled"), Boolean)
-        Me.TextBoxVBRqual.Font = CType(resources.GetObject("TextBoxVBRqual.Font"), System.Drawing.Font)
-        Me.TextBoxVBRqual.ImeMode = CType(resources.GetObject("TextBoxVBRqual.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.TextBoxVBRqual.Location = CType(resources.GetObject("TextBoxVBRqual.Location"), System.Drawing.Point)
-        Me.TextBoxVBRqual.MaxLength = CType(resources.GetObject("TextBoxVBRqual.MaxLength"), Integer)
-        Me.TextBoxVBRqual.Multiline = CType(resources.GetObject("TextBoxVBRqual.Multiline"), Boolean)
-        Me.TextBoxVBRqual.Name = "TextBoxVBRqual"
-        Me.TextBoxVBRqual.PasswordChar = CType(resources.GetObject("TextBoxVBRqual.PasswordChar"), Char)
-        Me.TextBoxVBRqual.RightToLeft = CType(resources.GetObject("TextBoxVBRqual.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.TextBoxVBRqual.ScrollBars = CType(resources.GetObject("TextBoxVBRqual.ScrollBars"), System.Windows.Forms.ScrollBars)
-        Me.TextBoxVBRqual.Size = CType(resources.GetObject("TextBoxVBRqual.Size"), System.Drawing.Size)
-        Me.TextBoxVBRqual.TabIndex = CType(resources.GetObject("TextBoxVBRqual.TabIndex"), Integer)
-        Me.TextBoxVBRqual.Text = resources.GetString("TextBoxVBRqual.Text")
-        Me.TextBoxVBRqual.TextAlign = CType(resources.GetObject("TextBoxVBRqual.TextAlign"), System.Windows.Forms.HorizontalAlignment)
-        Me.TextBoxVBRqual.Visible = CType(resources.GetObject("TextBoxVBRqual.Visible"), Boolean)
-        Me.TextBoxVBRqual.WordWrap = CType(resources.GetObject("TextBoxVBRqual.WordWrap"), Boolean)
-        Me.CheckBoxNoBitResorvoir.AccessibleDescription = resources.GetString("CheckBoxNoBitResorvoir.AccessibleDescription")
-        Me.CheckBoxNoBitResorvoir.AccessibleName = resources.GetString("CheckBoxNoBitResorvoir.AccessibleName")
-        Me.CheckBoxNoBitResorvoir.Anchor = CType(resources.GetObject("CheckBoxNoBitResorvoir.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.CheckBoxNoBitResorvoir.Appearance = CType(resources.GetObject("CheckBoxNoBitResorvoir.Appearance"), System.Windows.Forms.Appearance)
-        Me.CheckBoxNoBitResorvoir.BackgroundImage = CType(resources.GetObject("CheckBoxNoBitResorvoir.BackgroundImage"), System.Drawing.Image)
-        Me.CheckBoxNoBitResorvoir.CheckAlign = CType(resources.GetObject("CheckBoxNoBitResorvoir.CheckAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxNoBitResorvoir.Dock = CType(resources.GetObject("CheckBoxNoBitResorvoir.Dock"), System.Windows.Forms.DockStyle)
-        Me.CheckBoxNoBitResorvoir.Enabled = CType(resources.GetObject("CheckBoxNoBitResorvoir.Enabled"), Boolean)
-        Me.CheckBoxNoBitResorvoir.FlatStyle = CType(resources.GetObject("CheckBoxNoBitResorvoir.FlatStyle"), System.Windows.Forms.FlatStyle)
-        Me.CheckBoxNoBitResorvoir.Font = CType(resources.GetObject("CheckBoxNoBitResorvoir.Font"), System.Drawing.Font)
-        Me.CheckBoxNoBitResorvoir.Image = CType(resources.GetObject("CheckBoxNoBitResorvoir.Image"), System.Drawing.Image)
-        Me.CheckBoxNoBitResorvoir.ImageAlign = CType(resources.GetObject("CheckBoxNoBitResorvoir.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxNoBitResorvoir.ImageIndex = CType(resources.GetObject("CheckBoxNoBitResorvoir.ImageIndex"), Integer)
-        Me.CheckBoxNoBitResorvoir.ImeMode = CType(resources.GetObject("CheckBoxNoBitResorvoir.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.CheckBoxNoBitResorvoir.Location = CType(resources.GetObject("CheckBoxNoBitResorvoir.Location"), System.Drawing.Point)
-        Me.CheckBoxNoBitResorvoir.Name = "CheckBoxNoBitResorvoir"
-        Me.CheckBoxNoBitResorvoir.RightToLeft = CType(resources.GetObject("CheckBoxNoBitResorvoir.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.CheckBoxNoBitResorvoir.Size = CType(resources.GetObject("CheckBoxNoBitResorvoir.Size"), System.Drawing.Size)
-        Me.CheckBoxNoBitResorvoir.TabIndex = CType(resources.GetObject("CheckBoxNoBitResorvoir.TabIndex"), Integer)
-        Me.CheckBoxNoBitResorvoir.Text = resources.GetString("CheckBoxNoBitResorvoir.Text")
-        Me.CheckBoxNoBitResorvoir.TextAlign = CType(resources.GetObject("CheckBoxNoBitResorvoir.TextAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxNoBitResorvoir.Visible = CType(resources.GetObject("CheckBoxNoBitResorvoir.Visible"), Boolean)
-        Me.CheckBoxOriginal.AccessibleDescription = resources.GetString("CheckBoxOriginal.AccessibleDescription")
-        Me.CheckBoxOriginal.AccessibleName = resources.GetString("CheckBoxOriginal.AccessibleName")
-        Me.CheckBoxOriginal.Anchor = CType(resources.GetObject("CheckBoxOriginal.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.CheckBoxOriginal.Appearance = CType(resources.GetObject("CheckBoxOriginal.Appearance"), System.Windows.Forms.Appearance)
-        Me.CheckBoxOriginal.BackgroundImage = CType(resources.GetObject("CheckBoxOriginal.BackgroundImage"), System.Drawing.Image)
-        Me.CheckBoxOriginal.CheckAlign = CType(resources.GetObject("CheckBoxOriginal.CheckAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxOriginal.Dock = CType(resources.GetObject("CheckBoxOriginal.Dock"), System.Windows.Forms.DockStyle)
-        Me.CheckBoxOriginal.Enabled = CType(resources.GetObject("CheckBoxOriginal.Enabled"), Boolean)
-        Me.CheckBoxOriginal.FlatStyle = CType(resources.GetObject("CheckBoxOriginal.FlatStyle"), System.Windows.Forms.FlatStyle)
-        Me.CheckBoxOriginal.Font = CType(resources.GetObject("CheckBoxOriginal.Font"), System.Drawing.Font)
-        Me.CheckBoxOriginal.Image = CType(resources.GetObject("CheckBoxOriginal.Image"), System.Drawing.Image)
-        Me.CheckBoxOriginal.ImageAlign = CType(resources.GetObject("CheckBoxOriginal.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxOriginal.ImageIndex = CType(resources.GetObject("CheckBoxOriginal.ImageIndex"), Integer)
-        Me.CheckBoxOriginal.ImeMode = CType(resources.GetObject("CheckBoxOriginal.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.CheckBoxOriginal.Location = CType(resources.GetObject("CheckBoxOriginal.Location"), System.Drawing.Point)
-        Me.CheckBoxOriginal.Name = "CheckBoxOriginal"
-        Me.CheckBoxOriginal.RightToLeft = CType(resources.GetObject("CheckBoxOriginal.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.CheckBoxOriginal.Size = CType(resources.GetObject("CheckBoxOriginal.Size"), System.Drawing.Size)
-        Me.CheckBoxOriginal.TabIndex = CType(resources.GetObject("CheckBoxOriginal.TabIndex"), Integer)
-        Me.CheckBoxOriginal.Text = resources.GetString("CheckBoxOriginal.Text")
-        Me.CheckBoxOriginal.TextAlign = CType(resources.GetObject("CheckBoxOriginal.TextAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxOriginal.Visible = CType(resources.GetObject("CheckBoxOriginal.Visible"), Boolean)
-        Me.CheckBoxEmphasis.AccessibleDescription = resources.GetString("CheckBoxEmphasis.AccessibleDescription")
-        Me.CheckBoxEmphasis.AccessibleName = resources.GetString("CheckBoxEmphasis.AccessibleName")
-        Me.CheckBoxEmphasis.Anchor = CType(resources.GetObject("CheckBoxEmphasis.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.CheckBoxEmphasis.Appearance = CType(resources.GetObject("CheckBoxEmphasis.Appearance"), System.Windows.Forms.Appearance)
-        Me.CheckBoxEmphasis.BackgroundImage = CType(resources.GetObject("CheckBoxEmphasis.BackgroundImage"), System.Drawing.Image)
-        Me.CheckBoxEmphasis.CheckAlign = CType(resources.GetObject("CheckBoxEmphasis.CheckAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxEmphasis.Dock = CType(resources.GetObject("CheckBoxEmphasis.Dock"), System.Windows.Forms.DockStyle)
-        Me.CheckBoxEmphasis.Enabled = CType(resources.GetObject("CheckBoxEmphasis.Enabled"), Boolean)
-        Me.CheckBoxEmphasis.FlatStyle = CType(resources.GetObject("CheckBoxEmphasis.FlatStyle"), System.Windows.Forms.FlatStyle)
-        Me.CheckBoxEmphasis.Font = CType(resources.GetObject("CheckBoxEmphasis.Font"), System.Drawing.Font)
-        Me.CheckBoxEmphasis.Image = CType(resources.GetObject("CheckBoxEmphasis.Image"), System.Drawing.Image)
-        Me.CheckBoxEmphasis.ImageAlign = CType(resources.GetObject("CheckBoxEmphasis.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxEmphasis.ImageIndex = CType(resources.GetObject("CheckBoxEmphasis.ImageIndex"), Integer)
-        Me.CheckBoxEmphasis.ImeMode = CType(resources.GetObject("CheckBoxEmphasis.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.CheckBoxEmphasis.Location = CType(resources.GetObject("CheckBoxEmphasis.Location"), System.Drawing.Point)
-        Me.CheckBoxEmphasis.Name = "CheckBoxEmphasis"
-        Me.CheckBoxEmphasis.RightToLeft = CType(resources.GetObject("CheckBoxEmphasis.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.CheckBoxEmphasis.Size = CType(resources.GetObject("CheckBoxEmphasis.Size"), System.Drawing.Size)
-        Me.CheckBoxEmphasis.TabIndex = CType(resources.GetObject("CheckBoxEmphasis.TabIndex"), Integer)
-        Me.CheckBoxEmphasis.Text = resources.GetString("CheckBoxEmphasis.Text")
-        Me.CheckBoxEmphasis.TextAlign = CType(resources.GetObject("CheckBoxEmphasis.TextAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxEmphasis.Visible = CType(resources.GetObject("CheckBoxEmphasis.Visible"), Boolean)
-        Me.TextBoxPsyModel.AccessibleDescription = resources.GetString("TextBoxPsyModel.AccessibleDescription")
-        Me.TextBoxPsyModel.AccessibleName = resources.GetString("TextBoxPsyModel.AccessibleName")
-        Me.TextBoxPsyModel.Anchor = CType(resources.GetObject("TextBoxPsyModel.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.TextBoxPsyModel.AutoSize = CType(resources.GetObject("TextBoxPsyModel.AutoSize"), Boolean)
-        Me.TextBoxPsyModel.BackgroundImage = CType(resources.GetObject("TextBoxPsyModel.BackgroundImage"), System.Drawing.Image)
-        Me.TextBoxPsyModel.Dock = CType(resources.GetObject("TextBoxPsyModel.Dock"), System.Windows.Forms.DockStyle)
-        Me.TextBoxPsyModel.Enabled = CType(resources.GetObject("TextBoxPsyModel.Enabled"), Boolean)
-        Me.TextBoxPsyModel.Font = CType(resources.GetObject("TextBoxPsyModel.Font"), System.Drawing.Font)
-        Me.TextBoxPsyModel.ImeMode = CType(resources.GetObject("TextBoxPsyModel.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.TextBoxPsyModel.Location = CType(resources.GetObject("TextBoxPsyModel.Location"), System.Drawing.Point)
-        Me.TextBoxPsyModel.MaxLength = CType(resources.GetObject("TextBoxPsyModel.MaxLength"), Integer)
-        Me.TextBoxPsyModel.Multiline = CType(resources.GetObject("TextBoxPsyModel.Multiline"), Boolean)
-        Me.TextBoxPsyModel.Name = "TextBoxPsyModel"
-        Me.TextBoxPsyModel.PasswordChar = CType(resources.GetObject("TextBoxPsyModel.PasswordChar"), Char)
-        Me.TextBoxPsyModel.RightToLeft = CType(resources.GetObject("TextBoxPsyModel.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.TextBoxPsyModel.ScrollBars = CType(resources.GetObject("TextBoxPsyModel.ScrollBars"), System.Windows.Forms.ScrollBars)
-        Me.TextBoxPsyModel.Size = CType(resources.GetObject("TextBoxPsyModel.Size"), System.Drawing.Size)
-        Me.TextBoxPsyModel.TabIndex = CType(resources.GetObject("TextBoxPsyModel.TabIndex"), Integer)
-        Me.TextBoxPsyModel.Text = resources.GetString("TextBoxPsyModel.Text")
-        Me.TextBoxPsyModel.TextAlign = CType(resources.GetObject("TextBoxPsyModel.TextAlign"), System.Windows.Forms.HorizontalAlignment)
-        Me.TextBoxPsyModel.Visible = CType(resources.GetObject("TextBoxPsyModel.Visible"), Boolean)
-        Me.TextBoxPsyModel.WordWrap = CType(resources.GetObject("TextBoxPsyModel.WordWrap"), Boolean)
-        Me.Label23.AccessibleDescription = resources.GetString("Label23.AccessibleDescription")
-        Me.Label23.AccessibleName = resources.GetString("Label23.AccessibleName")
-        Me.Label23.Anchor = CType(resources.GetObject("Label23.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.Label23.AutoSize = CType(resources.GetObject("Label23.AutoSize"), Boolean)
-        Me.Label23.Dock = CType(resources.GetObject("Label23.Dock"), System.Windows.Forms.DockStyle)
-        Me.Label23.Enabled = CType(resources.GetObject("Label23.Enabled"), Boolean)
-        Me.Label23.Font = CType(resources.GetObject("Label23.Font"), System.Drawing.Font)
-        Me.Label23.Image = CType(resources.GetObject("Label23.Image"), System.Drawing.Image)
-        Me.Label23.ImageAlign = CType(resources.GetObject("Label23.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.Label23.ImageIndex = CType(resources.GetObject("Label23.ImageIndex"), Integer)
-        Me.Label23.ImeMode = CType(resources.GetObject("Label23.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.Label23.Location = CType(resources.GetObject("Label23.Location"), System.Drawing.Point)
-        Me.Label23.Name = "Label23"
-        Me.Label23.RightToLeft = CType(resources.GetObject("Label23.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.Label23.Size = CType(resources.GetObject("Label23.Size"), System.Drawing.Size)
-        Me.Label23.TabIndex = CType(resources.GetObject("Label23.TabIndex"), Integer)
-        Me.Label23.Text = resources.GetString("Label23.Text")
-        Me.Label23.TextAlign = CType(resources.GetObject("Label23.TextAlign"), System.Drawing.ContentAlignment)
-        Me.Label23.Visible = CType(resources.GetObject("Label23.Visible"), Boolean)
-        Me.Label22.AccessibleDescription = resources.GetString("Label22.AccessibleDescription")
-        Me.Label22.AccessibleName = resources.GetString("Label22.AccessibleName")
-        Me.Label22.Anchor = CType(resources.GetObject("Label22.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.Label22.AutoSize = CType(resources.GetObject("Label22.AutoSize"), Boolean)
-        Me.Label22.Dock = CType(resources.GetObject("Label22.Dock"), System.Windows.Forms.DockStyle)
-        Me.Label22.Enabled = CType(resources.GetObject("Label22.Enabled"), Boolean)
-        Me.Label22.Font = CType(resources.GetObject("Label22.Font"), System.Drawing.Font)
-        Me.Label22.Image = CType(resources.GetObject("Label22.Image"), System.Drawing.Image)
-        Me.Label22.ImageAlign = CType(resources.GetObject("Label22.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.Label22.ImageIndex = CType(resources.GetObject("Label22.ImageIndex"), Integer)
-        Me.Label22.ImeMode = CType(resources.GetObject("Label22.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.Label22.Location = CType(resources.GetObject("Label22.Location"), System.Drawing.Point)
-        Me.Label22.Name = "Label22"
-        Me.Label22.RightToLeft = CType(resources.GetObject("Label22.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.Label22.Size = CType(resources.GetObject("Label22.Size"), System.Drawing.Size)
-        Me.Label22.TabIndex = CType(resources.GetObject("Label22.TabIndex"), Integer)
-        Me.Label22.Text = resources.GetString("Label22.Text")
-        Me.Label22.TextAlign = CType(resources.GetObject("Label22.TextAlign"), System.Drawing.ContentAlignment)
-        Me.Label22.Visible = CType(resources.GetObject("Label22.Visible"), Boolean)
-        Me.ComboBoxQualitySetting.AccessibleDescription = resources.GetString("ComboBoxQualitySetting.AccessibleDescription")
-        Me.ComboBoxQualitySetting.AccessibleName = resources.GetString("ComboBoxQualitySetting.AccessibleName")
-        Me.ComboBoxQualitySetting.Anchor = CType(resources.GetObject("ComboBoxQualitySetting.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.ComboBoxQualitySetting.BackgroundImage = CType(resources.GetObject("ComboBoxQualitySetting.BackgroundImage"), System.Drawing.Image)
-        Me.ComboBoxQualitySetting.Dock = CType(resources.GetObject("ComboBoxQualitySetting.Dock"), System.Windows.Forms.DockStyle)
-        Me.ComboBoxQualitySetting.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBoxQualitySetting.Enabled = CType(resources.GetObject("ComboBoxQualitySetting.Enabled"), Boolean)
-        Me.ComboBoxQualitySetting.Font = CType(resources.GetObject("ComboBoxQualitySetting.Font"), System.Drawing.Font)
-        Me.ComboBoxQualitySetting.ImeMode = CType(resources.GetObject("ComboBoxQualitySetting.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.ComboBoxQualitySetting.IntegralHeight = CType(resources.GetObject("ComboBoxQualitySetting.IntegralHeight"), Boolean)
-        Me.ComboBoxQualitySetting.ItemHeight = CType(resources.GetObject("ComboBoxQualitySetting.ItemHeight"), Integer)
-        Me.ComboBoxQualitySetting.Items.AddRange(New Object() {resources.GetString("ComboBoxQualitySetting.Items"), resources.GetString("ComboBoxQualitySetting.Items1"), resources.GetString("ComboBoxQualitySetting.Items2"), resources.GetString("ComboBoxQualitySetting.Items3"), resources.GetString("ComboBoxQualitySetting.Items4"), resources.GetString("ComboBoxQualitySetting.Items5"), resources.GetString("ComboBoxQualitySetting.Items6"), resources.GetString("ComboBoxQualitySetting.Items7"), resources.GetString("ComboBoxQualitySetting.Items8"), resources.GetString("ComboBoxQualitySetting.Items9"), resources.GetString("ComboBoxQualitySetting.Items10"), resources.GetString("ComboBoxQualitySetting.Items11"), resources.GetString("ComboBoxQualitySetting.Items12")})
-        Me.ComboBoxQualitySetting.Location = CType(resources.GetObject("ComboBoxQualitySetting.Location"), System.Drawing.Point)
-        Me.ComboBoxQualitySetting.MaxDropDownItems = CType(resources.GetObject("ComboBoxQualitySetting.MaxDropDownItems"), Integer)
-        Me.ComboBoxQualitySetting.MaxLength = CType(resources.GetObject("ComboBoxQualitySetting.MaxLength"), Integer)
-        Me.ComboBoxQualitySetting.Name = "ComboBoxQualitySetting"
-        Me.ComboBoxQualitySetting.RightToLeft = CType(resources.GetObject("ComboBoxQualitySetting.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.ComboBoxQualitySetting.Size = CType(resources.GetObject("ComboBoxQualitySetting.Size"), System.Drawing.Size)
-        Me.ComboBoxQualitySetting.TabIndex = CType(resources.GetObject("ComboBoxQualitySetting.TabIndex"), Integer)
-        Me.ComboBoxQualitySetting.Text = resources.GetString("ComboBoxQualitySetting.Text")
-        Me.ComboBoxQualitySetting.Visible = CType(resources.GetObject("ComboBoxQualitySetting.Visible"), Boolean)
-        Me.Label13.AccessibleDescription = resources.GetString("Label13.AccessibleDescription")
-        Me.Label13.AccessibleName = resources.GetString("Label13.AccessibleName")
-        Me.Label13.Anchor = CType(resources.GetObject("Label13.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.Label13.AutoSize = CType(resources.GetObject("Label13.AutoSize"), Boolean)
-        Me.Label13.Dock = CType(resources.GetObject("Label13.Dock"), System.Windows.Forms.DockStyle)
-        Me.Label13.Enabled = CType(resources.GetObject("Label13.Enabled"), Boolean)
-        Me.Label13.Font = CType(resources.GetObject("Label13.Font"), System.Drawing.Font)
-        Me.Label13.Image = CType(resources.GetObject("Label13.Image"), System.Drawing.Image)
-        Me.Label13.ImageAlign = CType(resources.GetObject("Label13.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.Label13.ImageIndex = CType(resources.GetObject("Label13.ImageIndex"), Integer)
-        Me.Label13.ImeMode = CType(resources.GetObject("Label13.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.Label13.Location = CType(resources.GetObject("Label13.Location"), System.Drawing.Point)
-        Me.Label13.Name = "Label13"
-        Me.Label13.RightToLeft = CType(resources.GetObject("Label13.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.Label13.Size = CType(resources.GetObject("Label13.Size"), System.Drawing.Size)
-        Me.Label13.TabIndex = CType(resources.GetObject("Label13.TabIndex"), Integer)
-        Me.Label13.Text = resources.GetString("Label13.Text")
-        Me.Label13.TextAlign = CType(resources.GetObject("Label13.TextAlign"), System.Drawing.ContentAlignment)
-        Me.Label13.Visible = CType(resources.GetObject("Label13.Visible"), Boolean)
-        Me.ComboBoxStereoMode.AccessibleDescription = resources.GetString("ComboBoxStereoMode.AccessibleDescription")
-        Me.ComboBoxStereoMode.AccessibleName = resources.GetString("ComboBoxStereoMode.AccessibleName")
-        Me.ComboBoxStereoMode.Anchor = CType(resources.GetObject("ComboBoxStereoMode.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.ComboBoxStereoMode.BackgroundImage = CType(resources.GetObject("ComboBoxStereoMode.BackgroundImage"), System.Drawing.Image)
-        Me.ComboBoxStereoMode.Dock = CType(resources.GetObject("ComboBoxStereoMode.Dock"), System.Windows.Forms.DockStyle)
-        Me.ComboBoxStereoMode.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBoxStereoMode.Enabled = CType(resources.GetObject("ComboBoxStereoMode.Enabled"), Boolean)
-        Me.ComboBoxStereoMode.Font = CType(resources.GetObject("ComboBoxStereoMode.Font"), System.Drawing.Font)
-        Me.ComboBoxStereoMode.ImeMode = CType(resources.GetObject("ComboBoxStereoMode.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.ComboBoxStereoMode.IntegralHeight = CType(resources.GetObject("ComboBoxStereoMode.IntegralHeight"), Boolean)
-        Me.ComboBoxStereoMode.ItemHeight = CType(resources.GetObject("ComboBoxStereoMode.ItemHeight"), Integer)
-        Me.ComboBoxStereoMode.Items.AddRange(New Object() {resources.GetString("ComboBoxStereoMode.Items"), resources.GetString("ComboBoxStereoMode.Items1"), resources.GetString("ComboBoxStereoMode.Items2"), resources.GetString("ComboBoxStereoMode.Items3")})
-        Me.ComboBoxStereoMode.Location = CType(resources.GetObject("ComboBoxStereoMode.Location"), System.Drawing.Point)
-        Me.ComboBoxStereoMode.MaxDropDownItems = CType(resources.GetObject("ComboBoxStereoMode.MaxDropDownItems"), Integer)
-        Me.ComboBoxStereoMode.MaxLength = CType(resources.GetObject("ComboBoxStereoMode.MaxLength"), Integer)
-        Me.ComboBoxStereoMode.Name = "ComboBoxStereoMode"
-        Me.ComboBoxStereoMode.RightToLeft = CType(resources.GetObject("ComboBoxStereoMode.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.ComboBoxStereoMode.Size = CType(resources.GetObject("ComboBoxStereoMode.Size"), System.Drawing.Size)
-        Me.ComboBoxStereoMode.TabIndex = CType(resources.GetObject("ComboBoxStereoMode.TabIndex"), Integer)
-        Me.ComboBoxStereoMode.Text = resources.GetString("ComboBoxStereoMode.Text")
-        Me.ComboBoxStereoMode.Visible = CType(resources.GetObject("ComboBoxStereoMode.Visible"), Boolean)
-        Me.ComboBoxMP3maxBitRate.AccessibleDescription = resources.GetString("ComboBoxMP3maxBitRate.AccessibleDescription")
-        Me.ComboBoxMP3maxBitRate.AccessibleName = resources.GetString("ComboBoxMP3maxBitRate.AccessibleName")
-        Me.ComboBoxMP3maxBitRate.Anchor = CType(resources.GetObject("ComboBoxMP3maxBitRate.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.ComboBoxMP3maxBitRate.BackgroundImage = CType(resources.GetObject("ComboBoxMP3maxBitRate.BackgroundImage"), System.Drawing.Image)
-        Me.ComboBoxMP3maxBitRate.Dock = CType(resources.GetObject("ComboBoxMP3maxBitRate.Dock"), System.Windows.Forms.DockStyle)
-        Me.ComboBoxMP3maxBitRate.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBoxMP3maxBitRate.Enabled = CType(resources.GetObject("ComboBoxMP3maxBitRate.Enabled"), Boolean)
-        Me.ComboBoxMP3maxBitRate.Font = CType(resources.GetObject("ComboBoxMP3maxBitRate.Font"), System.Drawing.Font)
-        Me.ComboBoxMP3maxBitRate.ImeMode = CType(resources.GetObject("ComboBoxMP3maxBitRate.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.ComboBoxMP3maxBitRate.IntegralHeight = CType(resources.GetObject("ComboBoxMP3maxBitRate.IntegralHeight"), Boolean)
-        Me.ComboBoxMP3maxBitRate.ItemHeight = CType(resources.GetObject("ComboBoxMP3maxBitRate.ItemHeight"), Integer)
-        Me.ComboBoxMP3maxBitRate.Items.AddRange(New Object() {resources.GetString("ComboBoxMP3maxBitRate.Items"), resources.GetString("ComboBoxMP3maxBitRate.Items1"), resources.GetString("ComboBoxMP3maxBitRate.Items2"), resources.GetString("ComboBoxMP3maxBitRate.Items3"), resources.GetString("ComboBoxMP3maxBitRate.Items4"), resources.GetString("ComboBoxMP3maxBitRate.Items5"), resources.GetString("ComboBoxMP3maxBitRate.Items6"), resources.GetString("ComboBoxMP3maxBitRate.Items7")})
-        Me.ComboBoxMP3maxBitRate.Location = CType(resources.GetObject("ComboBoxMP3maxBitRate.Location"), System.Drawing.Point)
-        Me.ComboBoxMP3maxBitRate.MaxDropDownItems = CType(resources.GetObject("ComboBoxMP3maxBitRate.MaxDropDownItems"), Integer)
-        Me.ComboBoxMP3maxBitRate.MaxLength = CType(resources.GetObject("ComboBoxMP3maxBitRate.MaxLength"), Integer)
-        Me.ComboBoxMP3maxBitRate.Name = "ComboBoxMP3maxBitRate"
-        Me.ComboBoxMP3maxBitRate.RightToLeft = CType(resources.GetObject("ComboBoxMP3maxBitRate.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.ComboBoxMP3maxBitRate.Size = CType(resources.GetObject("ComboBoxMP3maxBitRate.Size"), System.Drawing.Size)
-        Me.ComboBoxMP3maxBitRate.TabIndex = CType(resources.GetObject("ComboBoxMP3maxBitRate.TabIndex"), Integer)
-        Me.ComboBoxMP3maxBitRate.Text = resources.GetString("ComboBoxMP3maxBitRate.Text")
-        Me.ComboBoxMP3maxBitRate.Visible = CType(resources.GetObject("ComboBoxMP3maxBitRate.Visible"), Boolean)
-        Me.ComboBoxMP3bitRate.AccessibleDescription = resources.GetString("ComboBoxMP3bitRate.AccessibleDescription")
-        Me.ComboBoxMP3bitRate.AccessibleName = resources.GetString("ComboBoxMP3bitRate.AccessibleName")
-        Me.ComboBoxMP3bitRate.Anchor = CType(resources.GetObject("ComboBoxMP3bitRate.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.ComboBoxMP3bitRate.BackgroundImage = CType(resources.GetObject("ComboBoxMP3bitRate.BackgroundImage"), System.Drawing.Image)
-        Me.ComboBoxMP3bitRate.Dock = CType(resources.GetObject("ComboBoxMP3bitRate.Dock"), System.Windows.Forms.DockStyle)
-        Me.ComboBoxMP3bitRate.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBoxMP3bitRate.Enabled = CType(resources.GetObject("ComboBoxMP3bitRate.Enabled"), Boolean)
-        Me.ComboBoxMP3bitRate.Font = CType(resources.GetObject("ComboBoxMP3bitRate.Font"), System.Drawing.Font)
-        Me.ComboBoxMP3bitRate.ImeMode = CType(resources.GetObject("ComboBoxMP3bitRate.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.ComboBoxMP3bitRate.IntegralHeight = CType(resources.GetObject("ComboBoxMP3bitRate.IntegralHeight"), Boolean)
-        Me.ComboBoxMP3bitRate.ItemHeight = CType(resources.GetObject("ComboBoxMP3bitRate.ItemHeight"), Integer)
-        Me.ComboBoxMP3bitRate.Items.AddRange(New Object() {resources.GetString("ComboBoxMP3bitRate.Items"), resources.GetString("ComboBoxMP3bitRate.Items1"), resources.GetString("ComboBoxMP3bitRate.Items2"), resources.GetString("ComboBoxMP3bitRate.Items3"), resources.GetString("ComboBoxMP3bitRate.Items4"), resources.GetString("ComboBoxMP3bitRate.Items5"), resources.GetString("ComboBoxMP3bitRate.Items6"), resources.GetString("ComboBoxMP3bitRate.Items7")})
-        Me.ComboBoxMP3bitRate.Location = CType(resources.GetObject("ComboBoxMP3bitRate.Location"), System.Drawing.Point)
-        Me.ComboBoxMP3bitRate.MaxDropDownItems = CType(resources.GetObject("ComboBoxMP3bitRate.MaxDropDownItems"), Integer)
-        Me.ComboBoxMP3bitRate.MaxLength = CType(resources.GetObject("ComboBoxMP3bitRate.MaxLength"), Integer)
-        Me.ComboBoxMP3bitRate.Name = "ComboBoxMP3bitRate"
-        Me.ComboBoxMP3bitRate.RightToLeft = CType(resources.GetObject("ComboBoxMP3bitRate.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.ComboBoxMP3bitRate.Size = CType(resources.GetObject("ComboBoxMP3bitRate.Size"), System.Drawing.Size)
-        Me.ComboBoxMP3bitRate.TabIndex = CType(resources.GetObject("ComboBoxMP3bitRate.TabIndex"), Integer)
-        Me.ComboBoxMP3bitRate.Text = resources.GetString("ComboBoxMP3bitRate.Text")
-        Me.ComboBoxMP3bitRate.Visible = CType(resources.GetObject("ComboBoxMP3bitRate.Visible"), Boolean)
-        Me.Label8.AccessibleDescription = resources.GetString("Label8.AccessibleDescription")
-        Me.Label8.AccessibleName = resources.GetString("Label8.AccessibleName")
-        Me.Label8.Anchor = CType(resources.GetObject("Label8.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.Label8.AutoSize = CType(resources.GetObject("Label8.AutoSize"), Boolean)
-        Me.Label8.Dock = CType(resources.GetObject("Label8.Dock"), System.Windows.Forms.DockStyle)
-        Me.Label8.Enabled = CType(resources.GetObject("Label8.Enabled"), Boolean)
-        Me.Label8.Font = CType(resources.GetObject("Label8.Font"), System.Drawing.Font)
-        Me.Label8.Image = CType(resources.GetObject("Label8.Image"), System.Drawing.Image)
-        Me.Label8.ImageAlign = CType(resources.GetObject("Label8.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.Label8.ImageIndex = CType(resources.GetObject("Label8.ImageIndex"), Integer)
-        Me.Label8.ImeMode = CType(resources.GetObject("Label8.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.Label8.Location = CType(resources.GetObject("Label8.Location"), System.Drawing.Point)
-        Me.Label8.Name = "Label8"
-        Me.Label8.RightToLeft = CType(resources.GetObject("Label8.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.Label8.Size = CType(resources.GetObject("Label8.Size"), System.Drawing.Size)
-        Me.Label8.TabIndex = CType(resources.GetObject("Label8.TabIndex"), Integer)
-        Me.Label8.Text = resources.GetString("Label8.Text")
-        Me.Label8.TextAlign = CType(resources.GetObject("Label8.TextAlign"), System.Drawing.ContentAlignment)
-        Me.Label8.Visible = CType(resources.GetObject("Label8.Visible"), Boolean)
-        Me.CheckBoxVBR.AccessibleDescription = resources.GetString("CheckBoxVBR.AccessibleDescription")
-        Me.CheckBoxVBR.AccessibleName = resources.GetString("CheckBoxVBR.AccessibleName")
-        Me.CheckBoxVBR.Anchor = CType(resources.GetObject("CheckBoxVBR.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.CheckBoxVBR.Appearance = CType(resources.GetObject("CheckBoxVBR.Appearance"), System.Windows.Forms.Appearance)
-        Me.CheckBoxVBR.BackgroundImage = CType(resources.GetObject("CheckBoxVBR.BackgroundImage"), System.Drawing.Image)
-        Me.CheckBoxVBR.CheckAlign = CType(resources.GetObject("CheckBoxVBR.CheckAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxVBR.Dock = CType(resources.GetObject("CheckBoxVBR.Dock"), System.Windows.Forms.DockStyle)
-        Me.CheckBoxVBR.Enabled = CType(resources.GetObject("CheckBoxVBR.Enabled"), Boolean)
-        Me.CheckBoxVBR.FlatStyle = CType(resources.GetObject("CheckBoxVBR.FlatStyle"), System.Windows.Forms.FlatStyle)
-        Me.CheckBoxVBR.Font = CType(resources.GetObject("CheckBoxVBR.Font"), System.Drawing.Font)
-        Me.CheckBoxVBR.Image = CType(resources.GetObject("CheckBoxVBR.Image"), System.Drawing.Image)
-        Me.CheckBoxVBR.ImageAlign = CType(resources.GetObject("CheckBoxVBR.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxVBR.ImageIndex = CType(resources.GetObject("CheckBoxVBR.ImageIndex"), Integer)
-        Me.CheckBoxVBR.ImeMode = CType(resources.GetObject("CheckBoxVBR.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.CheckBoxVBR.Location = CType(resources.GetObject("CheckBoxVBR.Location"), System.Drawing.Point)
-        Me.CheckBoxVBR.Name = "CheckBoxVBR"
-        Me.CheckBoxVBR.RightToLeft = CType(resources.GetObject("CheckBoxVBR.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.CheckBoxVBR.Size = CType(resources.GetObject("CheckBoxVBR.Size"), System.Drawing.Size)
-        Me.CheckBoxVBR.TabIndex = CType(resources.GetObject("CheckBoxVBR.TabIndex"), Integer)
-        Me.CheckBoxVBR.Text = resources.GetString("CheckBoxVBR.Text")
-        Me.CheckBoxVBR.TextAlign = CType(resources.GetObject("CheckBoxVBR.TextAlign"), System.Drawing.ContentAlignment)
-        Me.CheckBoxVBR.Visible = CType(resources.GetObject("CheckBoxVBR.Visible"), Boolean)
-        Me.Label6.AccessibleDescription = resources.GetString("Label6.AccessibleDescription")
-        Me.Label6.AccessibleName = resources.GetString("Label6.AccessibleName")
-        Me.Label6.Anchor = CType(resources.GetObject("Label6.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.Label6.AutoSize = CType(resources.GetObject("Label6.AutoSize"), Boolean)
-        Me.Label6.Dock = CType(resources.GetObject("Label6.Dock"), System.Windows.Forms.DockStyle)
-        Me.Label6.Enabled = CType(resources.GetObject("Label6.Enabled"), Boolean)
-        Me.Label6.Font = CType(resources.GetObject("Label6.Font"), System.Drawing.Font)
-        Me.Label6.Image = CType(resources.GetObject("Label6.Image"), System.Drawing.Image)
-        Me.Label6.ImageAlign = CType(resources.GetObject("Label6.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.Label6.ImageIndex = CType(resources.GetObject("Label6.ImageIndex"), Integer)
-        Me.Label6.ImeMode = CType(resources.GetObject("Label6.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.Label6.Location = CType(resources.GetObject("Label6.Location"), System.Drawing.Point)
-        Me.Label6.Name = "Label6"
-        Me.Label6.RightToLeft = CType(resources.GetObject("Label6.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.Label6.Size = CType(resources.GetObject("Label6.Size"), System.Drawing.Size)
-        Me.Label6.TabIndex = CType(resources.GetObject("Label6.TabIndex"), Integer)
-        Me.Label6.Text = resources.GetString("Label6.Text")
-        Me.Label6.TextAlign = CType(resources.GetObject("Label6.TextAlign"), System.Drawing.ContentAlignment)
-        Me.Label6.Visible = CType(resources.GetObject("Label6.Visible"), Boolean)
-        Me.TabPage7.AccessibleDescription = resources.GetString("TabPage7.AccessibleDescription")
-        Me.TabPage7.AccessibleName = resources.GetString("TabPage7.AccessibleName")
+    Private mixer As New mymix
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+        ComboBoxSoundcard_Enter(Me, EventArgs.Empty)
+        ComboBoxRecBits_SelectedIndexChanged(Me, EventArgs.Empty)
+        If TextBoxFolder.Text = "" Then ButtonStd_Click(Me, EventArgs.Empty)
     End Sub
 
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Public Function getSoundcard() As Integer
+        If ComboBoxSoundcard.SelectedIndex < 0 Then Return 0
+        Return ComboBoxSoundcard.SelectedIndex
+    End Function
+
+    ''' <summary>
+    ''' The playback line that carries the chosen recording input, for muting it while recording.
+    ''' </summary>
+    Public Function getRecPlayBackValue() As Integer
+        Return mixer.getPlayNumFromRecNum(getSoundcard(), ComboBoxSoundInput.SelectedIndex)
+    End Function
+
+    Private Sub ButtonRecStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRecStart.Click
+        Me.DialogResult = DialogResult.OK
+    End Sub
+
+    ''' <summary>
+    ''' The standard settings: the user's music folder and one file a track named by number and title.
+    ''' </summary>
+    Private Sub ButtonStd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStd.Click
+        TextBoxFolder.Text = GetSpecialFolders.GetFolderPath(GetSpecialFolders.SpecialFolders.MyMusic)
+        TextBoxFormat.Text = "%NN %T"
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the MCI settings text in step with the chosen bits, channels and rate, e.g. "16 Bit
+    ''' Stereo" at "44100 Hz" gives alignment 4 and 176400 bytes per second.
+    ''' </summary>
+    Private Sub ComboBoxRecBits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxRecBits.SelectedIndexChanged, ComboBoxRecSampleRate.SelectedIndexChanged
+        Dim bits, rate As Integer
+        If Not Integer.TryParse(ComboBoxRecBits.Text.ToUpper().Replace(" BIT STEREO", "").Replace(" BIT MONO", ""), bits) Then Exit Sub
+        If Not Integer.TryParse(ComboBoxRecSampleRate.Text.Replace(" Hz", ""), rate) Then Exit Sub
+        Dim channels As Integer = 1
+        If ComboBoxRecBits.Text.ToUpper().IndexOf("STEREO") > 0 Then channels = 2
+        Dim align As Integer = channels * bits \ 8
+        TextBoxMCIsettings.Text = "bitspersample " & bits & " channels " & channels & " samplespersec " & rate & " alignment " & align & " bytespersec " & align * rate
+    End Sub
+
+    Private Sub ComboBoxSoundcard_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxSoundcard.Enter
+        Dim sel As Integer = getSoundcard()
+        ComboBoxSoundcard.Items.Clear()
+        Try
+            For i As Integer = 0 To mixer.getSoundCardCount() - 1
+                ComboBoxSoundcard.Items.Add(mixer.getSoundCardName(i))
+            Next
+        Catch
+        End Try
+        If sel < ComboBoxSoundcard.Items.Count Then ComboBoxSoundcard.SelectedIndex = sel
+    End Sub
+
+    Private Sub ComboBoxSoundcard_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxSoundcard.SelectedIndexChanged
+        ComboBoxSoundInput_Enter(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the recording inputs of the chosen card and keeps the chosen one, or picks the input
+    ''' the mixer has selected.
+    ''' </summary>
+    Private Sub ComboBoxSoundInput_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxSoundInput.Enter
+        Dim sel As Integer = ComboBoxSoundInput.SelectedIndex
+        ComboBoxSoundInput.Items.Clear()
+        Try
+            For i As Integer = 0 To mixer.getRecInputCount(getSoundcard()) - 1
+                ComboBoxSoundInput.Items.Add(mixer.getRecInputName(getSoundcard(), i))
+                If sel < 0 AndAlso mixer.getRecIsSelected(getSoundcard(), i) Then sel = i
+            Next
+        Catch
+        End Try
+        If sel < 0 And ComboBoxSoundInput.Items.Count > 0 Then sel = 0
+        If sel < ComboBoxSoundInput.Items.Count Then ComboBoxSoundInput.SelectedIndex = sel
+    End Sub
+
+    ''' <summary>
+    ''' Shows the input's level in percent of the mixer's range and whether it is stereo.
+    ''' </summary>
+    Private Sub ComboBoxSoundInput_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxSoundInput.SelectedIndexChanged
+        If ComboBoxSoundInput.SelectedIndex < 0 Then Exit Sub
+        Try
+            TrackBarSoundLevel.Enabled = mixer.getRecIsLevelSetAble(getSoundcard(), ComboBoxSoundInput.SelectedIndex)
+            TrackBarSoundLevel.Value = Math.Min(TrackBarSoundLevel.Maximum, CInt(mixer.getRecInputLevel(getSoundcard(), ComboBoxSoundInput.SelectedIndex) / 65532 * 100))
+            If mixer.getRecIsStereo(getSoundcard(), ComboBoxSoundInput.SelectedIndex) Then
+                LabelStereo.Text = "Stereo"
+            Else
+                LabelStereo.Text = "Mono"
+            End If
+        Catch
+            TrackBarSoundLevel.Enabled = False
+            LabelStereo.Text = ""
+        End Try
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim folder As String = New winNMD.OpenDirectoryDialog().GetFolder()
+        If folder <> "" Then TextBoxFolder.Text = folder
+    End Sub
 End Class
