@@ -10,18 +10,18 @@ Namespace winNMD
         Implements MainFormMessageInterface
 
         Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
-            Button4_Click(sender, e)
+            ButtonPause_Click(sender, e)
         End Sub
 
         Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
-            Button5_Click(sender, e)
+            ButtonBack_Click(sender, e)
         End Sub
 
         Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
-            Button6_Click(sender, e)
+            ButtonNext_Click(sender, e)
         End Sub
 
-        Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemOMG.Click
+        Private Sub MenuItemOMG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemOMG.Click
             If md.isWriteProtected Then
                 MsgBox("Disc is write-protected. Checkout can't be started.", MsgBoxStyle.Information Or MsgBoxStyle.OKOnly, "Disc write-protected.")
                 Exit Sub
@@ -53,7 +53,7 @@ Namespace winNMD
             End If
         End Sub
 
-        Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemDelete.Click
+        Private Sub MenuItemDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemDelete.Click
             If checkWriteNotOK() Then Exit Sub
             If MsgBox(myResource.GetString("deleteConfirm01") + ListViewSongs.SelectedItems.Count.ToString + myResource.GetString("deleteConfirm02"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, myResource.GetString("deleteConfirmTitle")) = MsgBoxResult.Yes Then
                 Dim i As Integer
@@ -471,7 +471,7 @@ Namespace winNMD
             md.rew()
         End Sub
 
-        Private Sub TimerTest_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerMemoryCleanup.Tick
+        Private Sub TimerMemoryCleanup_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerMemoryCleanup.Tick
             Dim hProcess As Process = Process.GetCurrentProcess
             ' Passing -1 for both sizes asks Windows to trim the working set. Pages are moved out
             ' of RAM, not freed.
@@ -568,7 +568,7 @@ Namespace winNMD
             Next
         End Sub
 
-        Private Sub MenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemEject.Click
+        Private Sub MenuItemEject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemEject.Click
             md.eject()
         End Sub
 

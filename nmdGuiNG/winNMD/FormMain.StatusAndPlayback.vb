@@ -398,15 +398,15 @@ Partial Public Class FormMain
     End Sub
 
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStop.Click
+    Private Sub ButtonStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStop.Click
         md.stop()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPause.Click
+    Private Sub ButtonPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPause.Click
         md.pause()
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBack.Click
+    Private Sub ButtonBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBack.Click
         Try
             md.prev(1, 1)
         Catch
@@ -414,7 +414,7 @@ Partial Public Class FormMain
         End Try
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNext.Click
+    Private Sub ButtonNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNext.Click
         Try
             md.next(1)
         Catch
@@ -427,7 +427,7 @@ Partial Public Class FormMain
     ''' The form is hidden while its layout changes and shown again at the end. running stays True
     ''' for the whole switch.
     ''' </summary>
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMini.Click
+    Private Sub ButtonMini_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMini.Click
         running = True
         If miniMode = False Then
             NotifyIcon1.Visible = True
@@ -612,7 +612,7 @@ Partial Public Class FormMain
         End If
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInfo.Click
+    Private Sub ButtonInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInfo.Click
         Dim version As System.Version = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version
         Dim v As String = "V" & version.Major & "." & version.Minor & "." & version.Build & "." & version.Revision
         version = Nothing
@@ -640,12 +640,12 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
-        Button7_Click(sender, e)
+        ButtonInfo_Click(sender, e)
 
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
-        Button2_Click(sender, e)
+        ButtonPlay_Click(sender, e)
     End Sub
 
 

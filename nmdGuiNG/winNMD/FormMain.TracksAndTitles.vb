@@ -51,7 +51,7 @@ Partial Public Class FormMain
         End Try
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPlay.Click
+    Private Sub ButtonPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPlay.Click
         md.play()
     End Sub
 
@@ -428,7 +428,7 @@ Partial Public Class FormMain
         End If
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFormat.Click
+    Private Sub ButtonFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFormat.Click
         Try
             ' Format is aborted when the write check says no or throws.
             If checkWriteNotOK() Then

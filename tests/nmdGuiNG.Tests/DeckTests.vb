@@ -141,27 +141,27 @@ Public Class DeckTests
         Assert.Equal(Res("writeprotect"), fm.LabelProtected.Text)
         Assert.EndsWith("(" & Res("writeprotect") & ")", fm.StatusBar1.Text)
         Selected(0)
-        RunAnswering("MenuItem12_Click", Press("OK"))
+        RunAnswering("MenuItemDelete_Click", Press("OK"))
         Assert.Equal(6, fm.md.getTrackCount())
     End Sub
 
     <Fact>
     Public Sub TransportButtonsAndMenusMoveTheDeck()
         Connect()
-        Run("Button2_Click")
+        Run("ButtonPlay_Click")
         Assert.Equal(1, fm.md.getState())
-        Run("Button6_Click")
+        Run("ButtonNext_Click")
         Assert.Equal(2, fm.md.getCurrentTrack())
-        Run("Button5_Click")
+        Run("ButtonBack_Click")
         Assert.Equal(1, fm.md.getCurrentTrack())
-        Run("Button4_Click")
+        Run("ButtonPause_Click")
         Assert.Equal(2, fm.md.getState())
         Run("ButtonFF_MouseDown", Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Thread.Sleep(200)
         Run("ButtonFF_MouseUp", Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.Equal(2, fm.md.getState())
         Assert.InRange(fm.md.getCurrentTrackPosition(), 1500, 11999)
-        Run("Button3_Click")
+        Run("ButtonStop_Click")
         Assert.Equal({0, 0}, {fm.md.getState(), fm.md.getCurrentTrackPosition()})
 
         Run("MyMenuItem_Click", fm.MenuItemGo.MenuItems(2))
@@ -174,7 +174,7 @@ Public Class DeckTests
     <Fact>
     Public Sub EjectAndPowerOffDisconnectTheDeck()
         Connect()
-        Run("MenuItem20_Click")
+        Run("MenuItemEject_Click")
         Tick()
         Assert.Equal(Res("disceject"), fm.StatusBar1.Text)
         Assert.False(fm.ButtonPlay.Enabled)
@@ -243,7 +243,7 @@ Public Class DeckTests
     Public Sub DeletesTheSelectedTracks()
         Connect()
         Selected(1, 3)
-        RunAnswering("MenuItem12_Click", Press("Yes"))
+        RunAnswering("MenuItemDelete_Click", Press("Yes"))
         Assert.Equal({"Morning Walk", "Evening Rain", "Voice Memo", "Checked Out Song"}, DeckNames())
         Assert.Equal(DeckNames(), Names())
     End Sub
@@ -272,7 +272,7 @@ Public Class DeckTests
     <Fact>
     Public Sub FormatEmptiesTheDisc()
         Connect()
-        RunAnswering("Button9_Click", Press("Yes"))
+        RunAnswering("ButtonFormat_Click", Press("Yes"))
         Assert.Equal(0, fm.md.getTrackCount())
         Assert.Empty(list.Items)
     End Sub
@@ -297,11 +297,11 @@ Public Class DeckTests
         RunAnswering("MenuItemImport_Click", Open(wav))
         Dim omg As String = Path.Combine(folder, "Song.omg")
         Assert.True(File.Exists(omg))
-        RunAnswering("MenuItem11_Click", Open(omg), Press("Cancel"))
+        RunAnswering("MenuItemOMG_Click", Open(omg), Press("Cancel"))
         Assert.True(fm.Timer1.Enabled)
         Assert.Equal(6, list.Items.Count)
 
-        RunAnswering("MenuItem11_Click", Open(omg), Sub(f)
+        RunAnswering("MenuItemOMG_Click", Open(omg), Sub(f)
                                                          CType(f, FormCheckoutMode).RadioButtonSP.Checked = True
                                                          Press("OK")(f)
                                                      End Sub)
