@@ -27,7 +27,7 @@ namespace ClassLibraryMDevents.myTools
     /// <summary>
     /// Only replaces mdStatus; the other fields keep their earlier values.
     /// </summary>
-    public void a(string mdStatus)
+    public void setStatus(string mdStatus)
     {
       this.mdStatus = mdStatus;
     }

@@ -140,8 +140,8 @@ internal class Module
 		*(int*)_this = cpData;
 		if (cpData != 0)
 		{
-			nint num = cpData + 8;
-			InterlockedIncrement((int*)num);
+			nint refCount = cpData + 8;
+			InterlockedIncrement((int*)refCount);
 		}
 		return _this;
 	}
@@ -198,11 +198,11 @@ internal class Module
 			{
 				*(int*)((nint)pointer + 4) = 0;
 				*(int*)((nint)pointer + 8) = 1;
-				ushort* num2 = SysAllocString(s);
-				*(ushort**)pointer = num2;
+				ushort* bstr = SysAllocString(s);
+				*(ushort**)pointer = bstr;
 				// A null result is a failure only when a source string was given; a null source
 				// legally yields a null string.
-				if (num2 == null && s != null)
+				if (bstr == null && s != null)
 				{
 					_com_issue_error(-2147024882);
 				}
@@ -234,49 +234,49 @@ internal class Module
 	/// </summary>
 	public unsafe static void DestructBstr(_bstr_t* _this)
 	{
-		uint num = (uint)*(int*)_this;
-		if (num != 0)
+		uint data = (uint)*(int*)_this;
+		if (data != 0)
 		{
-			DataRelease((_bstr_t.Data_t*)num);
+			DataRelease((_bstr_t.Data_t*)data);
 			*(int*)_this = 0;
 		}
 	}
 	public unsafe static void BstrAddRef(_bstr_t* _this)
 	{
-		uint num = (uint)*(int*)_this;
-		if (num != 0)
+		uint data = (uint)*(int*)_this;
+		if (data != 0)
 		{
-			uint num2 = num + 8;
-			InterlockedIncrement((int*)num2);
+			uint refCount = data + 8;
+			InterlockedIncrement((int*)refCount);
 		}
 	}
 	public unsafe static void BstrFree(_bstr_t* _this)
 	{
-		uint num = (uint)*(int*)_this;
-		if (num != 0)
+		uint data = (uint)*(int*)_this;
+		if (data != 0)
 		{
-			DataRelease((_bstr_t.Data_t*)num);
+			DataRelease((_bstr_t.Data_t*)data);
 			*(int*)_this = 0;
 		}
 	}
 	public unsafe static _bstr_t.Data_t* ConstructData(_bstr_t.Data_t* _this, sbyte* s)
 	{
-		nint num = (nint)_this + 4;
-		*(int*)num = 0;
-		num += 4;
-		*(int*)num = 1;
+		nint field = (nint)_this + 4;
+		*(int*)field = 0;
+		field += 4;
+		*(int*)field = 1;
 		*(ushort**)_this = id(s);
 		return _this;
 	}
 	public unsafe static _bstr_t.Data_t* ConstructData(_bstr_t.Data_t* _this, ushort* s)
 	{
-		nint num = (nint)_this + 4;
-		*(int*)num = 0;
-		num += 4;
-		*(int*)num = 1;
-		ushort* num2 = SysAllocString(s);
-		*(ushort**)_this = num2;
-		if (num2 == null && s != null)
+		nint field = (nint)_this + 4;
+		*(int*)field = 0;
+		field += 4;
+		*(int*)field = 1;
+		ushort* bstr = SysAllocString(s);
+		*(ushort**)_this = bstr;
+		if (bstr == null && s != null)
 		{
 			_com_issue_error(-2147024882);
 		}
@@ -294,20 +294,20 @@ internal class Module
 	/// </summary>
 	public unsafe static uint DataRelease(_bstr_t.Data_t* _this)
 	{
-		_bstr_t.Data_t* value = (_bstr_t.Data_t*)((nint)_this + 8);
-		if (InterlockedDecrement((int*)value) == 0)
+		_bstr_t.Data_t* refCount = (_bstr_t.Data_t*)((nint)_this + 8);
+		if (InterlockedDecrement((int*)refCount) == 0)
 		{
 			if (_this != null)
 			{
-				uint num = (uint)*(int*)_this;
-				if (num != 0)
+				uint str = (uint)*(int*)_this;
+				if (str != 0)
 				{
-					SysFreeString((ushort*)num);
+					SysFreeString((ushort*)str);
 				}
-				num = (uint)*(int*)((nint)_this + 4);
-				if (num != 0)
+				str = (uint)*(int*)((nint)_this + 4);
+				if (str != 0)
 				{
-					delete((void*)num);
+					delete((void*)str);
 				}
 				delete(_this);
 			}
@@ -315,7 +315,7 @@ internal class Module
 		}
 		// The count is read back after the decrement, so another thread may already have changed
 		// it; it is only a hint.
-		return (uint)*(int*)value;
+		return (uint)*(int*)refCount;
 	}
 	/// <summary>
 	/// Bit 1 of the flags decides whether the block itself is freed; without it only the strings it
@@ -323,15 +323,15 @@ internal class Module
 	/// </summary>
 	public unsafe static void* DataDeletingDestructor([In] [Out] _bstr_t.Data_t* _this, [In] uint _Flags)
 	{
-		uint num = (uint)*(int*)_this;
-		if (num != 0)
+		uint str = (uint)*(int*)_this;
+		if (str != 0)
 		{
-			SysFreeString((ushort*)num);
+			SysFreeString((ushort*)str);
 		}
-		num = (uint)*(int*)((nint)_this + 4);
-		if (num != 0)
+		str = (uint)*(int*)((nint)_this + 4);
+		if (str != 0)
 		{
-			delete((void*)num);
+			delete((void*)str);
 		}
 		if ((_Flags & 1) != 0)
 		{
@@ -353,28 +353,28 @@ internal class Module
 	/// </summary>
 	public unsafe static void DataFree(_bstr_t.Data_t* _this)
 	{
-		uint num = (uint)*(int*)_this;
-		if (num != 0)
+		uint str = (uint)*(int*)_this;
+		if (str != 0)
 		{
-			SysFreeString((ushort*)num);
+			SysFreeString((ushort*)str);
 		}
-		num = (uint)*(int*)((nint)_this + 4);
-		if (num != 0)
+		str = (uint)*(int*)((nint)_this + 4);
+		if (str != 0)
 		{
-			delete((void*)num);
+			delete((void*)str);
 		}
 	}
 	public unsafe static void DestructData(_bstr_t.Data_t* _this)
 	{
-		uint num = (uint)*(int*)_this;
-		if (num != 0)
+		uint str = (uint)*(int*)_this;
+		if (str != 0)
 		{
-			SysFreeString((ushort*)num);
+			SysFreeString((ushort*)str);
 		}
-		num = (uint)*(int*)((nint)_this + 4);
-		if (num != 0)
+		str = (uint)*(int*)((nint)_this + 4);
+		if (str != 0)
 		{
-			delete((void*)num);
+			delete((void*)str);
 		}
 	}
 	/// <summary>
@@ -384,17 +384,17 @@ internal class Module
 	public unsafe static _variant_t* ConstructVariant(_variant_t* _this, _variant_t* varSrc)
 	{
 		VariantInit((tagVARIANT*)_this);
-		int num = VariantCopy((tagVARIANT*)_this, (tagVARIANT*)varSrc);
-		if (num < 0)
+		int hr = VariantCopy((tagVARIANT*)_this, (tagVARIANT*)varSrc);
+		if (hr < 0)
 		{
-			_com_issue_error(num);
+			_com_issue_error(hr);
 		}
 		return _this;
 	}
 	public unsafe static ushort ComErrorWCode(_com_error* this_)
 	{
-		int num = *(int*)((nint)this_ + 4);
-		return (ushort)((num < -2147220992) ? 0 : ((ushort)((num > -2147155969) ? 0 : (num + 65024))));
+		int hr = *(int*)((nint)this_ + 4);
+		return (ushort)((hr < -2147220992) ? 0 : ((ushort)((hr > -2147155969) ? 0 : (hr + 65024))));
 	}
 	/// <summary>
 	/// Any code outside the fixed range maps to 0; inside it the code is shifted by a constant and
@@ -411,19 +411,19 @@ internal class Module
 	/// <summary>
 	/// Zero and negative input give 0, because the loop runs only while n is positive.
 	/// </summary>
-	public unsafe static int DigitSum(int n)
+	public static int DigitSum(int n)
 	{
-		int num = 0;
+		int sum = 0;
 		if (n > 0)
 		{
 			do
 			{
-				num += n % 10;
+				sum += n % 10;
 				n /= 10;
 			}
 			while (n > 0);
 		}
-		return num;
+		return sum;
 	}
 	/// <summary>
 	/// Rounds half away from the lower neighbour: 2.5 gives 3, and -2.5 gives -2, because ties
@@ -433,16 +433,16 @@ internal class Module
 	{
 		// Truncation gives the floor only for positive values, so values at or below zero step one
 		// lower; 0.0 gives -1, then rounds back to 0.
-		int num = (d > 0.0) ? ((int)d) : ((int)d - 1);
-		int num2 = num + 1;
+		int lower = (d > 0.0) ? ((int)d) : ((int)d - 1);
+		int upper = lower + 1;
 		int result;
-		if (d - (double)num < (double)num2 - d)
+		if (d - lower < upper - d)
 		{
-			result = num;
+			result = lower;
 		}
 		else
 		{
-			result = num2;
+			result = upper;
 		}
 		return result;
 	}
@@ -519,22 +519,21 @@ namespace MDaccess
 			// and 200 s take the total from 2 to 182 and then to 382.
 			double trackLength = getTrackLength(trackNum) / 1000;
 			Module.knownCD_freedb_TsumX += trackLength;
-			double d = Module.knownCD_freedb_TsumX;
-			int num = (int)Module.floor(d);
+			int seconds = (int)Module.floor(Module.knownCD_freedb_TsumX);
 			// Adds the digit sum of the new running total; with the totals 182 and 382 above, this
 			// adds 1+8+2 = 11 and then 3+8+2 = 13, for a sum of 24.
-			int num2 = Module.Round(num);
-			int num3 = 0;
-			if (num2 > 0)
+			int rest = Module.Round(seconds);
+			int digitSum = 0;
+			if (rest > 0)
 			{
 				do
 				{
-					num3 += num2 % 10;
-					num2 /= 10;
+					digitSum += rest % 10;
+					rest /= 10;
 				}
-				while (num2 > 0);
+				while (rest > 0);
 			}
-			Module.knownCD_freedbSum = (double)num3 + Module.knownCD_freedbSum;
+			Module.knownCD_freedbSum = digitSum + Module.knownCD_freedbSum;
 		}
 		/// <summary>
 		/// The digit sum, taken modulo 255, is put 16 bits above the total seconds, and the track
@@ -543,12 +542,12 @@ namespace MDaccess
 		/// </summary>
 		public uint cddb_discid(int tot_trks)
 		{
-			int num = Module.Round(Module.knownCD_freedbSum) % 255 << 16;
-			int num3 = Module.Round(Module.knownCD_freedb_TsumX);
-			uint num4 = (uint)((num | num3) << 8);
+			int digitSumBits = Module.Round(Module.knownCD_freedbSum) % 255 << 16;
+			int totalSeconds = Module.Round(Module.knownCD_freedb_TsumX);
+			uint discid = (uint)((digitSumBits | totalSeconds) << 8);
 			// The track count is OR'ed in unmasked, so it must stay below 256 or it spills into
 			// the time bits.
-			return num4 | (uint)tot_trks;
+			return discid | (uint)tot_trks;
 		}
 		/// <summary>
 		/// GetTickCount wraps after about 49.7 days, and the cast to int turns values past about
@@ -591,7 +590,7 @@ namespace MDaccess
 		/// Both listeners always receive the same event object, in order, so either one can set
 		/// cancel and the second sees what the first set; both listeners must be non-null.
 		/// </summary>
-		private unsafe byte showStatus(string statusText, int i1, int i2, double d1, double d2, string s1, string s2)
+		private byte showStatus(string statusText, int i1, int i2, double d1, double d2, string s1, string s2)
 		{
 			ClassLibraryMDevents.myTools.MDevent mDevent = new ClassLibraryMDevents.myTools.MDevent();
 			mDevent.mdStatus = statusText;
