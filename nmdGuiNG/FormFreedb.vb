@@ -29,12 +29,12 @@ Public Class FormFreedb
             ' two parts throws and is caught below.
             catDiscId = Split(ComboBoxDiscs.Text, " ", 3, CompareMethod.Text)
 
-            Dim cd As String
+            Dim category As String
             Dim discid As String
-            cd = catDiscId(0)
+            category = catDiscId(0)
             discid = catDiscId(1)
 
-            Dim request As WebRequest = WebRequest.Create("http://freedb.freedb.org/~cddb/cddb.cgi?cmd=cddb+read+" & cd & "+" & discid & "&hello=winnmd+notset+winnmd+1.2&proto=5")
+            Dim request As WebRequest = WebRequest.Create("http://freedb.freedb.org/~cddb/cddb.cgi?cmd=cddb+read+" & category & "+" & discid & "&hello=winnmd+notset+winnmd+1.2&proto=5")
             Dim response As WebResponse = request.GetResponse()
 
             ' A content type shorter than four characters throws and is caught below.

@@ -55,9 +55,9 @@ Public Class FormLabelPrint
         Return s
     End Function
 
-    Private Function getTime(ByVal p As Integer) As String
-        ' p is in milliseconds. For 65000 this gives 65 s, shown as "1:05".
-        Dim sec As Double = p / 1000
+    Private Function getTime(ByVal milliseconds As Integer) As String
+        ' For 65000 this gives 65 s, shown as "1:05".
+        Dim sec As Double = milliseconds / 1000
         Return Math.Floor(sec / 60).ToString() & ":" & get00(Math.Floor(sec Mod 60))
     End Function
 
@@ -214,10 +214,10 @@ Public Class FormLabelPrint
 
         Dim fontToUse As Font = titleFont
         While True
-            Dim chars1 As Integer
-            Dim lines1 As Integer
-            Dim sizef As SizeF = g.MeasureString(title, fontToUse, New SizeF(r.Width, r.Height), stringFormatTitle, chars1, lines1)
-            If sizef.Width < r.Width And sizef.Height < r.Height And chars1 >= title.Length Or fontToUse.Size <= 2 Then
+            Dim chars As Integer
+            Dim lines As Integer
+            Dim sizef As SizeF = g.MeasureString(title, fontToUse, New SizeF(r.Width, r.Height), stringFormatTitle, chars, lines)
+            If sizef.Width < r.Width And sizef.Height < r.Height And chars >= title.Length Or fontToUse.Size <= 2 Then
                 g.DrawString(title, fontToUse, titleBrush, r, stringFormatTitle)
                 titleHeight = sizef.Height
                 Exit Sub
@@ -266,7 +266,7 @@ Public Class FormLabelPrint
         Dim heightTitle As Double = sliderValue * r.Height
         rTitle = New RectangleF(r.Left, r.Top, r.Width, heightTitle)
 
-        Dim r2 As RectangleF
+        Dim rSongs As RectangleF
 
         ' With print and frame set, only the disc picture and the white label area are drawn,
         ' which makes the placement guide. With print set and frame clear, only the text is drawn.
@@ -290,9 +290,9 @@ Public Class FormLabelPrint
             ' at the slider line. With titleHeight 6 mm the list box is 15 mm down and 45.5 mm
             ' high. If the title is Nothing, titleHeight keeps its previous value, which is -1
             ' before any title was measured.
-            r2 = New RectangleF(r.Left, r.Top + heightTitle - rTitle.Height + titleHeight, r.Width, r.Height - heightTitle + rTitle.Height - titleHeight)
+            rSongs = New RectangleF(r.Left, r.Top + heightTitle - rTitle.Height + titleHeight, r.Width, r.Height - heightTitle + rTitle.Height - titleHeight)
 
-            drawSongList(r2, g)
+            drawSongList(rSongs, g)
 
         End If
 
@@ -315,10 +315,10 @@ Public Class FormLabelPrint
     End Function
 
     Private Sub ButtonPrintLabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonPrintLabel.Click
-        Dim o As New System.Drawing.Printing.PrintDocument()
-        o.DocumentName = "MD Label (win nmd)"
-        AddHandler o.PrintPage, AddressOf printMDlabel2
-        o.Print()
+        Dim printDoc As New System.Drawing.Printing.PrintDocument()
+        printDoc.DocumentName = "MD Label (win nmd)"
+        AddHandler printDoc.PrintPage, AddressOf printMDlabel2
+        printDoc.Print()
     End Sub
 
     ''' <summary>
@@ -339,14 +339,14 @@ Public Class FormLabelPrint
         r = getSpaceRect()
 
         Dim rTitle As RectangleF
-        Dim r2 As RectangleF
+        Dim rSongs As RectangleF
 
         Dim heightTitle As Double = sliderValue * r.Height
         rTitle = New RectangleF(r.Left, r.Top, r.Width, heightTitle)
 
         drawTitle(rTitle, g)
 
-        r2 = New RectangleF(r.Left, r.Top + heightTitle - rTitle.Height + titleHeight, r.Width, r.Height - heightTitle + rTitle.Height - titleHeight)
+        rSongs = New RectangleF(r.Left, r.Top + heightTitle - rTitle.Height + titleHeight, r.Width, r.Height - heightTitle + rTitle.Height - titleHeight)
 
         Dim songs As String = TextBox2.Text
         If songs Is Nothing Then
@@ -361,7 +361,7 @@ Public Class FormLabelPrint
 
         ' Uses a fixed 12 pt serif font and a top-left point, ignoring songFont, songBrush and the
         ' list alignment.
-        g.DrawString(songs, New Font(FontFamily.GenericSerif, 12), Brushes.Black, r2.Left, r2.Top)
+        g.DrawString(songs, New Font(FontFamily.GenericSerif, 12), Brushes.Black, rSongs.Left, rSongs.Top)
 
     End Sub
 
@@ -375,10 +375,10 @@ Public Class FormLabelPrint
 
     Private Sub ButtonPrintBorders_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonPrintBorders.Click
 
-        Dim o As New System.Drawing.Printing.PrintDocument()
-        o.DocumentName = "MD Label (win nmd)"
-        AddHandler o.PrintPage, AddressOf printMDlabel1
-        o.Print()
+        Dim printDoc As New System.Drawing.Printing.PrintDocument()
+        printDoc.DocumentName = "MD Label (win nmd)"
+        AddHandler printDoc.PrintPage, AddressOf printMDlabel1
+        printDoc.Print()
 
     End Sub
 
