@@ -220,20 +220,20 @@ Public Class DirectXSoundRecorder
         SyncLock playBackBuffer.SyncRoot
             If playBackBuffer.Count > 0 Then
 
-                Dim buff1 As Byte() = CType(playBackBuffer.Item(0), Byte())
+                Dim chunk As Byte() = CType(playBackBuffer.Item(0), Byte())
                 playBackBuffer.RemoveAt(0)
 
                 ' A queued chunk whose length differs from the requested size is dropped and zeros are
                 ' written instead; an empty queue also gives zeros.
-                If buff1.Length = size Then
-                    System.Runtime.InteropServices.Marshal.Copy(buff1, 0, data, size)
+                If chunk.Length = size Then
+                    System.Runtime.InteropServices.Marshal.Copy(chunk, 0, data, size)
                 Else
-                    Dim est(size) As Byte
-                    System.Runtime.InteropServices.Marshal.Copy(est, 0, data, size)
+                    Dim silence(size) As Byte
+                    System.Runtime.InteropServices.Marshal.Copy(silence, 0, data, size)
                 End If
             Else
-                Dim est(size) As Byte
-                System.Runtime.InteropServices.Marshal.Copy(est, 0, data, size)
+                Dim silence(size) As Byte
+                System.Runtime.InteropServices.Marshal.Copy(silence, 0, data, size)
             End If
         End SyncLock
 
@@ -599,9 +599,9 @@ Public Class DirectXSoundRecorder
         Dim fmt_ckID() As Char = {"f"c, "m"c, "t"c, " "c}
         Dim data_ckID() As Char = {"d"c, "a"c, "t"c, "a"c}
 
-        ' The fmt chunk size field takes NumberRecordNotifications, which is 16, the PCM fmt body
-        ' length; it must stay 16 for the header to be read correctly.
-        Dim fmt_ckSize As Integer = NumberRecordNotifications
+        ' The fmt chunk size field is 16, the PCM fmt body length; it must stay 16 for the header
+        ' to be read correctly.
+        Dim fmt_ckSize As Integer = 16
         Dim wFormatTag As Short = 1
         Dim chunkSize As Integer = 0
 
@@ -613,11 +613,11 @@ Public Class DirectXSoundRecorder
             nBlockAlign = 1
 
         ElseIf ((8 = InputFormat.BitsPerSample) And (2 = InputFormat.Channels)) _
-            Or ((NumberRecordNotifications = InputFormat.BitsPerSample) And (1 = InputFormat.Channels)) Then
+            Or ((16 = InputFormat.BitsPerSample) And (1 = InputFormat.Channels)) Then
 
 
             nBlockAlign = 2
-        ElseIf (NumberRecordNotifications = InputFormat.BitsPerSample) And (2 = InputFormat.Channels) Then
+        ElseIf (16 = InputFormat.BitsPerSample) And (2 = InputFormat.Channels) Then
 
             nBlockAlign = 4
         End If
@@ -751,7 +751,7 @@ Public Class DirectXSoundRecorder
 
                 'Carefull not to handle the 2nd read op of a 8 bit stereo sample
 
-                If (InputFormat.BitsPerSample = NumberRecordNotifications) Then
+                If (InputFormat.BitsPerSample = 16) Then
                     thisvalleft = max2(thisvalleft, myAbs(BitConverter.ToInt16(capturedData, CInt(index))))
                     thisvalright = max2(thisvalright, myAbs(BitConverter.ToInt16(capturedData, CInt(index + 2))))
                 End If
@@ -772,7 +772,7 @@ Public Class DirectXSoundRecorder
 
             'mono
             For index As Long = 0 To capturedData.Length - InputFormat.BlockAlign Step InputFormat.BlockAlign
-                If (InputFormat.BitsPerSample = NumberRecordNotifications) Then
+                If (InputFormat.BitsPerSample = 16) Then
                     thisvalleft = max2(thisvalleft, myAbs(BitConverter.ToInt16(capturedData, CInt(index))))
 
                     'if mono, both left and right vol meters show max read...
@@ -871,13 +871,13 @@ Public Class DirectXSoundRecorder
                 format.BitsPerSample = 8
                 format.Channels = 1
             Case 1
-                format.BitsPerSample = NumberRecordNotifications
+                format.BitsPerSample = 16
                 format.Channels = 1
             Case 2
                 format.BitsPerSample = 8
                 format.Channels = 2
             Case 3
-                format.BitsPerSample = NumberRecordNotifications
+                format.BitsPerSample = 16
                 format.Channels = 2
         End Select
 

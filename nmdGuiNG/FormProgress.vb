@@ -74,10 +74,10 @@ Public Class FormProgress
         End If
     End Function
 
-    Private Function getTime(ByVal p As Integer) As String
-        Dim tmp As Double = p / 1000
+    Private Function getTime(ByVal ms As Integer) As String
+        Dim seconds As Double = ms / 1000
         ' Milliseconds to m:ss, e.g. 125400 gives "2:05".
-        getTime = Math.Floor(tmp / 60).ToString & ":" & get00(CStr(Math.Floor(tmp Mod 60)))
+        getTime = Math.Floor(seconds / 60).ToString & ":" & get00(CStr(Math.Floor(seconds Mod 60)))
     End Function
 
     Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click
@@ -105,7 +105,7 @@ Public Class FormProgress
         End If
     End Sub
 
-    Private Sub FormProgress_VisibleChanged(ByVal s As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+    Private Sub FormProgress_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         Dim a As Integer = 2
         If Not myDX9 Is Nothing Then
             myDX9.DoneNotifications()
@@ -155,10 +155,10 @@ Public Class FormProgress
 
                 ' Integer.Parse throws unless the combo box text reduces to plain digits after the
                 ' suffixes are stripped.
-                Dim fre As Integer = Integer.Parse(FreqStr)
-                Dim bts As Integer = Integer.Parse(bitStr)
+                Dim sampleRate As Integer = Integer.Parse(FreqStr)
+                Dim bitsPerSample As Integer = Integer.Parse(bitStr)
 
-                myDX9.setInputFormat(bts, Channels, fre)
+                myDX9.setInputFormat(bitsPerSample, Channels, sampleRate)
 
 
             End If

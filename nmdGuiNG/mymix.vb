@@ -50,7 +50,7 @@ Public Class mymix
     Function getRecIsStereo(ByVal sndcard As Integer, ByVal input As Integer) As Boolean
         mMixers.Recording.DeviceId = mMixers.Devices.Item(sndcard).DeviceId
         ' Stereo means more than one channel; e.g. 2 channels gives True and 1 gives False.
-        Return mMixers.Recording.UserLines.Item(input).Channels.CompareTo(UInteger.Parse("1")) > 0
+        Return mMixers.Recording.UserLines.Item(input).Channels.CompareTo(1UI) > 0
     End Function
     Function getPlayIsMuteAble(ByVal sndcard As Integer, ByVal input As Integer) As Boolean
         mMixers.Playback.DeviceId = mMixers.Devices.Item(sndcard).DeviceId

@@ -6,19 +6,19 @@ Namespace winNMD
 Partial Public Class FormMain
     Partial Public Class ThreadMyCopy
 
-        Private mymix As Object = New mymix()
+        Private mixer As Object = New mymix()
         Public form As FormMain
 
         ''' <summary>
         ''' Returns i NUL characters, or an empty string when i is zero or negative.
         ''' </summary>
         Private Function getChars(ByVal i As Int32) As String
-            Dim tmp As String = ""
+            Dim result As String = ""
             While i > 0
-                tmp += Chr(0)
+                result += Chr(0)
                 i = i - 1
             End While
-            getChars = tmp
+            getChars = result
         End Function
 
         ''' <summary>
@@ -98,10 +98,10 @@ Partial Public Class FormMain
         ''' <summary>
         ''' Converts ms to "m:ss", so 185,400 ms gives "3:05".
         ''' </summary>
-        Private Function getTime(ByVal p As Integer) As String
-            Dim f As Double
-            f = p / 1000
-            getTime = Math.Floor(f / 60).ToString & ":" & get00(CStr(Math.Floor(f Mod 60)))
+        Private Function getTime(ByVal ms As Integer) As String
+            Dim seconds As Double
+            seconds = ms / 1000
+            getTime = Math.Floor(seconds / 60).ToString & ":" & get00(CStr(Math.Floor(seconds Mod 60)))
         End Function
 
         ''' <summary>
@@ -142,52 +142,52 @@ Partial Public Class FormMain
 
         ''' <summary>
         ''' After "&gt;&gt;" is folded to "&gt;", the name splits at the first "&gt;" or at a single
-        ''' "-". The text after the separator is returned, so "Artist&gt;Song" gives "Song". A
-        ''' separator at position 0 does not split the name.
+        ''' "-". The song is the text before a "&gt;" and after a "-", so "Song&gt;Artist" and
+        ''' "Artist-Song" give "Song". A separator at position 0 does not split the name.
         ''' </summary>
         Function getTrackName(ByVal track As Integer) As String
-            Dim tmp As String
-            Dim tmp2 As String
+            Dim name As String
+            Dim artist As String
 
-            tmp = ConvertFromJisToUni(md.getTrackName(track))
-            tmp = tmp.Replace(">>", ">")
+            name = ConvertFromJisToUni(md.getTrackName(track))
+            name = name.Replace(">>", ">")
 
-            If tmp.IndexOf(">") > 0 Then
+            If name.IndexOf(">") > 0 Then
 
-                tmp2 = tmp.Substring(tmp.IndexOf(">") + 1)
-                tmp = tmp.Substring(0, tmp.IndexOf(">"))
-            ElseIf tmp.LastIndexOf("-") > 0 And tmp.IndexOf("-") = tmp.LastIndexOf("-") Then
-                Dim t As String = CStr(tmp)
-                tmp = tmp.Substring(tmp.IndexOf("-") + 1)
-                tmp2 = t.Substring(0, t.IndexOf("-"))
+                artist = name.Substring(name.IndexOf(">") + 1)
+                name = name.Substring(0, name.IndexOf(">"))
+            ElseIf name.LastIndexOf("-") > 0 And name.IndexOf("-") = name.LastIndexOf("-") Then
+                Dim fullName As String = name
+                name = name.Substring(name.IndexOf("-") + 1)
+                artist = fullName.Substring(0, fullName.IndexOf("-"))
             Else
-                tmp2 = ""
+                artist = ""
             End If
-            getTrackName = tmp
+            getTrackName = name
         End Function
         ''' <summary>
-        ''' Uses the same split as getTrackName but returns the part before the separator, or ""
-        ''' when there is none.
+        ''' Uses the same split as getTrackName but returns the other part, the artist, or "" when
+        ''' there is none.
         ''' </summary>
         Function getTrackArtist(ByVal track As Integer) As String
-            Dim tmp As String
-            Dim tmp2 As String
+            Dim name As String
+            Dim artist As String
 
-            tmp = ConvertFromJisToUni(md.getTrackName(track))
-            tmp = tmp.Replace(">>", ">")
+            name = ConvertFromJisToUni(md.getTrackName(track))
+            name = name.Replace(">>", ">")
 
-            If tmp.IndexOf(">") > 0 Then
-                tmp2 = tmp.Substring(tmp.IndexOf(">") + 1)
-                tmp = tmp.Substring(0, tmp.IndexOf(">"))
-            ElseIf tmp.LastIndexOf("-") > 0 And tmp.IndexOf("-") = tmp.LastIndexOf("-") Then
-                Dim t As String = CStr(tmp)
-                tmp = tmp.Substring(tmp.IndexOf("-") + 1)
-                tmp2 = t.Substring(0, t.IndexOf("-"))
+            If name.IndexOf(">") > 0 Then
+                artist = name.Substring(name.IndexOf(">") + 1)
+                name = name.Substring(0, name.IndexOf(">"))
+            ElseIf name.LastIndexOf("-") > 0 And name.IndexOf("-") = name.LastIndexOf("-") Then
+                Dim fullName As String = name
+                name = name.Substring(name.IndexOf("-") + 1)
+                artist = fullName.Substring(0, fullName.IndexOf("-"))
             Else
-                tmp2 = ""
+                artist = ""
             End If
 
-            getTrackArtist = tmp2
+            getTrackArtist = artist
         End Function
 
 
@@ -226,10 +226,10 @@ Partial Public Class FormMain
                   Or fileName.IndexOf("/") > 0 Or fileName.IndexOf("*") > 0 Or fileName.IndexOf("?") > 0 _
                   Or fileName.IndexOf("""") > 0 Or fileName.IndexOf("<") > 0 Or fileName.IndexOf(">") > 0 Then
                 If fileName.IndexOf("TT") > 0 Then
-                    Dim tmp2 As String = getTime(md.getTrackLength(track))
+                    Dim time As String = getTime(md.getTrackLength(track))
                     ' "3:05" becomes "3m05s".
-                    tmp2 = tmp2.Replace(":", "m") & "s"
-                    fileName = fileName.Replace("%TT", tmp2)
+                    time = time.Replace(":", "m") & "s"
+                    fileName = fileName.Replace("%TT", time)
                 End If
                 ' Longer markers go first, or "%N" would eat "%NN" and leave a stray "N". Track 7
                 ' gives 007, 07 and 7.
@@ -249,13 +249,13 @@ Partial Public Class FormMain
                     fileName = fileName.Replace("%BIT", getKBIT(md.getTrackSize(track), md.getTrackLength(track)))
                 End If
                 If fileName.IndexOf("%MODE") > 0 Then
-                    Dim mode As Integer
+                    Dim codec As Integer
                     Dim kbit As Integer
 
                     ' Divided by 1000 to compare in kbit/s against getMode's values.
                     kbit = md.getTrackBitRate(track) / 1000
-                    mode = md.getTrackCodec(track)
-                    fileName = fileName.Replace("%MODE", getMode(kbit, mode))
+                    codec = md.getTrackCodec(track)
+                    fileName = fileName.Replace("%MODE", getMode(kbit, codec))
                 End If
                 fileName = fileName.Replace("/", "_")
                 fileName = fileName.Replace(">", "_")

@@ -43,9 +43,9 @@ Partial Public Class FormMain
 
                     ' If the mute state cannot be read, the box is left unchecked and disabled
                     ' instead of aborting the recording.
-                    Dim m As Boolean = mymix.getPlayIsMuted(progress.recSndCard, myMainForm.copyDialog.getRecPlayBackValue())
+                    Dim isMuted As Boolean = mixer.getPlayIsMuted(progress.recSndCard, myMainForm.copyDialog.getRecPlayBackValue())
                     progress.CheckBoxMuteLineIn.Enabled = False
-                    progress.CheckBoxMuteLineIn.Checked = m
+                    progress.CheckBoxMuteLineIn.Checked = isMuted
                     progress.CheckBoxMuteLineIn.Enabled = True
                     progress.playIdx = myMainForm.copyDialog.getRecPlayBackValue()
                 Catch
@@ -56,7 +56,7 @@ Partial Public Class FormMain
                 ' A failure to set the input level is ignored and recording goes ahead at the
                 ' current level.
                 Try
-                    mymix.setRecInputLevel(progress.recSndCard, progress.recInpSel, progress.recTargetLevel, 1)
+                    mixer.setRecInputLevel(progress.recSndCard, progress.recInpSel, progress.recTargetLevel, 1)
                 Catch
 
                 End Try
@@ -106,51 +106,51 @@ Partial Public Class FormMain
                 ' split into its tracks.
                 If (endTrack > startTrack) And myMainForm.copyDialog.CheckBoxCreateCUEsheets.Checked Then
                     ' ASCII encoding turns any non-ASCII character in titles or names into "?".
-                    Dim cueShit As New StreamWriter(filename & ".cue", False, Encoding.ASCII)
+                    Dim cueSheet As New StreamWriter(filename & ".cue", False, Encoding.ASCII)
                     If (album.Trim.Length > 0) Then
-                        cueShit.WriteLine("TITLE """ & album.Trim & """")
+                        cueSheet.WriteLine("TITLE """ & album.Trim & """")
                     End If
                     Dim extension As String = ""
                     ' The cue points at the WAV when WAVs are kept or the first output tab is
                     ' selected, otherwise at the MP3 the encoder will produce.
                     If myMainForm.copyDialog.checkBoxDoNotDeleteWAV.Checked Or myMainForm.copyDialog.TabControlOutputFormat.SelectedIndex = 0 Then
                         extension = ".wav"
-                        cueShit.WriteLine("FILE """ & stripPathName(filename & extension) & """ WAVE")
+                        cueSheet.WriteLine("FILE """ & stripPathName(filename & extension) & """ WAVE")
                     Else
                         extension = ".mp3"
-                        cueShit.WriteLine("FILE """ & stripPathName(filename & extension) & """ MP3")
+                        cueSheet.WriteLine("FILE """ & stripPathName(filename & extension) & """ MP3")
                     End If
                     ' startPoint sums the lengths of the earlier tracks in the group, so for
                     ' tracks 3-5 the INDEX 01 offsets are 0, L3 and L3+L4.
                     Dim startPoint As Long = 0
                     For j As Integer = startTrack To endTrack
                         ' Cue track numbers restart at 1 in each file.
-                        cueShit.WriteLine("  TRACK " & CStr(j - startTrack + 1) & " AUDIO")
+                        cueSheet.WriteLine("  TRACK " & CStr(j - startTrack + 1) & " AUDIO")
                         Dim title As String = getTrackName(j).Trim
                         Dim artist As String = getTrackArtist(j).Trim
                         If (title.Length > 0) Then
-                            cueShit.WriteLine("    TITLE """ & title & """")
+                            cueSheet.WriteLine("    TITLE """ & title & """")
                         End If
                         If artist.Length > 0 Then
-                            cueShit.WriteLine("    PERFORMER """ & artist & """")
+                            cueSheet.WriteLine("    PERFORMER """ & artist & """")
                         End If
                         Dim time As String = myMainForm.getTime000(startPoint)
                         ' The INDEX 00 pregap is written for the first track only.
-                        If j = startTrack Then cueShit.WriteLine("    INDEX 00 " & time)
+                        If j = startTrack Then cueSheet.WriteLine("    INDEX 00 " & time)
                         ' The time is taken before this track's length is added, so it marks the
                         ' track's start, not its end.
                         startPoint += md.getTrackLength(j)
-                        cueShit.WriteLine("    INDEX 01 " & time)
+                        cueSheet.WriteLine("    INDEX 01 " & time)
                     Next
-                    cueShit.Close()
+                    cueSheet.Close()
                 End If
-                Dim x As Integer = 0
+                Dim errorCode As Integer = 0
                 If Not (mp3) Then
                     ' Records unless the WAV already exists and re-recording is switched off.
                     If Not (File.Exists(filename & ".wav")) Or (File.Exists(filename & ".wav") And Not (myMainForm.copyDialog.CheckBoxDontReRecord.Checked)) Then
-                        x = md.recordTracksAsWav(Application.StartupPath & "\lame_enc.dll", filename, myCopyDialog.TextBoxMCIsettings.Text, mp3, Convert.ToUInt32(startTrack), Convert.ToUInt32(endTrack), myCopyDialog.CheckBoxVBR.Checked, Integer.Parse(myCopyDialog.ComboBoxMP3bitRate.Text), Integer.Parse(myCopyDialog.ComboBoxMP3maxBitRate.Text), myCopyDialog.ComboBoxStereoMode.SelectedIndex, Integer.Parse(myCopyDialog.ComboBoxRecSampleRate.Text.Replace(" Hz", "")), Integer.Parse(myCopyDialog.ComboBoxReSampleRate.Text.Replace(" Hz", "")), Integer.Parse(myCopyDialog.TextBoxPsyModel.Text), myCopyDialog.CheckBoxEmphasis.Checked, myCopyDialog.CheckBoxOriginal.Checked, Integer.Parse(myCopyDialog.TextBoxVBRqual.Text), myCopyDialog.CheckBoxNoBitResorvoir.Checked, Integer.Parse(CStr(myCopyDialog.ComboBoxQualitySetting.SelectedIndex)), myCopyDialog.RadioButtonDirectX.Checked, myCopyDialog.getSoundcard())
+                        errorCode = md.recordTracksAsWav(Application.StartupPath & "\lame_enc.dll", filename, myCopyDialog.TextBoxMCIsettings.Text, mp3, Convert.ToUInt32(startTrack), Convert.ToUInt32(endTrack), myCopyDialog.CheckBoxVBR.Checked, Integer.Parse(myCopyDialog.ComboBoxMP3bitRate.Text), Integer.Parse(myCopyDialog.ComboBoxMP3maxBitRate.Text), myCopyDialog.ComboBoxStereoMode.SelectedIndex, Integer.Parse(myCopyDialog.ComboBoxRecSampleRate.Text.Replace(" Hz", "")), Integer.Parse(myCopyDialog.ComboBoxReSampleRate.Text.Replace(" Hz", "")), Integer.Parse(myCopyDialog.TextBoxPsyModel.Text), myCopyDialog.CheckBoxEmphasis.Checked, myCopyDialog.CheckBoxOriginal.Checked, Integer.Parse(myCopyDialog.TextBoxVBRqual.Text), myCopyDialog.CheckBoxNoBitResorvoir.Checked, Integer.Parse(CStr(myCopyDialog.ComboBoxQualitySetting.SelectedIndex)), myCopyDialog.RadioButtonDirectX.Checked, myCopyDialog.getSoundcard())
                     End If
-                    If (x <> 0) Then MsgBox("Error " & x & ". " & myResource.GetString("error1"), MsgBoxStyle.Information, myResource.GetString("error1title"))
+                    If (errorCode <> 0) Then MsgBox("Error " & errorCode & ". " & myResource.GetString("error1"), MsgBoxStyle.Information, myResource.GetString("error1title"))
                 Else
                     If Not (File.Exists(filename & ".wav")) Or (File.Exists(filename & ".wav") And Not (myMainForm.copyDialog.CheckBoxDontReRecord.Checked)) Then
                         ' In MP3 mode the recorder always writes a WAV (mp3 passed as False);
@@ -160,12 +160,12 @@ Partial Public Class FormMain
                     ' Only one encoder runs at a time: this group was recorded while the previous
                     ' one was encoding, and that encoder must finish before the next starts.
                     If (i > 0) Then
-                        Dim tempStr As String = progress.LabelFortschritt.Text
+                        Dim savedText As String = progress.LabelFortschritt.Text
                         progress.LabelFortschritt.Text = myResource.GetString("finishMP3")
                         While lameThread.IsAlive
                             Threading.Thread.Sleep(100)
                         End While
-                        progress.LabelFortschritt.Text = tempStr
+                        progress.LabelFortschritt.Text = savedText
                     End If
                     lame = New ThreadMyMP3
                     lameThread = New Thread(New ThreadStart(AddressOf lame.MyThreadProc))
@@ -192,18 +192,18 @@ Partial Public Class FormMain
                 'disc with WAV-Tracks
                 If (myMainForm.copyDialog.CheckBoxCreateAudioCD.Checked) Then
                     ' Stays Nothing for single tracks or when cue sheets are off.
-                    Dim toCopyIdx() As Integer
+                    Dim trackOffsets() As Integer
                     If (endTrack > startTrack) And myMainForm.copyDialog.CheckBoxCreateCUEsheets.Checked Then
                         ' Holds the cumulative end offsets of every track but the last; ReDim
                         ' gives endTrack - startTrack + 1 slots, so for tracks 3-5 the entries are
                         ' L3, L3+L4 and 0.
-                        ReDim toCopyIdx(endTrack - startTrack)
+                        ReDim trackOffsets(endTrack - startTrack)
                         Dim startPoint As Long = 0
                         Dim idx As Integer = 0
                         For j As Integer = startTrack To endTrack - 1
                             Dim time As String = myMainForm.getTime000(startPoint)
                             startPoint += md.getTrackLength(j)
-                            toCopyIdx(idx) = CInt(startPoint)
+                            trackOffsets(idx) = CInt(startPoint)
                             idx += 1
                         Next
                     End If
@@ -212,7 +212,7 @@ Partial Public Class FormMain
                         ' the burn loop. In MP3 mode the encoder keeps the WAV when a CD is to be
                         ' burned.
                         forBurn.Add(filename & ".wav")
-                        forBurn.Add(toCopyIdx)
+                        forBurn.Add(trackOffsets)
                     End If
                 End If
                 If (diff > 0) And asOneSong Then
@@ -225,8 +225,8 @@ Partial Public Class FormMain
             Dim isBurning As Boolean
             Dim burner As XPBurn.XPBurnCD = Nothing
             If (myMainForm.copyDialog.CheckBoxCreateAudioCD.Checked) Then
-                Dim error1 As Boolean = True
-                Dim wavname As String = ""
+                Dim allAdded As Boolean = True
+                Dim failedWavName As String = ""
                 ' A cancelled or closed progress window skips burning but still waits for the
                 ' encoder at ende1.
                 If Not progress.visible Or progress.wantsCancel Then GoTo ende1
@@ -260,27 +260,27 @@ Partial Public Class FormMain
                 Try
                     burner.ActiveFormat = XPBurn.RecordType.toHeightBits
                     burner.initWAVrec()
-                Catch ec As Exception
-                    MsgBox(myResource.GetString("errorCD").Replace("/s1", ec.Message), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myResource.GetString("errorCDtitle"))
+                Catch ex As Exception
+                    MsgBox(myResource.GetString("errorCD").Replace("/s1", ex.Message), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, myResource.GetString("errorCDtitle"))
                 End Try
 
                 ' Steps through the pairs; the extra increment skips the offset array, after which
                 ' (i + 1) / 2 is the 1-based pair number.
                 For i As Integer = 0 To forBurn.Count - 1
                     If (progress.wantsCancel) Then Exit For
-                    Dim wavName2 As String = CStr(forBurn(i))
-                    Dim toCopyIdx() As Integer = CType(forBurn(i + 1), Integer())
+                    Dim wavName As String = CStr(forBurn(i))
+                    Dim trackOffsets() As Integer = CType(forBurn(i + 1), Integer())
                     i += 1
                     progress.LabelFortschritt.Text = myResource.GetString("addTrackToBurn").Replace("/i1", CStr((i + 1) / 2)).Replace("/i2", CStr(forBurn.Count / 2))
-                    ' error1 starts True and stays False after the first failed add; wavname keeps
-                    ' that first failing file for the message.
-                    error1 = error1 And burner.AddWAVfile(wavName2, Nothing, 0, 0)
+                    ' allAdded starts True and stays False after the first failed add;
+                    ' failedWavName keeps that first failing file for the message.
+                    allAdded = allAdded And burner.AddWAVfile(wavName, Nothing, 0, 0)
                     ' Each WAV is removed right after being added unless WAVs are to be kept.
-                    If File.Exists(wavName2) AndAlso Not (myMainForm.copyDialog.checkBoxDoNotDeleteWAV.Checked) Then
-                        File.Delete(wavName2)
+                    If File.Exists(wavName) AndAlso Not (myMainForm.copyDialog.checkBoxDoNotDeleteWAV.Checked) Then
+                        File.Delete(wavName)
                     End If
-                    If Not (error1) And (wavname = "") Then
-                        wavname = wavName2
+                    If Not (allAdded) And (failedWavName = "") Then
+                        failedWavName = wavName
                     End If
                 Next
                 If ((progress.wantsCancel)) Then
@@ -288,17 +288,16 @@ Partial Public Class FormMain
                 Else
                     progress.LabelFortschritt.Text = myResource.GetString("finishBurn")
                     isBurning = True
-                    If Not (error1) Then
-                        Dim erg As Integer = MsgBox(myResource.GetString("errorAddCDtrack").Replace("/s1", wavname), MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, myResource.GetString("errorAddCDtrackTitle"))
-                        ' 6 is the Yes result: the user chose to burn despite the failed track.
-                        If (erg = 6) Then
+                    If Not (allAdded) Then
+                        Dim answer As Integer = MsgBox(myResource.GetString("errorAddCDtrack").Replace("/s1", failedWavName), MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, myResource.GetString("errorAddCDtrackTitle"))
+                        ' The user chose to burn despite the failed track.
+                        If (answer = MsgBoxResult.Yes) Then
                             isBurning = True
                         Else
                             isBurning = False
                         End If
                     End If
-                    ' Repeats the burn until it succeeds or the user picks Cancel; 4 is the Retry
-                    ' result.
+                    ' Repeats the burn until it succeeds or the user picks Cancel.
                     While (isBurning)
                         Try
                             burner.RecordAudioDisc(False, True, False)
@@ -306,8 +305,8 @@ Partial Public Class FormMain
                             progress.Label1.Text = myResource.GetString("burnCDcomplete")
                             isBurning = False
                         Catch ex As Exception
-                            Dim erg As Integer = MsgBox(myResource.GetString("errorCDburning").Replace("/s1", ex.Message), MsgBoxStyle.Critical + MsgBoxStyle.RetryCancel, myResource.GetString("errorCDburningTitle"))
-                            If (erg = 4) Then
+                            Dim answer As Integer = MsgBox(myResource.GetString("errorCDburning").Replace("/s1", ex.Message), MsgBoxStyle.Critical + MsgBoxStyle.RetryCancel, myResource.GetString("errorCDburningTitle"))
+                            If (answer = MsgBoxResult.Retry) Then
                                 isBurning = True
                             Else
                                 isBurning = False
@@ -321,12 +320,12 @@ Partial Public Class FormMain
 ' Reached normally, by the cancel jump and when no burner can be made; polls every 100 ms until
 ' both the last encoder and the burner are done.
 ende1:
-            Dim mymp3burning As Boolean = False
-            If Not (burner Is Nothing) Then mymp3burning = burner.IsBurning
+            Dim burnerBusy As Boolean = False
+            If Not (burner Is Nothing) Then burnerBusy = burner.IsBurning
 
-            While (lameThread.IsAlive Or mymp3burning)
+            While (lameThread.IsAlive Or burnerBusy)
                 Threading.Thread.Sleep(100)
-                If Not (burner Is Nothing) Then mymp3burning = burner.IsBurning
+                If Not (burner Is Nothing) Then burnerBusy = burner.IsBurning
                 If Not (burner Is Nothing) Then
                     If (burner.IsBurning) Then
                         progress.LabelFortschritt.Text = myResource.GetString("finishBurn")
