@@ -6,7 +6,7 @@ Imports Microsoft.DirectX.DirectSound
 'needed: imports microsoft.directx.dll + directx control assemblies
 Public Class DirectXSoundRecorder
 
-    Public intialized As Boolean = False
+    Public initialized As Boolean = False
 
     Dim dbc = 0
 
@@ -156,12 +156,12 @@ Public Class DirectXSoundRecorder
         'create the capture buffer, start the capture
         If Nothing Is applicationDevice Then
             initOK = False
-            intialized = False
+            initialized = False
         Else
 
             CreateCaptureBuffer()
             initOK = True
-            intialized = True
+            initialized = True
         End If
 
     End Sub

@@ -174,8 +174,8 @@ Partial Public Class FormMain
                     lame.md = md
                     lame.vbr = myCopyDialog.CheckBoxVBR.Checked
                     lame.bitrate = Integer.Parse(myCopyDialog.ComboBoxMP3bitRate.Text)
-                    lame.intmaxbit = Integer.Parse(myCopyDialog.ComboBoxMP3maxBitRate.Text)
-                    lame.intstereomode = myCopyDialog.ComboBoxStereoMode.SelectedIndex
+                    lame.maxbit = Integer.Parse(myCopyDialog.ComboBoxMP3maxBitRate.Text)
+                    lame.stereomode = myCopyDialog.ComboBoxStereoMode.SelectedIndex
                     lame.track = startTrack
                     lame.trackName = trackname
                     lame.album = album
@@ -356,8 +356,8 @@ ende1:
         Public md As MDaccess.TMD
         Public vbr As Boolean
         Public bitrate As Integer
-        Public intmaxbit As Integer
-        Public intstereomode As Integer
+        Public maxbit As Integer
+        Public stereomode As Integer
         Public track As Integer
         Public album As String
         Public trackName As String
@@ -433,7 +433,7 @@ ende1:
         End Sub
 
         Public Sub MyThreadProc()
-            md.createmp3(Application.StartupPath & "\lame_enc.dll", fileName, vbr, bitrate, intmaxbit, intstereomode, Integer.Parse(copyDialog.ComboBoxRecSampleRate.Text.Replace(" Hz", "")), Integer.Parse(copyDialog.ComboBoxReSampleRate.Text.Replace(" Hz", "")), Integer.Parse(copyDialog.TextBoxPsyModel.Text), copyDialog.CheckBoxEmphasis.Checked, copyDialog.CheckBoxOriginal.Checked, Integer.Parse(copyDialog.TextBoxVBRqual.Text), copyDialog.CheckBoxNoBitResorvoir.Checked, Integer.Parse(CStr(copyDialog.ComboBoxQualitySetting.SelectedIndex)))
+            md.createmp3(Application.StartupPath & "\lame_enc.dll", fileName, vbr, bitrate, maxbit, stereomode, Integer.Parse(copyDialog.ComboBoxRecSampleRate.Text.Replace(" Hz", "")), Integer.Parse(copyDialog.ComboBoxReSampleRate.Text.Replace(" Hz", "")), Integer.Parse(copyDialog.TextBoxPsyModel.Text), copyDialog.CheckBoxEmphasis.Checked, copyDialog.CheckBoxOriginal.Checked, Integer.Parse(copyDialog.TextBoxVBRqual.Text), copyDialog.CheckBoxNoBitResorvoir.Checked, Integer.Parse(CStr(copyDialog.ComboBoxQualitySetting.SelectedIndex)))
             ' The tag is only added when encoding left an MP3 beside the WAV.
             If File.Exists(fileName & ".wav") And File.Exists(fileName & ".mp3") Then
                 ' The WAV is kept when a CD will be burned, since the burn loop adds these WAV
