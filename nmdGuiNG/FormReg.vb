@@ -227,7 +227,7 @@ Public Class FormReg
                 & vbCrLf & vbCrLf & winNMD.FormMain.myResource.GetString("testRec4")
 
 
-        If MsgBox(txt, MsgBoxStyle.Question + MsgBoxStyle.YesNo, winNMD.FormMain.myResource.GetString("testRecTitle")) <> CType(DialogResult.Yes, MsgBoxResult) Then Return
+        If MsgBox(txt, MsgBoxStyle.Question + MsgBoxStyle.YesNo, winNMD.FormMain.myResource.GetString("testRecTitle")) <> MsgBoxResult.Yes Then Return
         If mform.errN > 0 Then
             doError()
             Return
@@ -320,18 +320,18 @@ Public Class FormReg
         ids.Push("{D52D2B46-F32A-4DAE-AC19-59ECD371015C}")
         Dim Key As Microsoft.Win32.RegistryKey
         Dim res As String
-        Dim s As String
-        Dim n As String
+        Dim iid As String
+        Dim interfaceName As String
 
         res = vbCrLf
         Do While ids.Count > 0
-            n = CStr(names.Pop)
-            s = CStr(ids.Pop)
+            interfaceName = CStr(names.Pop)
+            iid = CStr(ids.Pop)
             Try
-                Key = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("Interface", False).OpenSubKey(s, False)
+                Key = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("Interface", False).OpenSubKey(iid, False)
                 Key.Close()
             Catch ex As Exception
-                res = res + n + vbCrLf
+                res = res + interfaceName + vbCrLf
 
             End Try
         Loop
