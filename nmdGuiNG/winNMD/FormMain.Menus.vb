@@ -57,15 +57,15 @@ Namespace winNMD
             If checkWriteNotOK() Then Exit Sub
             If MsgBox(myResource.GetString("deleteConfirm01") + ListViewSongs.SelectedItems.Count.ToString + myResource.GetString("deleteConfirm02"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, myResource.GetString("deleteConfirmTitle")) = MsgBoxResult.Yes Then
                 Dim i As Integer
-                Dim n As Integer
+                Dim track As Integer
                 ' Tracks are deleted from the highest row down. Deleting a track renumbers every
                 ' track after it, so the numbers still to be deleted stay valid.
                 For i = ListViewSongs.Items.Count - 1 To 0 Step -1
                     If ListViewSongs.Items(i).Selected Then
                         StatusBar1.Text = myResource.GetString("delete") + " " + CStr(i) + "..."
                         ' The device track number comes from the row text, not from the row index.
-                        n = Integer.Parse(ListViewSongs.Items(i).Text)
-                        md.deleteTrack(n)
+                        track = Integer.Parse(ListViewSongs.Items(i).Text)
+                        md.deleteTrack(track)
 
                     End If
                 Next i
@@ -93,12 +93,12 @@ Namespace winNMD
             End If
         End Sub
 
-        Private Function checkSel(ByVal i2 As Integer) As Boolean
+        Private Function checkSel(ByVal index As Integer) As Boolean
             ' Out-of-range indexes count as unselected, so the block scans in the reorder handlers
             ' stop at either end of the list.
-            If i2 < 0 Or i2 >= ListViewSongs.Items.Count Then
+            If index < 0 Or index >= ListViewSongs.Items.Count Then
                 Return False
-            Else : Return ListViewSongs.Items(i2).Selected
+            Else : Return ListViewSongs.Items(index).Selected
             End If
         End Function
 
@@ -252,16 +252,16 @@ Namespace winNMD
                 MenuItemOMG.ShowShortcut = False
 
             Else
-                Dim modeMini As Boolean
+                Dim showEditButtons As Boolean
                 ' The editing buttons show only above 152 pixels of height, and the status bar
                 ' only above 110. The format button also needs a width of at least 410.
-                If Me.Height > 152 Then modeMini = True Else modeMini = False
-                ButtonInvSel.Visible = modeMini
-                ButtonRecord.Visible = modeMini
-                ButtonReorderUp.Visible = modeMini
-                ButtonReorderDown.Visible = modeMini
+                If Me.Height > 152 Then showEditButtons = True Else showEditButtons = False
+                ButtonInvSel.Visible = showEditButtons
+                ButtonRecord.Visible = showEditButtons
+                ButtonReorderUp.Visible = showEditButtons
+                ButtonReorderDown.Visible = showEditButtons
                 StatusBar1.Visible = If(Me.Height > 110, True, False)
-                ButtonFormat.Visible = modeMini And Me.Width >= 410
+                ButtonFormat.Visible = showEditButtons And Me.Width >= 410
             End If
         End Sub
 
@@ -307,7 +307,7 @@ Namespace winNMD
                 Exit Sub
             End If
             Dim i As Integer
-            Dim disc As Integer
+            Dim track As Integer
             Dim msg As String = myResource.GetString("check")
             While msg.IndexOf("[N1]") > 0
                 msg = msg.Replace("[N1]", ListViewSongs.SelectedItems.Count.ToString())
@@ -321,9 +321,9 @@ Namespace winNMD
                 ' track is reported without stopping the rest.
                 For i = ListViewSongs.Items.Count - 1 To 0 Step -1
                     If ListViewSongs.Items(i).Selected Then
-                        disc = Integer.Parse(ListViewSongs.Items(i).Text)
+                        track = Integer.Parse(ListViewSongs.Items(i).Text)
                         StatusBar1.Text = myResource.GetString("checkin") + " " + CStr(ListViewSongs.Items.Count - i) + "..."
-                        If Not md.checkIn(disc) Then MsgBox(myResource.GetString("checkInFailed") + " " + CStr(disc) + ".", MsgBoxStyle.Exclamation + vbOKOnly, myResource.GetString("checkInFailedTitle"))
+                        If Not md.checkIn(track) Then MsgBox(myResource.GetString("checkInFailed") + " " + CStr(track) + ".", MsgBoxStyle.Exclamation + vbOKOnly, myResource.GetString("checkInFailedTitle"))
                     End If
                 Next i
                 StatusBar1.Text = ""
@@ -365,7 +365,7 @@ Namespace winNMD
             Dim i As Integer
 
             Dim discID As String
-            Dim secondcount As Double = 0
+            Dim frameCount As Double = 0
             Dim currentclip As Integer = 0
             frameOffsets = ""
             For i = 0 To ListViewSongs.Items.Count - 1
@@ -376,12 +376,12 @@ Namespace winNMD
                     ' lead-in. The first offset is the literal 150, and the last track's end is
                     ' never appended, so only tracks 2..n get an entry. For selected tracks of
                     ' 180000, 240000 and 200000 this gives 150, 13650 and 31650.
-                    secondcount += md.getTrackLength(i + 1) / 1000 * 75
+                    frameCount += md.getTrackLength(i + 1) / 1000 * 75
                     currentclip += 1
                     ' Nothing is appended after the last selected track, so there is one offset
                     ' per selected track.
                     If currentclip < ListViewSongs.SelectedItems.Count() Then
-                        frameOffsets = frameOffsets + "+" + CStr(Math.Round(secondcount + 150))
+                        frameOffsets = frameOffsets + "+" + CStr(Math.Round(frameCount + 150))
                     End If
 
                 End If
@@ -391,12 +391,12 @@ Namespace winNMD
                 Dim totTracks As String = CStr(ListViewSongs.SelectedItems.Count)
                 Dim totLength As String = CStr(md.freedb_GetTrackSum())
 
-                Dim john As String = "http://freedb.freedb.org/~cddb/cddb.cgi?cmd=cddb+query+" + discID + "+" + totTracks + "+150" + frameOffsets + "+" + totLength + "&hello=winnmd+notset+winnmd+1.2&proto=5"
-                Dim www As System.Net.WebRequest = System.Net.WebRequest.Create(john)
-                Dim uhOh As System.Net.WebResponse = www.GetResponse()
-                If uhOh.ContentType.Substring(0, 4) <> "text" Then
+                Dim queryUrl As String = "http://freedb.freedb.org/~cddb/cddb.cgi?cmd=cddb+query+" + discID + "+" + totTracks + "+150" + frameOffsets + "+" + totLength + "&hello=winnmd+notset+winnmd+1.2&proto=5"
+                Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(queryUrl)
+                Dim response As System.Net.WebResponse = request.GetResponse()
+                If response.ContentType.Substring(0, 4) <> "text" Then
                     MsgBox("Error. Result is not in text format.", vbExclamation Or vbOKOnly, "Access to freedb failed")
-                    uhOh.Close()
+                    response.Close()
                     Exit Sub
                 End If
                 freedbDialog.ComboBoxDiscs.Items.Clear()
@@ -404,22 +404,22 @@ Namespace winNMD
                 freedbDialog.ButtonOK.Enabled = False
                 Dim content As String = ""
 
-                Dim aStream As Stream = uhOh.GetResponseStream()
+                Dim aStream As Stream = response.GetResponseStream()
                 Dim aReader As New StreamReader(aStream)
                 Dim count2 As Integer = 0
                 ' The first line is the server's status line and is shown as-is. Every later line
                 ' except the lone "." terminator becomes a disc choice.
-                Dim a As String = aReader.ReadLine() 'Overread head:
-                freedbDialog.LabelResult0.Text = a
-                While a <> Nothing
-                    content += a + vbCrLf
-                    a = aReader.ReadLine()
+                Dim line As String = aReader.ReadLine() 'Overread head:
+                freedbDialog.LabelResult0.Text = line
+                While line <> Nothing
+                    content += line + vbCrLf
+                    line = aReader.ReadLine()
                     count2 += 1
-                    If count2 >= 1 And a <> Nothing AndAlso a <> "." Then
-                        freedbDialog.ComboBoxDiscs.Items.Add(a)
+                    If count2 >= 1 And line <> Nothing AndAlso line <> "." Then
+                        freedbDialog.ComboBoxDiscs.Items.Add(line)
                     End If
                 End While
-                uhOh.Close()
+                response.Close()
                 ' With no matches the combo text is left unchanged.
                 If freedbDialog.ComboBoxDiscs.Items.Count > 0 Then freedbDialog.ComboBoxDiscs.Text = CType(freedbDialog.ComboBoxDiscs.Items(0), String)
                 If freedbDialog.ShowDialog() = DialogResult.OK Then
@@ -472,10 +472,10 @@ Namespace winNMD
         End Sub
 
         Private Sub TimerMemoryCleanup_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerMemoryCleanup.Tick
-            Dim hProcess As Process = Process.GetCurrentProcess
+            Dim currentProcess As Process = Process.GetCurrentProcess
             ' Passing -1 for both sizes asks Windows to trim the working set. Pages are moved out
             ' of RAM, not freed.
-            Win32.UnmanagedUtils.SetProcessWorkingSetSize(hProcess.Handle, -1, -1)
+            Win32.UnmanagedUtils.SetProcessWorkingSetSize(currentProcess.Handle, -1, -1)
         End Sub
 
         Public Function MenuItem16__Click() As String

@@ -69,16 +69,16 @@ Partial Public Class FormMain
                     If sText Is Nothing Or sText = "" Then
                         sText = e.mdStatus
                     End If
-                    Dim l1 As Integer
-                    Dim l2 As Integer
+                    Dim roundedD1 As Integer
+                    Dim roundedD2 As Integer
                     ' d1 and d2 are rounded to whole numbers before they replace /d1 and /d2. i1,
                     ' i2, s1 and s2 are put in as they are.
-                    l1 = Math.Round(e.d1)
-                    l2 = Math.Round(e.d2)
+                    roundedD1 = Math.Round(e.d1)
+                    roundedD2 = Math.Round(e.d2)
                     sText = sText.Replace("/i1", e.i1.ToString())
                     sText = sText.Replace("/i2", e.i2.ToString())
-                    sText = sText.Replace("/d1", l1.ToString())
-                    sText = sText.Replace("/d2", l2.ToString())
+                    sText = sText.Replace("/d1", roundedD1.ToString())
+                    sText = sText.Replace("/d2", roundedD2.ToString())
                     sText = sText.Replace("/s1", e.s1)
                     sText = sText.Replace("/s2", e.s2)
                     Trace.WriteLine(e.mdStatus & " --> " & sText)
@@ -141,22 +141,22 @@ Partial Public Class FormMain
     ''' Turns milliseconds into m:ss. Minutes are never split into hours, so 3725000 ms gives 62
     ''' minutes.
     ''' </summary>
-    Private Function getTime(ByVal p As Long) As String
+    Private Function getTime(ByVal milliseconds As Long) As String
 
-        Dim lTrença4 As Double = p / 1000
+        Dim seconds As Double = milliseconds / 1000
         Dim sTime As String
         ' Mod on a Double keeps the fraction, so 150.5 s gives 150.5 Mod 60 = 30.5, floored to 30.
-        sTime = Math.Floor(lTrença4 / 60).ToString & ":" & get00(Math.Floor(lTrença4 Mod 60))
+        sTime = Math.Floor(seconds / 60).ToString & ":" & get00(Math.Floor(seconds Mod 60))
         Return sTime
     End Function
 
-    Private Function getTime000(ByVal p As Long) As String
+    Private Function getTime000(ByVal milliseconds As Long) As String
 
-        Dim lTrença4 As Double = p / 1000
+        Dim seconds As Double = milliseconds / 1000
         Dim sTime As String
         ' The third field is the millisecond remainder times 0.073, floored, so it ranges from 0
         ' to 72. For example, 61500 gives 01:01:36.
-        sTime = get00(Math.Floor(lTrença4 / 60)) & ":" & get00(Math.Floor(p / 1000) Mod 60) & ":" & get00(Math.Floor((p Mod 1000) * 0.073))
+        sTime = get00(Math.Floor(seconds / 60)) & ":" & get00(Math.Floor(milliseconds / 1000) Mod 60) & ":" & get00(Math.Floor((milliseconds Mod 1000) * 0.073))
         Return sTime
     End Function
 
@@ -614,14 +614,14 @@ Partial Public Class FormMain
 
     Private Sub ButtonInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInfo.Click
         Dim version As System.Version = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version
-        Dim v As String = "V" & version.Major & "." & version.Minor & "." & version.Build & "." & version.Revision
+        Dim versionText As String = "V" & version.Major & "." & version.Minor & "." & version.Build & "." & version.Revision
         version = Nothing
         info.LabelLang.Text = getLanguage()
-        info.labelVersion.Text = "" & v
+        info.labelVersion.Text = "" & versionText
         If md.IsWindowsNTversion Then
-            info.labelVersion.Text = "" & v & " (for WinNT)"
+            info.labelVersion.Text = "" & versionText & " (for WinNT)"
         Else
-            info.labelVersion.Text = "" & v & " (for Win9x)"
+            info.labelVersion.Text = "" & versionText & " (for Win9x)"
         End If
         ' err1 and err2 mark a build whose NT or 9x type does not match the running system.
         If md.IsWindowsNTversion And Not md.IsWindowsNT Then

@@ -139,12 +139,12 @@ Partial Public Class FormMain
         Dim res As Boolean = False
         res = (ListViewSongs.Items.Count > 0)
         If res Then
-            Dim r As New Random
-            Dim v As Integer = r.Next(ListViewSongs.Items.Count)
+            Dim generator As New Random
+            Dim randomIndex As Integer = generator.Next(ListViewSongs.Items.Count)
             ' A random row is selected only when nothing is selected yet. The result says whether
             ' the list has rows, not whether the selection changed.
             If ListViewSongs.SelectedItems.Count <= 0 Then
-                ListViewSongs.Items(v).Selected = True
+                ListViewSongs.Items(randomIndex).Selected = True
             End If
         End If
         Return res
@@ -167,13 +167,12 @@ Partial Public Class FormMain
         Return res.ToString
     End Function
     Private Sub MyMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim a As System.Windows.Forms.MenuItem = sender
+        Dim clickedItem As System.Windows.Forms.MenuItem = sender
         ' Menu indexes start at 0 and track numbers start at 1.
-        md.go(a.Index + 1)
+        md.go(clickedItem.Index + 1)
         md.play()
     End Sub
     Public Shared Function ConvertFromJisToUni(ByVal t As String) As String
-        Dim tl As String = t
         ' Opening Software writable is needed for CreateSubKey, which creates the tool's key when
         ' it is missing.
         Dim regSoft As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software", True).CreateSubKey("Brarinex").CreateSubKey("Win NMD")
@@ -189,11 +188,9 @@ Partial Public Class FormMain
         Dim s_in As Encoding = Encoding.GetEncoding(cpIn)
         Dim s_out As Encoding = Encoding.GetEncoding(cpOut)
         ' バイトシーケンスへの変換
-        Dim b As Byte() = s_in.GetBytes(tl)
+        Dim b As Byte() = s_in.GetBytes(t)
         ' シーケンスの変換
-        Dim d_b As Byte() = b
-        Dim d_l As String = s_out.GetString(d_b)
-        ConvertFromJisToUni = d_l
+        ConvertFromJisToUni = s_out.GetString(b)
         regSoft.Close()
     End Function
     Public Function getJis(ByVal t As String) As String
@@ -212,9 +209,7 @@ Partial Public Class FormMain
         ' バイトシーケンスへの変換
         Dim b As Byte() = s_in.GetBytes(t)
         ' シーケンスの変換
-        Dim d_b As Byte() = b
-        Dim d_l As String = s_out.GetString(d_b)
-        getJis = d_l
+        getJis = s_out.GetString(b)
         regSoft.Close()
     End Function
     Public Function getJisSingleByte(ByVal torg As String) As String
@@ -487,10 +482,10 @@ Partial Public Class FormMain
             TextBoxDiscName.Text = e.s1
         Else
             Dim d As New setT1Handler(AddressOf Me.setT1)
-            Dim cb(1) As Object
-            cb(0) = sender
-            cb(1) = e
-            Me.Invoke(d, cb)
+            Dim args(1) As Object
+            args(0) = sender
+            args(1) = e
+            Me.Invoke(d, args)
         End If
     End Sub
 
@@ -530,12 +525,12 @@ Partial Public Class FormMain
 
                 ' Column layout: 0 number, 1 empty, 2 size in KB, 3 length, 4 name, 5 mode and
                 ' kbit, 6 protection mark. Other code reads the name from SubItems(4).
-                Dim tsi As New ListViewItem(tI.ToString)
-                tsi.SubItems.Add("")
+                Dim trackItem As New ListViewItem(tI.ToString)
+                trackItem.SubItems.Add("")
                 ' Bytes to KB, e.g. 3145728 gives 3072.
-                tsi.SubItems.Add((Math.Round(trackSize / 1024)).ToString)
-                tsi.SubItems.Add(getTime(trackLength))
-                tsi.SubItems.Add(trackName)
+                trackItem.SubItems.Add((Math.Round(trackSize / 1024)).ToString)
+                trackItem.SubItems.Add(getTime(trackLength))
+                trackItem.SubItems.Add(trackName)
 
                 Dim trackCodec As Integer
                 Dim kbit As Integer
@@ -546,9 +541,9 @@ Partial Public Class FormMain
                     kbit = CInt(localMD.getTrackBitRate(tI) / 1000)
                     trackCodec = localMD.getTrackCodec(tI)
                     mdtype = getMode(kbit, trackCodec)
-                    tsi.SubItems.Add(mdtype & ", " & kbit.ToString)
+                    trackItem.SubItems.Add(mdtype & ", " & kbit.ToString)
                 Catch
-                    tsi.SubItems.Add("- err -")
+                    trackItem.SubItems.Add("- err -")
                 End Try
 
                 Dim trackProtect As Integer
@@ -561,11 +556,11 @@ Partial Public Class FormMain
                 ' Only the value 1 gets the mark. A failed read counts as 0, so the track shows as
                 ' unprotected.
                 If trackProtect = 1 Then
-                    tsi.SubItems.Add("§")
+                    trackItem.SubItems.Add("§")
                 Else
-                    tsi.SubItems.Add("")
+                    trackItem.SubItems.Add("")
                 End If
-                addTrackItem(Me, tsi)
+                addTrackItem(Me, trackItem)
             Next
         Catch
         End Try
@@ -573,22 +568,22 @@ Partial Public Class FormMain
 
     'wird von mdReloadThread aufgerufen, nun in den ListControls
     'anzeigen und sicher sein, dass es auch im richtigen thread geschieht!
-    Public Sub addTrackItem(ByVal sender As Object, ByVal subItem As ListViewItem)
+    Public Sub addTrackItem(ByVal sender As Object, ByVal trackItem As ListViewItem)
         If Me.InvokeRequired = False Then
-            ListViewSongs.Items.Add(subItem)
+            ListViewSongs.Items.Add(trackItem)
             ' Menu entries are added in track order after MenuItemGo was cleared, so entry index i
             ' always belongs to track i + 1. MyMenuItem_Click depends on this.
-            MenuItemGo.MenuItems.Add(subItem.Text & ": " & subItem.SubItems(4).Text & " (" & subItem.SubItems(3).Text & ")", New System.EventHandler(AddressOf MyMenuItem_Click))
+            MenuItemGo.MenuItems.Add(trackItem.Text & ": " & trackItem.SubItems(4).Text & " (" & trackItem.SubItems(3).Text & ")", New System.EventHandler(AddressOf MyMenuItem_Click))
             ' trackCount is set by the worker before the first row arrives, and rows arrive only
             ' when it is at least 1. Example: 3 rows of 12 gives 25%.
             Dim doneP As Integer = CInt(ListViewSongs.Items.Count / trackCount * 100)
             StatusBar1.Text = myResource.GetString("getnames") & " " & CStr(doneP) & "%"
         Else
             Dim d As New addTrackInfoHandler(AddressOf Me.addTrackItem)
-            Dim cb(1) As Object
-            cb(0) = sender
-            cb(1) = subItem
-            Me.Invoke(d, cb)
+            Dim args(1) As Object
+            args(0) = sender
+            args(1) = trackItem
+            Me.Invoke(d, args)
         End If
     End Sub
 

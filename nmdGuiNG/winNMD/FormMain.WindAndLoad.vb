@@ -85,22 +85,22 @@ Partial Public Class FormMain
 
     Private Sub Button1_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Shows the raw state number without mapping it to text.
-        Dim a As Int32 = md.getState()
-        MsgBox("State: " & a, MsgBoxStyle.Information, "usb")
+        Dim state As Int32 = md.getState()
+        MsgBox("State: " & state, MsgBoxStyle.Information, "usb")
     End Sub
 
 
     Private Sub Button1_Click_5(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Burns the three fixed WAV files from c:\temp as audio tracks, in the order they are
         ' added.
-        Dim buc As New XPBurn.XPBurnCD
-        buc.ActiveFormat = XPBurn.RecordType.Audio
+        Dim burner As New XPBurn.XPBurnCD
+        burner.ActiveFormat = XPBurn.RecordType.Audio
 
-        buc.initWAVrec()
-        buc.AddWAVfile("c:\temp\Track01.wav", Nothing, 0, 0)
-        buc.AddWAVfile("c:\temp\Track02.wav", Nothing, 0, 0)
-        buc.AddWAVfile("c:\temp\Track03.wav", Nothing, 0, 0)
-        buc.RecordAudioDisc(False, True, True)
+        burner.initWAVrec()
+        burner.AddWAVfile("c:\temp\Track01.wav", Nothing, 0, 0)
+        burner.AddWAVfile("c:\temp\Track02.wav", Nothing, 0, 0)
+        burner.AddWAVfile("c:\temp\Track03.wav", Nothing, 0, 0)
+        burner.RecordAudioDisc(False, True, True)
     End Sub
 
 #Region "extra functions"
